@@ -1,0 +1,54 @@
+Partial Class frmCustomers
+    Inherits System.Windows.Forms.Form
+
+    Friend WithEvents txtCompanyAdd1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtCompanyName As System.Windows.Forms.TextBox
+    Friend WithEvents Label9 As System.Windows.Forms.Label
+    Friend WithEvents xBank As XPanderControl.XPander
+    Friend WithEvents txtBankMemo As System.Windows.Forms.TextBox
+    Friend WithEvents Label4 As System.Windows.Forms.Label
+    Friend WithEvents btnFindBank As System.Windows.Forms.Button
+    Friend WithEvents Label20 As System.Windows.Forms.Label
+    Friend WithEvents txtCompanyAccountNo As System.Windows.Forms.TextBox
+    Friend WithEvents btnDelBank As System.Windows.Forms.Button
+    Friend WithEvents btnClearBank As System.Windows.Forms.Button
+    Friend WithEvents btnNextBank As System.Windows.Forms.Button
+    Friend WithEvents btnNewBank As System.Windows.Forms.Button
+    Friend WithEvents txtBankNSFCharge As System.Windows.Forms.TextBox
+    Friend WithEvents Label21 As System.Windows.Forms.Label
+    Friend WithEvents Label19 As System.Windows.Forms.Label
+    Friend WithEvents txtBankRoutingNo As System.Windows.Forms.TextBox
+    Friend WithEvents Label13 As System.Windows.Forms.Label
+    Friend WithEvents Label14 As System.Windows.Forms.Label
+    Friend WithEvents Label16 As System.Windows.Forms.Label
+    Friend WithEvents Label17 As System.Windows.Forms.Label
+    Friend WithEvents Label18 As System.Windows.Forms.Label
+    Friend WithEvents txtBankFax As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankPhone As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankZip As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankST As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankCity As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankAdd2 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankAdd1 As System.Windows.Forms.TextBox
+    Friend WithEvents txtBankName As System.Windows.Forms.TextBox
+    Friend WithEvents Label15 As System.Windows.Forms.Label
+    Friend WithEvents xResults As XPanderControl.XPander
+    Friend WithEvents lvResults As System.Windows.Forms.ListView
+    Friend WithEvents ColumnHeader1 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader3 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader4 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader5 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader
+    Friend WithEvents lblSuccess As System.Windows.Forms.Label
+    Friend WithEvents btnApply As System.Windows.Forms.Button
+    Friend WithEvents btnCancel As System.Windows.Forms.Button
+    Friend WithEvents btnOK As System.Windows.Forms.Button
+    Friend WithEvents btnScan As System.Windows.Forms.Button
+    Friend WithEvents lblDOB As System.Windows.Forms.Label
+    Friend WithEvents HelpProvider1 As System.Windows.Forms.HelpProvider
+    Friend WithEvents btnScanMAG As System.Windows.Forms.Button
+    Friend WithEvents lblSwipeCard As System.Windows.Forms.Label
+    Friend WithEvents Timer1 As System.Windows.Forms.Timer
+    Friend WithEvents lnkCancel As System.Windows.Forms.LinkLabel
+End Class

@@ -1,0 +1,4 @@
+Partial Class frmMakePayment
+    Inherits System.Windows.Forms.Form
+
+End Class
