@@ -16,6 +16,8 @@ Public Class Customer
     Public Enum CustomerTypes
         Individual = 1
         Corporate = 2
+        Consumer = Individual
+        Business = Corporate
     End Enum
 
     Private data As PeldaLinHelper
