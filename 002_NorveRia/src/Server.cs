@@ -579,7 +579,7 @@ namespace NorveRia
 					oDataSet =(DataSet)dh.ExecuteSQLDataset("SELECT * FROM FirTable WHERE FIR LIKE '" + EscapeSql(strFIR) + "'");
 					if(oDataSet.Tables[0].Rows.Count > 0)
 					{
-						SecuSearch.SecuSearchError result = sBSP.VerifyMatch(strFIR, oDataSet.Tables[0].Rows[0]["FIR"].ToString());
+						SecuSearch.SecuSearchError result = (SecuSearch.SecuSearchError)sBSP.VerifyMatch(strFIR, oDataSet.Tables[0].Rows[0]["FIR"].ToString());
 						if(result != SecuSearch.SecuSearchError.FPS_ERROR_NOT_IN_DB)
 						{
 							dh.ExecuteNonQuery("DELETE FROM FirTable WHERE (ID = " + oDataSet.Tables[0].Rows[0]["ID"].ToString() + ")");

@@ -1,0 +1,40 @@
+using System.Net;
+using System.Net.Sockets;
+using Microsoft.Win32;
+using Xunit;
+
+public class SecuBSPTests
+{
+    [Fact]
+    public void SplitsADeviceIdIntoModelAndInstance()
+    {
+        var bsp = new SecuGen.SecuBSPSDK.Windows.SecuBSP();
+        Assert.Equal(SecuGen.SecuBSPSDK.Windows.DeviceName.FDU02, bsp.GetDeviceName(0x0102));
+        Assert.Equal(SecuGen.SecuBSPSDK.Windows.DeviceName.UNKNOWN, bsp.GetDeviceName(0xff));
+        Assert.Equal(1, bsp.GetDeviceInstanceNum(0x0102));
+    }
+}
+
+public class NorveRiaTests
+{
+    [Fact]
+    public void BioSocketStoresTheLoginPathSentOverTcp()
+    {
+        var free = new TcpListener(IPAddress.Loopback, 0);
+        free.Start();
+        int port = ((IPEndPoint)free.LocalEndpoint).Port;
+        free.Stop();
+        new NorveRia.BioSocket().Listen(port);
+        using (var client = new TcpClient("127.0.0.1", port))
+        {
+            byte[] command = System.Text.Encoding.GetEncoding(28591).GetBytes("SetLoginPath\u00fe/srv/login");
+            client.GetStream().Write(command, 0, command.Length);
+            Assert.Equal(' ', (char)client.GetStream().ReadByte());
+        }
+        using (var key = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DraleVio", true))
+        {
+            Assert.StartsWith("/srv/login\0", (string)key.GetValue("LoginPath"));
+            key.DeleteValue("LoginPath");
+        }
+    }
+}
