@@ -1,6 +1,7 @@
 Imports System
 Imports System.Data
 Imports System.Data.SqlClient
+Imports System.Data.Common
 Imports System.Security.Cryptography
 Imports System.Runtime.InteropServices
 
@@ -19,14 +20,37 @@ Public Class PeldaLinHelper
             enumLoginInfo = value
         End Set
     End Property
+    ''' <summary>
+    ''' Codes 1 to 8 are stored in the settings (DatabaseVersion) and must keep their values.
+    ''' </summary>
     Public Enum eDataBaseType
         SQL2K = 1
+        SQL2000 = SQL2K
         SQL2005 = 2
         MSACCESS = 3
+        ORACLE = 4
+        MYSQL = 5
+        ACCESS2K7 = 6
+        SQL2008 = 7
+        SQLServer = SQL2008
+        SQLITE = 8
+        SQLExpress = 9
+        SqlServer2005Express = 10
+        SqlServer2008Express = 11
+        Sybase = 12
+    End Enum
+    Public Enum SortDirections
+        Ascending = 1
+        Descending = 2
     End Enum
     Public Structure eLoginInfo
         Public Server, Database, UserName, Password As String
         Public UseTrustedConnection As Boolean
+        Public DatabaseType As eDataBaseType
+        Public ServerPort As Integer
+        ''' <summary>With UseDSN the helper opens an ODBC connection on ConnectionString.</summary>
+        Public ConnectionString As String
+        Public UseDSN As Boolean
     End Structure
     Public Property DataBaseType() As eDataBaseType
         Get
@@ -48,12 +72,12 @@ Public Class PeldaLinHelper
     Public Function TestConnection() As Boolean
         ' connect to SQLServer, verifying the connection string and input parameters
 
-        Dim cnSQLServerEntData As SqlConnection
+        Dim cnSQLServerEntData As DbConnection
         Dim sqlconnstr As String = GetConnectionString()
         ' Pooling is turned off so Open must make a new physical login and cannot reuse a pooled
         ' connection.
-        sqlconnstr = sqlconnstr + ";pooling=false"
-        cnSQLServerEntData = New SqlConnection(sqlconnstr)
+        If Not IsOdbc() Then sqlconnstr = sqlconnstr + ";pooling=false"
+        cnSQLServerEntData = NewConnection(sqlconnstr)
 
         Try
 
@@ -63,6 +87,7 @@ Public Class PeldaLinHelper
             Return True
 
         Catch e As Exception
+            LastDataError = New DataError(e)
             If cnSQLServerEntData.State = ConnectionState.Open Then
                 cnSQLServerEntData.Close()
                 cnSQLServerEntData.Dispose()
@@ -84,9 +109,9 @@ Public Class PeldaLinHelper
         Return ExecuteDataset(connstr, sql, DataSetName, 0, 0, "Default")
     End Function
     Public Function ExecuteDataset(ByVal connstr As String, ByVal sql As String, ByVal DataSetName As String, ByVal StartRecord As Integer, ByVal MaxRecords As Integer, ByVal SourceTable As String) As DataSet
-        Dim cn As New SqlConnection(connstr)
+        Dim cn As DbConnection = NewConnection(connstr)
         cn.Open()
-        Dim da As New SqlDataAdapter(sql, cn)
+        Dim da As DbDataAdapter = NewAdapter(NewCommand(sql, cn, Nothing))
         Dim ds As New DataSet(DataSetName)
         da.SelectCommand.CommandTimeout = intCommandTimeOut
         Try
@@ -128,22 +153,21 @@ Public Class PeldaLinHelper
         Return Nothing
     End Function
 
-    Public Sub ExecuteNonQuery(ByVal connstr As String, ByVal sql As String)
-        Dim cn As New SqlConnection(connstr)
-        cn.Open()
-        Dim cmd As New SqlCommand(sql, cn)
-        cmd.CommandTimeout = intCommandTimeOut
-        cmd.ExecuteNonQuery()
-        cmd.Dispose()
-        cn.Close()
-        cn.Dispose()
-    End Sub
+    ''' <summary>
+    ''' Returns False instead of throwing; the error is then in LastDataError.
+    ''' </summary>
+    Public Function ExecuteNonQuery(ByVal connstr As String, ByVal sql As String) As Boolean
+        Return ExecuteNonQuery(connstr, sql, New Object() {})
+    End Function
 
     Public Function ExecuteScalar(ByVal connstr As String, ByVal sql As String) As Object
-        Dim cn As New SqlConnection(connstr)
+        Return ExecuteScalar(connstr, sql, New Object() {})
+    End Function
+
+    Public Function ExecuteScalar(ByVal connstr As String, ByVal sql As String, ByVal Parameters() As Object) As Object
+        Dim cn As DbConnection = NewConnection(connstr)
         cn.Open()
-        Dim cmd As New SqlCommand(sql, cn)
-        cmd.CommandTimeout = intCommandTimeOut
+        Dim cmd As DbCommand = NewCommand(sql, cn, Parameters)
         Dim tmpObj As Object = cmd.ExecuteScalar
         cmd.Dispose()
         cn.Close()
@@ -177,13 +201,18 @@ Public Class PeldaLinHelper
     End Function
 
     Public Function GetConnectionString() As String
-        ' Only types 1 and 2 build a string. MSACCESS and any other value return an empty string.
-        Select Case DataBaseType
+        ' Only the SQL Server types build a string. MSACCESS and any other value return an empty
+        ' string; the ODBC route returns ConnectionString, or else names the data source Server.
+        If IsOdbc() Then
+            If LoginInfo.ConnectionString <> "" Then Return LoginInfo.ConnectionString
+            Return "DSN=" & LoginInfo.Server & ";Database=" & LoginInfo.Database & ";UID=" & LoginInfo.UserName & ";PWD=" & LoginInfo.Password & If(LoginInfo.ServerPort > 0, ";Port=" & LoginInfo.ServerPort, "")
+        End If
+        Select Case If(LoginInfo.DatabaseType <> 0, LoginInfo.DatabaseType, DataBaseType)
             ' The Boolean is concatenated as "True" or "False".
             Case 1
                 ' For MS SQL 2000
                 Return "server=" & LoginInfo.Server & "; User ID=" & LoginInfo.UserName & "; Password=" & LoginInfo.Password & "; database=" & LoginInfo.Database & "; Trusted_Connection=" & LoginInfo.UseTrustedConnection
-            Case 2
+            Case eDataBaseType.SQL2005, eDataBaseType.SQL2008, eDataBaseType.SQLExpress, eDataBaseType.SqlServer2005Express, eDataBaseType.SqlServer2008Express, eDataBaseType.Sybase
                 'for SQL2005
                 Return "Data Source=" & LoginInfo.Server & ";Initial Catalog=" & LoginInfo.Database & ";User ID=" & LoginInfo.UserName & ";Password=" & LoginInfo.Password & "; Trusted_Connection = " & LoginInfo.UseTrustedConnection
 

@@ -25,6 +25,8 @@ Imports System.Data.SqlClient
     Public Enum Direction
         Ascending = 1
         Descending = 2
+        DirUp = Ascending
+        DirDown = Descending
     End Enum
 
     Public ReadOnly Property UID() As String
@@ -186,34 +188,7 @@ Imports System.Data.SqlClient
 
         Try
             If Not IsNothing(binPicArray) Then
-                'Instantiate a SqlConnection object with the connection string.
-                Dim Cn As New SqlConnection(data.GetConnectionString)
-
-                'Instantiate a SqlCommand object, supply it with a T-SQL statement
-                'to store the image into the Image column, and also supply it
-                'with an SqlConnection object to use for the required connection.
-                Dim Cmd As New SqlCommand("UPDATE Checks SET CheckImageS1 = " & _
-                      "@PICTURE WHERE CheckID = @CHECKID", Cn)
-
-                ' Use parameters and parameter values when assigning SqlImage values.
-                ' These parameters serve the same basic function as parameters in stored procedures.
-                ' They take up less space than literal SQL INSERT statements, and are less 
-                ' vulnerable to text injection attacks.
-                Dim sqlParamImage As New SqlParameter("@PICTURE", SqlDbType.Image, _
-                       binPicArray.Length, ParameterDirection.Input, _
-                       False, 0, 0, Nothing, DataRowVersion.Current, _
-                       binPicArray)
-                Cmd.Parameters.Add(sqlParamImage)
-                Cmd.Parameters.AddWithValue("@CHECKID", If(UID, ""))
-
-                'Open the connection, execute the SQL statement serving as the
-                'CommandText property value for the SqlCommand object (which will
-                'also use the SqlConnection object assigned to its Connection
-                'property for the duration of its execution of the SQL statement),
-                'and then close the connection.
-                Cn.Open()
-                Cmd.ExecuteNonQuery()
-                Cn.Close()
+                If Not data.ExecuteNonQuery(data.GetConnectionString, "UPDATE Checks SET CheckImageS1 = @p0 WHERE CheckID = @p1", New Object() {binPicArray, If(UID, "")}) Then Throw data.LastDataError.GetException
             End If
         Catch ex As Exception
             Throw ex
@@ -230,34 +205,7 @@ Imports System.Data.SqlClient
         Try
 
             If Not IsNothing(binPicArray2) Then
-                'Instantiate a SqlConnection object with the connection string.
-                Dim Cn As New SqlConnection(data.GetConnectionString)
-
-                'Instantiate a SqlCommand object, supply it with a T-SQL statement
-                'to store the image into the Image column, and also supply it
-                'with an SqlConnection object to use for the required connection.
-                Dim Cmd As New SqlCommand("UPDATE Checks SET CheckImageS2 = " & _
-                      "@PICTURE WHERE CheckID = @CHECKID", Cn)
-
-                ' Use parameters and parameter values when assigning SqlImage values.
-                ' These parameters serve the same basic function as parameters in stored procedures.
-                ' They take up less space than literal SQL INSERT statements, and are less 
-                ' vulnerable to text injection attacks.
-                Dim sqlParamImage As New SqlParameter("@PICTURE", SqlDbType.Image, _
-                       binPicArray2.Length, ParameterDirection.Input, _
-                       False, 0, 0, Nothing, DataRowVersion.Current, _
-                       binPicArray2)
-                Cmd.Parameters.Add(sqlParamImage)
-                Cmd.Parameters.AddWithValue("@CHECKID", If(UID, ""))
-
-                'Open the connection, execute the SQL statement serving as the
-                'CommandText property value for the SqlCommand object (which will
-                'also use the SqlConnection object assigned to its Connection
-                'property for the duration of its execution of the SQL statement),
-                'and then close the connection.
-                Cn.Open()
-                Cmd.ExecuteNonQuery()
-                Cn.Close()
+                If Not data.ExecuteNonQuery(data.GetConnectionString, "UPDATE Checks SET CheckImageS2 = @p0 WHERE CheckID = @p1", New Object() {binPicArray2, If(UID, "")}) Then Throw data.LastDataError.GetException
             End If
         Catch ex As Exception
             Throw ex

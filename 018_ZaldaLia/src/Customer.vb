@@ -18,6 +18,12 @@ Public Class Customer
         Corporate = 2
         Consumer = Individual
         Business = Corporate
+        Customer = Individual
+        Client = Individual
+        Company = Corporate
+        Officer = Corporate
+        Store = 3
+        Other = 4
     End Enum
 
     Private data As PeldaLinHelper
@@ -58,6 +64,8 @@ Public Class Customer
     Public Enum Direction As Integer
         Ascending = 1
         Descending = 2
+        DirUp = Ascending
+        DirDown = Descending
     End Enum
 
     Public Enum Sexes As Integer
@@ -586,15 +594,7 @@ Public Class Customer
     Private Sub AddPicture()
         Try
             If Not IsNothing(binPicArray) Then
-                Dim dbConnection As New SqlConnection(data.GetConnectionString())
-                Dim sqlCommand As New SqlCommand("UPDATE Customers SET Picture = @PICTURE WHERE CustomerID = @UID", dbConnection)
-                Dim sqlParameterImage As New SqlParameter("@PICTURE", SqlDbType.Image, binPicArray.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, binPicArray)
-
-                sqlCommand.Parameters.Add(sqlParameterImage)
-                sqlCommand.Parameters.AddWithValue("@UID", UID)
-                dbConnection.Open()
-                sqlCommand.ExecuteNonQuery()
-                dbConnection.Close()
+                If Not data.ExecuteNonQuery(data.GetConnectionString(), "UPDATE Customers SET Picture = @p0 WHERE CustomerID = @p1", New Object() {binPicArray, UID}) Then Throw data.LastDataError.GetException
             End If
         Catch ex As Exception
             Throw ex
@@ -604,15 +604,7 @@ Public Class Customer
     Private Sub AddImage()
         Try
             If Not IsNothing(binImgArray1) Then
-                Dim dbConnection As New SqlConnection(data.GetConnectionString())
-                Dim sqlCommand As New SqlCommand("UPDATE Customers SET AddImage1 = @PICTURE WHERE CustomerID = @UID", dbConnection)
-                Dim sqlParameterImage As New SqlParameter("@PICTURE", SqlDbType.Image, binImgArray1.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, binImgArray1)
-
-                sqlCommand.Parameters.Add(sqlParameterImage)
-                sqlCommand.Parameters.AddWithValue("@UID", UID)
-                dbConnection.Open()
-                sqlCommand.ExecuteNonQuery()
-                dbConnection.Close()
+                If Not data.ExecuteNonQuery(data.GetConnectionString(), "UPDATE Customers SET AddImage1 = @p0 WHERE CustomerID = @p1", New Object() {binImgArray1, UID}) Then Throw data.LastDataError.GetException
             End If
         Catch ex As Exception
             Throw ex
@@ -622,15 +614,7 @@ Public Class Customer
     Private Sub AddImage2()
         Try
             If Not IsNothing(binImgArray2) Then
-                Dim dbConnection As New SqlConnection(data.GetConnectionString())
-                Dim sqlCommand As New SqlCommand("UPDATE Customers SET AddImage2 = @PICTURE WHERE CustomerID = @UID", dbConnection)
-                Dim sqlParameterImage As New SqlParameter("@PICTURE", SqlDbType.Image, binImgArray2.Length, ParameterDirection.Input, False, 0, 0, Nothing, DataRowVersion.Current, binImgArray2)
-
-                sqlCommand.Parameters.Add(sqlParameterImage)
-                sqlCommand.Parameters.AddWithValue("@UID", UID)
-                dbConnection.Open()
-                sqlCommand.ExecuteNonQuery()
-                dbConnection.Close()
+                If Not data.ExecuteNonQuery(data.GetConnectionString(), "UPDATE Customers SET AddImage2 = @p0 WHERE CustomerID = @p1", New Object() {binImgArray2, UID}) Then Throw data.LastDataError.GetException
             End If
         Catch ex As Exception
             Throw ex

@@ -34,6 +34,7 @@ Public Class CustomerBanks
         AllBanks = -1
         InactiveOnly = 0
         ActiveOnly = 1
+        ACH = ActiveOnly
     End Enum
 
     Public ReadOnly Property UID() As String
@@ -338,6 +339,9 @@ Public Class DNCList
         Customer = 1
         Company = 2
         Bank = 3
+        Customers = Customer
+        Business = Company
+        Banks = Bank
     End Enum
 
     Public Enum Direction As Integer

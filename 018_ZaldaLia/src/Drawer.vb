@@ -34,6 +34,11 @@ Public Class Drawer
         NewTransaction = 2
         VoidedTransaction = 3
         Manual = 4
+        Sale = NewTransaction
+        SaleEntry = NewTransaction
+        Void = VoidedTransaction
+        VoidedSale = VoidedTransaction
+        Adjustment = Manual
     End Enum
 
     ''' <summary>
@@ -42,6 +47,7 @@ Public Class Drawer
     Public Enum eDrawerStatus As Integer
         Closed = 0
         Opened = 1
+        Open = Opened
     End Enum
 
 

@@ -487,6 +487,7 @@ Imports System.Data.SqlClient
     Public Enum Direction
         Ascending = 1
         Descending = 2
+        ASC = Ascending
     End Enum
     Public Enum eRound
         None = 0
@@ -506,6 +507,8 @@ Imports System.Data.SqlClient
         None = 0
         Fee = 1
         Payout = 2
+        Amount = Fee
+        Percent = 3
     End Enum
     Public Sub New(ByVal DataObject As PeldaLin.PeldaLinHelper)
         data = DataObject

@@ -589,5 +589,9 @@ Imports PeldaLin
     Public Enum CheckGuardModes
         Cached = 0
         RealTime = 1
+        Internet = RealTime
+        OnlineMode = RealTime
+        Online_Serial = RealTime
+        WebSite = RealTime
     End Enum
 End Class

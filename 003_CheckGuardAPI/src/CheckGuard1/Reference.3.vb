@@ -1,5 +1,9 @@
 Imports System.Xml.Serialization
 
+' The program's own CheckGuard proxy (MelvaLor.CheckGuard1) raises its completed events with the
+' event arguments below, whose constructors are Friend.
+<Assembly: System.Runtime.CompilerServices.InternalsVisibleTo("MelvaLor")>
+
 Namespace CheckGuard1
 
     ''' <summary>The person whose identity VerifyID asks the service to check.</summary>
@@ -60,5 +64,57 @@ Namespace CheckGuard1
     End Enum
 
     Public Delegate Sub RegisterCompletedEventHandler(ByVal sender As Object, ByVal e As RegisterCompletedEventArgs)
+
+    ''' <summary>
+    ''' The program's proxy (MelvaLor.CheckGuard1.CheckGuard) has two operations this proxy lacks;
+    ''' their event arguments and handlers follow the pattern of Reference.2.vb.
+    ''' </summary>
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class VerifyCheckSingleCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+        Private results() As Object
+
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+
+        Public ReadOnly Property Result() As String
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),String)
+            End Get
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
+     System.Diagnostics.DebuggerStepThroughAttribute(),  _
+     System.ComponentModel.DesignerCategoryAttribute("code")>  _
+    Public Class GetProductByUPCCompletedEventArgs
+        Inherits System.ComponentModel.AsyncCompletedEventArgs
+
+        Private results() As Object
+
+        Friend Sub New(ByVal results() As Object, ByVal exception As System.Exception, ByVal cancelled As Boolean, ByVal userState As Object)
+            MyBase.New(exception, cancelled, userState)
+            Me.results = results
+        End Sub
+
+        Public ReadOnly Property Result() As Product
+            Get
+                Me.RaiseExceptionIfNecessary
+                Return CType(Me.results(0),Product)
+            End Get
+        End Property
+    End Class
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub VerifyCheckSingleCompletedEventHandler(ByVal sender As Object, ByVal e As VerifyCheckSingleCompletedEventArgs)
+
+    <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1")>  _
+    Public Delegate Sub GetProductByUPCCompletedEventHandler(ByVal sender As Object, ByVal e As GetProductByUPCCompletedEventArgs)
 
 End Namespace
