@@ -569,7 +569,7 @@ Namespace My
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://checkguard.example/checkguard.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18733/checkguard.asmx")>  _
         Public ReadOnly Property MelvaLor_CheckProtect_CheckGuard() As String
             Get
                 Return CType(Me("MelvaLor_CheckProtect_CheckGuard"),String)
@@ -591,7 +591,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("https://secure.example/process.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18733/process.asmx")>  _
         Public ReadOnly Property MelvaLor_TCInHouse_Service() As String
             Get
                 Return CType(Me("MelvaLor_TCInHouse_Service"),String)
@@ -745,7 +745,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://data.example/melvalorlogin.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18733/melvalorlogin.asmx")>  _
         Public ReadOnly Property MelvaLor_TCLogins_Service() As String
             Get
                 Return CType(Me("MelvaLor_TCLogins_Service"),String)
@@ -983,7 +983,7 @@ Namespace My
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.SpecialSettingAttribute(Global.System.Configuration.SpecialSetting.WebServiceUrl),  _
-         Global.System.Configuration.DefaultSettingValueAttribute("http://checkguard.example/checkguard.asmx")>  _
+         Global.System.Configuration.DefaultSettingValueAttribute("http://127.0.0.1:18733/checkguard.asmx")>  _
         Public ReadOnly Property MelvaLor_CheckGuard1_CheckGuard() As String
             Get
                 Return CType(Me("MelvaLor_CheckGuard1_CheckGuard"),String)
@@ -1122,4 +1122,17 @@ Namespace My
             End Set
         End Property
     End Class
+
+    <Global.Microsoft.VisualBasic.HideModuleNameAttribute(),  _
+     Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+     Global.System.Runtime.CompilerServices.CompilerGeneratedAttribute()>  _
+    Friend Module MySettingsProperty
+
+        <Global.System.ComponentModel.Design.HelpKeywordAttribute("My.Settings")>  _
+        Friend ReadOnly Property Settings() As Global.MelvaLor.My.MySettings
+            Get
+                Return Global.MelvaLor.My.MySettings.Default
+            End Get
+        End Property
+    End Module
 End Namespace
