@@ -150,8 +150,7 @@ Public Class CheckGuardAPI
 
     ''' <summary>
     ''' StoreLocation is accessed late-bound, so any object with these members works, and a missing
-    ''' member fails only at run time. Fax and Phone must be non-null objects that expose
-    ''' PhoneNumber.
+    ''' member fails only at run time.
     ''' </summary>
     Private Function GetStoreInfo(ByVal StoreLocation As Object) As CheckGuard1.Location
 
@@ -162,11 +161,11 @@ Public Class CheckGuardAPI
         Location.City = StoreLocation.City
         Location.CompanyName = StoreLocation.CompanyName
         Location.DrawerCount = StoreLocation.DrawerCount
-        Location.Fax = StoreLocation.Fax.PhoneNumber
+        Location.Fax = StoreLocation.Fax
         Location.Owner1 = StoreLocation.Owner1
         Location.Owner2 = StoreLocation.Owner2
 
-        Location.Phone = StoreLocation.Phone.PhoneNumber
+        Location.Phone = StoreLocation.Phone
         Location.ServiceURL = StoreLocation.ServiceURL
         Location.ServiceUserName = StoreLocation.ServiceUserName
         Location.ServicePassword = StoreLocation.ServicePassword

@@ -204,7 +204,7 @@ Public Class CTR
                             FileContents += PrepareText("", 50) 'Foreign cc
                             FileContents += PrepareText("", 15) 'countryabbrptben
                             FileContents += PrepareText(StoreLocation.Owner1, 55, " ", HorizontalAlignment.Left) 'TooManyCustName
-                            FileContents += PrepareText(StoreLocation.Phone.PhoneNumber, 16) 'TooManyCustPhoneNumber
+                            FileContents += PrepareText(StoreLocation.Phone, 16) 'TooManyCustPhoneNumber
                             FileContents += PrepareText("", 6) 'TooManyCustPhoneEXT
                             ' The signature date is the run date, not a date in the reported
                             ' period.
@@ -468,7 +468,7 @@ Public Class CTR
                 FileHeader += PrepareText("US", 2) 'FinConnectCountry
                 ' Only the digits are kept, as a Long, so leading zeros are lost. A value with no
                 ' digits prints as "0". "(555) 123-4567" becomes 5551234567.
-                FileHeader += PrepareText(ConvertAlphaToNumeric(StoreLocation.Phone.PhoneNumber), 16) 'FinConnectPhoneNumber
+                FileHeader += PrepareText(ConvertAlphaToNumeric(StoreLocation.Phone), 16) 'FinConnectPhoneNumber
                 FileHeader += PrepareText(StoreLocation.Owner1, 150) 'FinConnectContactName
                 FileHeader += PrepareText(ConvertAlphaToNumeric(StoreLocation.FinCENTIN), 25) 'FinCEnctTIN
                 FileHeader += PrepareText(CDate(FileHeaderDate).ToString("MMddyyyy"), 8) 'FileActivityStartDate

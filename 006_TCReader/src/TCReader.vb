@@ -42,6 +42,13 @@ Public Enum ReadStatus
     IncompleteRead
     GoodRead
     BadRead
+    Incomplete = IncompleteRead
+    Missing = IncompleteRead
+    Success = GoodRead
+    Successful = GoodRead
+    Valid = GoodRead
+    Matched = GoodRead
+    Completed = GoodRead
 End Enum
 
 

@@ -393,6 +393,10 @@ Public MustInherit Class Classes
         Continue_Event_No_Message_PerformAction = cContinueEvent + cSuppressMessage + cPerformAction
         Cancel_Event_Show_Message_PerformAction = cCancelEvent + cDisplayMessage + cPerformAction
         Cancel_Event_No_Message_PerformAction = cCancelEvent + cSuppressMessage + cPerformAction
+        Skip = Continue_Event_No_Message
+        InfoAndSkip = Continue_Event_Show_Message
+        Cancel = Cancel_Event_No_Message
+        InfoAndCancel = Cancel_Event_Show_Message
     End Enum
 
     ''' <summary>

@@ -1,6 +1,7 @@
 Public Class TCINIAccess
     Private strINIPath As String = ""
 
+#If Not KERNEL32_STANDIN Then
     Private Declare Unicode Function WritePrivateProfileString Lib "kernel32" Alias "WritePrivateProfileStringW" _
         (ByVal lpApplicationName As String, ByVal lpKeyName As String, _
         ByVal lpString As String, ByVal lpFileName As String) As Int32
@@ -8,6 +9,7 @@ Public Class TCINIAccess
         (ByVal lpApplicationName As String, ByVal lpKeyName As String, _
         ByVal lpDefault As String, ByVal lpReturnedString As String, _
         ByVal nSize As Int32, ByVal lpFileName As String) As Int32
+#End If
 
     Public Property INIPath() As String
         Get

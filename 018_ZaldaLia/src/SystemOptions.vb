@@ -119,6 +119,7 @@ Public Class SystemOptions
     Public Sub Update()
         Try
             data.ExecuteNonQuery(data.GetConnectionString, "UPDATE SystemOptions SET ResetTransactions = " & Convert.ToInt16(bResetTransactions) & ", AutoClearDays = " & intAutoClearDays & ", MaxAmount=" & dblMaxAmount & ", CTRMinimum=" & dblCTRMin & ", IRSMinimum=" & dblIRSMin & ", WarnOnSEQ=" & Convert.ToInt16(bWarnOnSEQ) & ", WarnOnDUP=" & Convert.ToInt16(bWarnOnDUP) & ", SEQCount=" & Convert.ToInt16(intSEQCount) & ", ReceiptNote='" & rq(strReceiptNote) & "', AutoDetectMultiChecks= " & Convert.ToInt16(bAutoDetectMultiChecks) & ", AutoDetectMultiCheckDays =" & Convert.ToInt16(intAutoDetectMultiCheckDays))
+            UpdateOptions()
         Catch ex As Exception
             Throw ex
         End Try
@@ -145,6 +146,7 @@ Public Class SystemOptions
                 bResetTransactions = CBool(ds.Tables(0).Rows(0)("ResetTransactions").ToString)
                 bAutoDetectMultiChecks = CBool(ds.Tables(0).Rows(0)("AutoDetectMultiChecks").ToString)
                 intAutoDetectMultiCheckDays = CInt(ds.Tables(0).Rows(0)("AutoDetectMultiCheckDays").ToString)
+                LoadOptions(ds.Tables(0).Rows(0))
             Else
                 data.ExecuteNonQuery(data.GetConnectionString, "INSERT INTO SystemOptions (CTRMinimum) VALUES(" & dblCTRMin & ")")
             End If

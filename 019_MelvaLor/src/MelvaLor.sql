@@ -72,7 +72,44 @@ CREATE TABLE SystemOptions (
     AutoClearDays int NOT NULL DEFAULT 0,
     ResetTransactions boolean NOT NULL DEFAULT false,
     AutoDetectMultiChecks boolean NOT NULL DEFAULT false,
-    AutoDetectMultiCheckDays int NOT NULL DEFAULT 7
+    AutoDetectMultiCheckDays int NOT NULL DEFAULT 7,
+    AutoDetectMultipleChecksFromSameCompany boolean NOT NULL DEFAULT false,
+    AutoDetectMultiCompanyCheckDays int NOT NULL DEFAULT 1,
+    BackupReminderDays int NOT NULL DEFAULT 7,
+    CTRReminder boolean NOT NULL DEFAULT false,
+    WarnOnExpiredID boolean NOT NULL DEFAULT true,
+    LogonPassword citext NOT NULL DEFAULT '',
+    DisableLoginScreen boolean NOT NULL DEFAULT false,
+    MaxSearch int NOT NULL DEFAULT 100,
+    MaxRecordsPerPage int NOT NULL DEFAULT 25,
+    UsePrePaid boolean NOT NULL DEFAULT false,
+    MCURL citext NOT NULL DEFAULT '',
+    MCTerminalID citext NOT NULL DEFAULT '',
+    MCUserName citext NOT NULL DEFAULT '',
+    MCPassword citext NOT NULL DEFAULT '',
+    GetFingerprintForEachCheck boolean NOT NULL DEFAULT false,
+    MinimumFingerprintAmountToPrintOnCheck numeric(19,4) NOT NULL DEFAULT 0,
+    SuperimposeFingerPrintOnCheck boolean NOT NULL DEFAULT false,
+    SuperimposeSide int NOT NULL DEFAULT 0,
+    VerificationMultiplier numeric(19,4) NOT NULL DEFAULT 1,
+    ServiceTimeout int NOT NULL DEFAULT 5,
+    OnlyCheckNationalDatabases boolean NOT NULL DEFAULT false,
+    AutoFeedDocument boolean NOT NULL DEFAULT true,
+    PreloadData boolean NOT NULL DEFAULT false,
+    AutoAddOnBarCodeScan boolean NOT NULL DEFAULT false,
+    DefaultSalesTaxRate numeric(19,4) NOT NULL DEFAULT 0,
+    AllowZeroDollarFees boolean NOT NULL DEFAULT false,
+    CheckMakerResearchURL citext NOT NULL DEFAULT '',
+    CheckMakerResearchField citext NOT NULL DEFAULT '',
+    CheckMakerResearchSubmit citext NOT NULL DEFAULT '',
+    CheckMakerResearchParams citext NOT NULL DEFAULT '',
+    UseUPCLookup boolean NOT NULL DEFAULT false,
+    UPCURL citext NOT NULL DEFAULT '',
+    AlwaysSelectCompany boolean NOT NULL DEFAULT false,
+    AlwaysSelectOfficer boolean NOT NULL DEFAULT true,
+    DoNotDisplayCheckImage boolean NOT NULL DEFAULT false,
+    DisableOFAC boolean NOT NULL DEFAULT false,
+    CurrencySymbol citext NOT NULL DEFAULT '$'
 );
 
 GO
@@ -101,6 +138,22 @@ CREATE TABLE Customers (
     CustomerType int NOT NULL DEFAULT 1,
     DummyMode int NOT NULL DEFAULT 0,
     Active boolean NOT NULL DEFAULT true,
+    CellPhone citext NOT NULL DEFAULT '',
+    Email citext NOT NULL DEFAULT '',
+    DLExpireDate citext NOT NULL DEFAULT '',
+    DefaultConductor citext NOT NULL DEFAULT '',
+    DefaultCheckType citext NOT NULL DEFAULT '',
+    OFACVerified boolean NOT NULL DEFAULT false,
+    Credit numeric(19,4) NOT NULL DEFAULT 0,
+    MaxDailyLimit numeric(19,4) NOT NULL DEFAULT 0,
+    Notes citext NOT NULL DEFAULT '',
+    RFID citext NOT NULL DEFAULT '',
+    HomeOwnership int NOT NULL DEFAULT 0,
+    HomePayment citext NOT NULL DEFAULT '',
+    HomeLength citext NOT NULL DEFAULT '',
+    PicturePath citext NOT NULL DEFAULT '',
+    AdditionalImage1Path citext NOT NULL DEFAULT '',
+    AdditionalImage2Path citext NOT NULL DEFAULT '',
     Picture bytea NOT NULL DEFAULT '',
     AddImage1 bytea NOT NULL DEFAULT '',
     AddImage2 bytea NOT NULL DEFAULT ''
@@ -270,7 +323,8 @@ CREATE TABLE Fees (
     EndAmount numeric(19,4) NOT NULL DEFAULT 0,
     FeeAmount citext NOT NULL DEFAULT '',
     AutoRound int NOT NULL DEFAULT 0,
-    RoundType int NOT NULL DEFAULT 0
+    RoundType int NOT NULL DEFAULT 0,
+    AdditionalCharge numeric(19,4) NOT NULL DEFAULT 0
 );
 
 GO
@@ -320,7 +374,7 @@ DROP TABLE IF EXISTS Products;
 CREATE TABLE Products (
     UID citext NOT NULL PRIMARY KEY DEFAULT gen_random_uuid(),
     SKU citext NOT NULL DEFAULT '',
-    Name citext NOT NULL DEFAULT '',
+    ProductName citext NOT NULL DEFAULT '',
     Description citext NOT NULL DEFAULT '',
     Price numeric(19,4) NOT NULL DEFAULT 0,
     ExtPrice numeric(19,4) NOT NULL DEFAULT 0,
@@ -514,5 +568,26 @@ CREATE TABLE Loan (
     CheckImageS2 bytea NOT NULL DEFAULT '',
     AdditionalImage1 bytea NOT NULL DEFAULT '',
     Active int NOT NULL DEFAULT 1
+);
+GO
+DROP TABLE IF EXISTS InvoiceDetails;
+CREATE TABLE InvoiceDetails (
+    UID citext NOT NULL PRIMARY KEY DEFAULT gen_random_uuid(),
+    InvoiceUID citext NOT NULL DEFAULT '',
+    ProductUID citext NOT NULL DEFAULT '',
+    ItemName citext NOT NULL DEFAULT '',
+    ItemDescription citext NOT NULL DEFAULT '',
+    Quantity int NOT NULL DEFAULT 0,
+    PriceEa numeric(19,4) NOT NULL DEFAULT 0,
+    PriceExt numeric(19,4) NOT NULL DEFAULT 0,
+    Discount numeric(19,4) NOT NULL DEFAULT 0,
+    Tax numeric(19,4) NOT NULL DEFAULT 0,
+    Total numeric(19,4) NOT NULL DEFAULT 0
+);
+GO
+DROP TABLE IF EXISTS Fingerprints;
+CREATE TABLE Fingerprints (
+    CustomerUID citext NOT NULL PRIMARY KEY,
+    FingerprintTemplate citext NOT NULL DEFAULT ''
 );
 GO

@@ -120,8 +120,8 @@ Public Class frmRegister
             message += "City: " + StoreLocation.City.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
             message += "State: " + StoreLocation.State.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
             message += "Zip Code: " + StoreLocation.ZipCode.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
-            message += "Phone: " + StoreLocation.Phone.PhoneNumber.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
-            message += "Fax: " + StoreLocation.Fax.PhoneNumber.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
+            message += "Phone: " + StoreLocation.Phone.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
+            message += "Fax: " + StoreLocation.Fax.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
             message += "Owner: " + StoreLocation.Owner1.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
             message += "Owner2: " + StoreLocation.Owner2.Replace(" ", " ") + Chr(13) + Chr(10) + "<br>"
             message += "Email: " + StoreLocation.Email.Replace(" ", " ") + Chr(13) + Chr(10)

@@ -46,8 +46,8 @@ Partial Module mdlMain
                 strBody = strBody & "City:" & StoreLocation.City & vbCrLf
                 strBody = strBody & "State:" & StoreLocation.State & vbCrLf
                 strBody = strBody & "ZipCode:" & StoreLocation.ZipCode & vbCrLf
-                strBody = strBody & "Phone:" & StoreLocation.Phone.PhoneNumber & vbCrLf
-                strBody = strBody & "Fax:" & StoreLocation.Fax.PhoneNumber & vbCrLf
+                strBody = strBody & "Phone:" & StoreLocation.Phone & vbCrLf
+                strBody = strBody & "Fax:" & StoreLocation.Fax & vbCrLf
                 strBody = strBody & "Owner1:" & StoreLocation.Owner1 & vbCrLf
                 strBody = strBody & "Owner2:" & StoreLocation.Owner2 & vbCrLf
                 strBody = strBody & "DrawerCount:" & CStr(StoreLocation.DrawerCount) & vbCrLf

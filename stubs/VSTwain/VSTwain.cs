@@ -1,6 +1,7 @@
 // Stand-in for VintaSoft.Twain's VSTwain (an outside TWAIN scanning SDK that can't be had here).
 // No scanner is attached: the one source it offers is a folder, named by the appSettings key
-// "DeviceFolder" (else the folder "devices" beside the program), whose image files it acquires in turn.
+// "DeviceFolder" (else the folder "devices" beside the program), whose image files named scan*
+// (scan.png, scan2.jpg, ...) it acquires, the first by name. The other devices' files there are not its.
 using System;
 using System.Configuration;
 using System.Drawing;
@@ -36,7 +37,7 @@ namespace VintaSoft.Twain
         public void StartDevice()
         {
             files = Directory.Exists(Folder)
-                ? Directory.GetFiles(Folder).Where(f => ".png.jpg.jpeg.bmp.gif.tif.tiff".Contains(Path.GetExtension(f).ToLowerInvariant())).OrderBy(f => f).ToArray()
+                ? Directory.GetFiles(Folder, "scan*").Where(f => ".png.jpg.jpeg.bmp.gif.tif.tiff".Contains(Path.GetExtension(f).ToLowerInvariant())).OrderBy(f => f).ToArray()
                 : new string[0];
         }
 

@@ -1,0 +1,48 @@
+Imports Xunit
+Imports CheckGuardAPI.CheckGuard1
+
+''' <summary>
+''' The web-service jobs through the program's own proxies and calling code, against the stand-in
+''' of stubs/webservices (started by its start.sh). MELVALOR_WS_URL overrides the stand-in's address.
+''' </summary>
+Public Class WebServiceTests
+
+    Private Shared ReadOnly BaseUrl As String = If(Environment.GetEnvironmentVariable("MELVALOR_WS_URL"), "http://127.0.0.1:18733/")
+
+    Private Shared Function CheckGuard() As CheckGuard
+        Return New CheckGuard With {.Url = BaseUrl & "checkguard.asmx"}
+    End Function
+
+    <Fact>
+    Public Sub OFACFlagsANameOnTheWatchListAndNotOneThatIsNot()
+        Dim store As New Location With {.UID = "STORE1"}
+        Assert.True(CheckGuard().CheckOFACQuick("Boris", "Listedman", store))
+        Assert.False(CheckGuard().CheckOFACQuick("Jane", "Sample", store))
+    End Sub
+
+    <Fact>
+    Public Sub ACheckFromACustomerWithReturnedChecksFailsVerification()
+        Dim store As New ZaldaLia.Location With {.ServiceURL = BaseUrl & "checkguard.asmx", .Phone = "(555) 010-0000", .Fax = ""}
+        Dim results = New CheckGuardAPI.CheckGuardAPI().VerifyCheck(store, New ZaldaLia.CheckRecord(Nothing), "John", "Bouncer")
+        Assert.Equal(TCProcessor.TCProcessorHelper.StatusCodes.Failed, results.Status)
+        Assert.Contains("returned", results.ErrorMessage)
+    End Sub
+
+    <Fact>
+    Public Sub AnIDIsCheckedAgainstTheRecordOfItsSSN()
+        Dim id As New IDInformation With {.FirstName = "Mary", .LastName = "Sampleton", .SSN = "999-00-0001",
+                                          .Address = "12 Maple Ave", .ZipCode = "00001", .Phone = "(555) 010-9999"}
+        Dim results = CheckGuard().VerifyID(New Location With {.UID = "STORE1"}, id)
+        Assert.Equal("0", results.ErrorCode)
+        Assert.Equal("Match", results.PrimaryResult)
+        Assert.Equal("Match", results.AddressVerificationResult)
+        Assert.Equal("No match", results.PhoneVerificationResult)
+    End Sub
+
+    <Fact>
+    Public Sub AnErrorReportIsAccepted()
+        Dim service As New BridaTix.ErrService.ErrService With {.Url = BaseUrl & "ErrService.asmx"}
+        service.NewReportError3("STORE1", "A1", "MelvaLor", "1.0", Now, "Test error", "Linux", False, False, "")
+    End Sub
+
+End Class
