@@ -95,3 +95,9 @@ Public Structure PaymentResults
     Public BalanceRemaining As Double
     Public RentalType As String
 End Structure
+
+Public Enum PortTypes As Integer
+    TCP = 0
+    UDP = 1
+    Any = 2
+End Enum

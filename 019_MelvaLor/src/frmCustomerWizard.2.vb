@@ -339,10 +339,10 @@ Partial Public Class frmCustomerWizard
                         Dim cgo As New CheckGuard1.CheckGuard
                         ' The option is multiplied by 1000, so a value of 30 becomes 30000.
                         cgo.Timeout = SystemOptions.ServiceTimeout * 1000
-                        Dim loc As New CheckGuard1.Location
+                        Dim loc As New CheckGuardAPI.CheckGuard1.Location
                         loc = GetStoreInfo()
 
-                        Dim sinfo As CheckGuard1.sInfoData
+                        Dim sinfo As CheckGuardAPI.CheckGuard1.sInfoData
 
                         sinfo = cgo.GetInfoData(loc, txtBankRoutingNo.Text, txtCompanyAccountNo.Text)
                         With sinfo

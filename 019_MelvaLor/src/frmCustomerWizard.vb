@@ -367,10 +367,10 @@ Partial Public Class frmCustomerWizard
                             ' example, 30 becomes 30000.
                             cg.Timeout = SystemOptions.ServiceTimeout * 1000
 
-                            Dim CGLoc As New CheckGuard1.Location
+                            Dim CGLoc As New CheckGuardAPI.CheckGuard1.Location
                             CGLoc = GetStoreInfo()
 
-                            Dim cgi As CheckGuard1.sInfoData
+                            Dim cgi As CheckGuardAPI.CheckGuard1.sInfoData
                             cgi = cg.GetInfoData(CGLoc, txtBankRoutingNo.Text, txtCompanyAccountNo.Text)
 
                             ' Bank fields are filled only when the service knows the bank.

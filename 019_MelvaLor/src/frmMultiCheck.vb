@@ -270,9 +270,9 @@ Public Class frmMultiCheck
                     ' condition holds. "And" evaluates all of the conditions.
                     If InetConnected And Not WorkingOffline And StoreLocation.UseCheckGuard And (StoreLocation.CheckGuardMode = ZaldaLia.Location.CheckGuardModes.Internet) Then
                         Dim q As New CheckGuard1.CheckGuard
-                        Dim L As New CheckGuard1.Location
+                        Dim L As New CheckGuardAPI.CheckGuard1.Location
                         L = GetStoreInfo()
-                        Dim retArray As CheckGuard1.sInfoData = q.GetInfoData(L, txtRoutingNo.Text, txtAcctNo.Text)
+                        Dim retArray As CheckGuardAPI.CheckGuard1.sInfoData = q.GetInfoData(L, txtRoutingNo.Text, txtAcctNo.Text)
                         If retArray.BankExists Then
                             lblBankName.Text = "(" & retArray.BankName & ")"
                         End If

@@ -1,4 +1,4 @@
-Imports MelvaLor.ZaldaLia
+Imports ZaldaLia
 Public Class frmNote
     Public m_Customer As Customer
     Dim Note As ZaldaLia.CustomerNotes

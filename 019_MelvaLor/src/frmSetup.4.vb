@@ -17,7 +17,7 @@ Partial Public Class frmSetup
             If chkUseCheckGuard.Checked Then
                 Dim objCheckGuard As New CheckGuard1.CheckGuard
                 objCheckGuard.Timeout = 10000
-                Dim objStatus As CheckGuard1.sAccountStatus
+                Dim objStatus As CheckGuardAPI.CheckGuard1.sAccountStatus
                 objStatus = objCheckGuard.GetCurrentStatus(GetStoreInfo)
 
                 txtTotalInquiries.Text = objStatus.TotalInquiries

@@ -36,7 +36,7 @@ Partial Module mdlMain
     ''' when an extension asks to cancel. True lets the caller carry on, including after any error,
     ''' which is logged.
     ''' </summary>
-    Public Function ExecuteCustomExtension(ByVal Sender As Object, ByVal e As System.EventArgs, ByVal h As EventHandler, ByVal Form As Form, ByVal Objects() As Object, ByVal PreOrPost As TCExtensionClasses.ConnectorPositions, Optional ByVal CustomConnector As String = "") As Boolean
+    Public Function ExecuteCustomExtension(ByVal Sender As Object, ByVal e As System.EventArgs, ByVal h As EventHandler, ByVal Form As Form, ByVal Objects() As Object, ByVal PreOrPost As ConnectorPositions, Optional ByVal CustomConnector As String = "") As Boolean
         Dim i As Int32
         Dim Extensions() As Extension
         Dim eAtt As ExtensionAttributes

@@ -35,9 +35,9 @@ Module mdlMain
             ' A Nothing SystemOptions throws, and the Catch turns that into Error.
             If InetConnected And Not WorkingOffline And Not SystemOptions.DisableOFAC Then
                 Dim chkGuard As New CheckGuard1.CheckGuard
-                Dim OFACData() As CheckGuard1.sOFACData = Nothing
+                Dim OFACData() As CheckGuardAPI.CheckGuard1.sOFACData = Nothing
                 Dim OFACValidate As Boolean = False
-                Dim loc As New CheckGuard1.Location
+                Dim loc As New CheckGuardAPI.CheckGuard1.Location
                 Dim msgresult As MsgBoxResult
 
                 loc = GetStoreInfo()
@@ -122,19 +122,19 @@ Module mdlMain
     ''' required table or row, is logged and the function returns Nothing, so callers must test for
     ''' Nothing.
     ''' </summary>
-    Public Function ParseIDResults(ByVal xmlResults As String) As CheckGuard1.IDResults
+    Public Function ParseIDResults(ByVal xmlResults As String) As CheckGuardAPI.CheckGuard1.IDResults
 
         Try
             Dim objXMLdoc As New Xml.XmlDocument
             Dim objXMLnode As Xml.XmlNode
-            Dim Results As New CheckGuard1.IDResults
-            Dim SSN() As CheckGuard1.SSNDetail = {}
-            Dim SSNIssueDate As New CheckGuard1.SSNIssue
-            Dim SSNVal As New CheckGuard1.SSNValidation
-            Dim PrevAdd() As CheckGuard1.PreviousAddresses = {}
-            Dim DLInfo As New CheckGuard1.DLDetail
-            Dim Questions() As CheckGuard1.Questions = {}
-            Dim Answers() As CheckGuard1.Answers = {}
+            Dim Results As New CheckGuardAPI.CheckGuard1.IDResults
+            Dim SSN() As CheckGuardAPI.CheckGuard1.SSNDetail = {}
+            Dim SSNIssueDate As New CheckGuardAPI.CheckGuard1.SSNIssue
+            Dim SSNVal As New CheckGuardAPI.CheckGuard1.SSNValidation
+            Dim PrevAdd() As CheckGuardAPI.CheckGuard1.PreviousAddresses = {}
+            Dim DLInfo As New CheckGuardAPI.CheckGuard1.DLDetail
+            Dim Questions() As CheckGuardAPI.CheckGuard1.Questions = {}
+            Dim Answers() As CheckGuardAPI.CheckGuard1.Answers = {}
 
             ' With no resolver, external entities and DTDs named in the reply are not fetched
             ' while parsing.
@@ -234,7 +234,7 @@ Module mdlMain
                     ' 2.
                     ReDim PrevAdd(ds.Tables("Previous_Address_Set").Rows.Count - 1)
                     For i As Integer = 0 To ds.Tables("Previous_Address_Set").Rows.Count - 1
-                        PrevAdd(i) = New CheckGuard1.PreviousAddresses
+                        PrevAdd(i) = New CheckGuardAPI.CheckGuard1.PreviousAddresses
                         PrevAdd(i).Address = ds.Tables("Previous_Address_Set").Rows(i)("PA_Address")
                         PrevAdd(i).City = ds.Tables("Previous_Address_Set").Rows(i)("PA_City")
                         PrevAdd(i).State = ds.Tables("Previous_Address_Set").Rows(i)("PA_State")
@@ -252,7 +252,7 @@ Module mdlMain
                 If ds.Tables("SSN_Detail_Set").Rows.Count > 0 Then
                     ReDim SSN(ds.Tables("SSN_Detail_Set").Rows.Count - 1)
                     For ii As Integer = 0 To ds.Tables("SSN_Detail_Set").Rows.Count - 1
-                        SSN(ii) = New CheckGuard1.SSNDetail
+                        SSN(ii) = New CheckGuardAPI.CheckGuard1.SSNDetail
                         SSN(ii).LastName = ds.Tables("SSN_Detail_Set").Rows(ii)("SSN_Surname")
                         SSN(ii).FirstName = ds.Tables("SSN_Detail_Set").Rows(ii)("SSN_First_Name")
                         SSN(ii).Initial = ds.Tables("SSN_Detail_Set").Rows(ii)("SSN_Initial")
@@ -284,14 +284,14 @@ Module mdlMain
                 ' A Question table with no rows gives ReDim(-1), which is an empty array.
                 ReDim Questions(ds.Tables("Question").Rows.Count - 1)
                 For y As Integer = 0 To ds.Tables("Question").Rows.Count - 1
-                    Questions(y) = New CheckGuard1.Questions
+                    Questions(y) = New CheckGuardAPI.CheckGuard1.Questions
                     Questions(y).Question = ds.Tables("Question").Rows(y)("Question")
                     Dim z As Integer = 0
                     ' ReDim makes a new array for each question, so the questions do not share one
                     ' Answers array. The Answer table needs at least ten rows, or indexing throws.
                     ReDim Answers(9)
                     For z = 0 To 9
-                        Answers(z) = New CheckGuard1.Answers
+                        Answers(z) = New CheckGuardAPI.CheckGuard1.Answers
                         Answers(z).AnswerNumber = ds.Tables("Answer").Rows(z)("AnswerNumber")
                         Answers(z).Answer = ds.Tables("Answer").Rows(z)("Answer")
                         Answers(z).IsCorrect = ds.Tables("Answer").Rows(z)("IsCorrect")
