@@ -58,9 +58,10 @@ Imports PeldaLin
         Return b
     End Function
 
+    ''' <summary>Nothing when no bank has this UID.</summary>
     Public Function GetBank(ByVal UID As String) As Bank
         Dim found As DataRowCollection = Rows(data, "SELECT * FROM Banks WHERE BankID = @p0", New Object() {UID})
-        If found.Count = 0 Then Throw New ApplicationException("Bank does not exist!")
+        If found.Count = 0 Then Return Nothing
         Return Load(found(0))
     End Function
 

@@ -262,6 +262,7 @@ Imports System.Data.SqlClient
         ' Add pictures after the new record is added to the table
         AddPictureS1()
         AddPictureS2()
+        SaveDetails()
     End Sub
 
     '-----------------------------------------------------------------------------
@@ -293,6 +294,7 @@ Imports System.Data.SqlClient
         ' Update pictures
         AddPictureS1()
         AddPictureS2()
+        SaveDetails()
     End Sub
 
     '-----------------------------------------------------------------------------
@@ -326,6 +328,14 @@ Imports System.Data.SqlClient
 #Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Public Function Find(ByVal OrderBy As String, ByVal Direction As Direction) As Check()
 #Enable Warning BC42105 ' Function doesn't return a value on all code paths
+        Return Find(OrderBy, Direction, 100)
+    End Function
+
+    '-----------------------------------------------------------------------------
+    'Public Function Find()
+    '   Purpose: as above, returning up to MaxRecords records (0 returns all)
+    '-----------------------------------------------------------------------------
+    Public Function Find(ByVal OrderBy As String, ByVal Direction As Direction, ByVal MaxRecords As Integer) As Check()
 
         Dim ds As DataSet
         Dim i As Integer
@@ -345,16 +355,22 @@ Imports System.Data.SqlClient
             strSQL = strSQL & Main.BuildSQLStatement("Memo", strMemo, Main.DataType.oString)
             strSQL = strSQL & Main.BuildSQLStatement("FeeCharged", strFeeCharged, Main.DataType.oString)
             strSQL = strSQL & Main.BuildSQLStatement("FeeExpected", strFeeExpected, Main.DataType.oString)
+            Dim args As New List(Of Object)
+            If TransactionNo <> "" Then
+                strSQL = strSQL & "CheckID IN (SELECT CheckID FROM Transactions WHERE TransactionNumber = @p0) AND "
+                args.Add(CLng(Val(TransactionNo)))
+            End If
 
             ' execute
+            Dim top As String = If(MaxRecords > 0, "TOP " & MaxRecords & " ", "")
             If strSQL <> "" Then
-                strSQL = "SELECT TOP 100 * FROM Checks WHERE " & strSQL
+                strSQL = "SELECT " & top & "* FROM Checks WHERE " & strSQL
             Else
-                strSQL = "SELECT TOP 100 * FROM Checks " & strSQL
+                strSQL = "SELECT " & top & "* FROM Checks " & strSQL
             End If
             If strSQL.IndexOf("AND") <> -1 Then strSQL = strSQL.Substring(0, strSQL.LastIndexOf("AND") - 1)
             If OrderBy <> "" Then
-                Dim orderColumn As String = "[" & OrderBy.Replace("]", "]]") & "]"
+                Dim orderColumn As String = "[" & OrderBy.Replace("]", "]]").Replace(".", "].[") & "]"
                 Select Case Direction
                     Case Direction.Ascending
                         strSQL = strSQL & " ORDER BY " & orderColumn & " ASC"
@@ -362,7 +378,7 @@ Imports System.Data.SqlClient
                         strSQL = strSQL & " ORDER BY " & orderColumn & " DESC"
                 End Select
             End If
-            ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
+            ds = data.ExecuteDataset(data.GetConnectionString, strSQL, args.ToArray)
 
             ' Loop thru records
             '
@@ -383,6 +399,7 @@ Imports System.Data.SqlClient
                 Checks(i).binPicArray2 = ds.Tables(0).Rows(i)("CheckImageS2")
                 If Not IsDBNull(ds.Tables(0).Rows(i)("RawMICR")) Then Checks(i).RawMICR = ds.Tables(0).Rows(i)("RawMICR")
                 Checks(i).LocationID = ds.Tables(0).Rows(i)("LocationID")
+                Checks(i).LoadDetails(ds.Tables(0).Rows(i))
             Next
 
             ' Return array of business objects
@@ -444,6 +461,7 @@ Imports System.Data.SqlClient
                 App.binPicArray = ds.Tables(0).Rows(0)("CheckImageS1")
                 App.binPicArray2 = ds.Tables(0).Rows(0)("CheckImageS2")
                 App.LocationID = ds.Tables(0).Rows(0)("LocationID")
+                App.LoadDetails(ds.Tables(0).Rows(0))
                 GetCheck = App
 
             End If

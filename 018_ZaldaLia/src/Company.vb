@@ -110,9 +110,12 @@ Imports PeldaLin
         Return c
     End Function
 
+    ''' <summary>
+    ''' Nothing when no company has this UID: a customer bank without a maker has MakerID "".
+    ''' </summary>
     Public Function GetCompany(ByVal UID As String) As Company
         Dim found As DataRowCollection = Rows(data, "SELECT * FROM Company WHERE CompanyID = @p0", New Object() {UID})
-        If found.Count = 0 Then Throw New ApplicationException("Company does not exist!")
+        If found.Count = 0 Then Return Nothing
         Return Load(found(0), True)
     End Function
 

@@ -375,6 +375,7 @@ Public Class Customer
             AddPicture()
             AddImage()
             AddImage2()
+            SaveDetails()
         Catch ex As Exception
             Throw ex
         End Try
@@ -396,6 +397,7 @@ Public Class Customer
             AddPicture()
             AddImage()
             AddImage2()
+            SaveDetails()
         Catch ex As Exception
             Throw ex
         End Try
@@ -414,7 +416,19 @@ Public Class Customer
     End Function
 
     Public Function Find(ByVal OrderBy As String, ByVal Direction As Direction, ByVal IncludeInactive As Boolean) As Customer()
+        Return Find(OrderBy, Direction, IncludeInactive, 100)
+    End Function
+
+    ''' <summary>
+    ''' At most MaxRecords customers; 0 returns them all.
+    ''' </summary>
+    Public Function Find(ByVal OrderBy As String, ByVal Direction As Direction, ByVal IncludeInactive As Boolean, ByVal MaxRecords As Integer) As Customer()
+        Return Find(OrderBy, Direction, IncludeInactive, MaxRecords, True)
+    End Function
+
+    Private Function Find(ByVal OrderBy As String, ByVal Direction As Direction, ByVal IncludeInactive As Boolean, ByVal MaxRecords As Integer, ByVal WithImages As Boolean) As Customer()
         Dim SQL As String
+        Dim args As New List(Of Object)
         Dim objReturnDataset As DataSet
         Dim objReturnCustomers() As Customer
         Dim Counter As Integer
@@ -436,11 +450,16 @@ Public Class Customer
             SQL += BuildSQLStatement("SSN", strSSN, DataType.oString)
             SQL += BuildSQLStatement("IssuedBy", strIssuedBy, DataType.oString)
             SQL += BuildSQLStatement("FeeTable", strFeeTable, DataType.oString)
+            If RFID <> "" Then
+                SQL += "RFID = @p0 AND "
+                args.Add(RFID)
+            End If
             If Not IncludeInactive Then SQL += BuildSQLStatement("Active", CStr(1), DataType.oNumber)
+            Dim top As String = If(MaxRecords > 0, "TOP " & MaxRecords & " ", "")
             If Not SQL = "" Then
-                SQL = "SELECT TOP 100 * FROM Customers WHERE " & SQL
+                SQL = "SELECT " & top & SelectColumns(WithImages) & " FROM Customers WHERE " & SQL
             Else
-                SQL = "SELECT TOP 100 * FROM Customers " & SQL
+                SQL = "SELECT " & top & SelectColumns(WithImages) & " FROM Customers " & SQL
             End If
 
             If SQL.IndexOf("AND") <> -1 Then SQL = SQL.Substring(0, SQL.LastIndexOf("AND") - 1)
@@ -453,7 +472,7 @@ Public Class Customer
                 End Select
             End If
 
-            objReturnDataset = data.ExecuteDataset(data.GetConnectionString(), SQL)
+            objReturnDataset = data.ExecuteDataset(data.GetConnectionString(), SQL, args.ToArray)
             ReDim objReturnCustomers(objReturnDataset.Tables(0).Rows.Count - 1)
             For Counter = 0 To objReturnDataset.Tables(0).Rows.Count - 1
                 objReturnCustomers(Counter) = New Customer(data)
@@ -476,11 +495,14 @@ Public Class Customer
                 objReturnCustomers(Counter).SSN = objReturnDataset.Tables(0).Rows(Counter)("SSN")
                 objReturnCustomers(Counter).FeeTable = objReturnDataset.Tables(0).Rows(Counter)("FeeTable")
                 objReturnCustomers(Counter).bActive = (objReturnDataset.Tables(0).Rows(Counter)("Active"))
-                objReturnCustomers(Counter).binPicArray = CType(objReturnDataset.Tables(0).Rows(Counter)("Picture"), Byte())
-                objReturnCustomers(Counter).binImgArray1 = CType(objReturnDataset.Tables(0).Rows(Counter)("AddImage1"), Byte())
-                objReturnCustomers(Counter).binImgArray2 = CType(objReturnDataset.Tables(0).Rows(Counter)("AddImage2"), Byte())
+                If WithImages Then
+                    objReturnCustomers(Counter).binPicArray = CType(objReturnDataset.Tables(0).Rows(Counter)("Picture"), Byte())
+                    objReturnCustomers(Counter).binImgArray1 = CType(objReturnDataset.Tables(0).Rows(Counter)("AddImage1"), Byte())
+                    objReturnCustomers(Counter).binImgArray2 = CType(objReturnDataset.Tables(0).Rows(Counter)("AddImage2"), Byte())
+                End If
                 objReturnCustomers(Counter).CustomerType = objReturnDataset.Tables(0).Rows(Counter)("CustomerType")
                 objReturnCustomers(Counter).bActive = Convert.ToBoolean(objReturnDataset.Tables(0).Rows(Counter)("Active"))
+                objReturnCustomers(Counter).LoadDetails(objReturnDataset.Tables(0).Rows(Counter))
             Next
             Return objReturnCustomers
 
@@ -491,6 +513,14 @@ Public Class Customer
     End Function
 
     Public Function GetCustomer(ByVal strUID As String) As Customer
+        GetCustomer = GetCustomer(strUID, True)
+        If IsNothing(GetCustomer) Then Throw New ApplicationException("Customer does not exist!")
+    End Function
+
+    ''' <summary>
+    ''' Nothing when no customer has this UID.
+    ''' </summary>
+    Private Function GetCustomer(ByVal strUID As String, ByVal WithImages As Boolean) As Customer
         Dim objReturnDataset As DataSet
         Dim objReturnCustomer As Customer
         Dim SQL As String
@@ -499,10 +529,10 @@ Public Class Customer
             objReturnCustomer = New Customer(data)
 
             '--1) Obtain values and populate properties
-            SQL = "SELECT * FROM Customers WHERE CustomerID = '" & SqlText(strUID) & "'"
+            SQL = "SELECT " & SelectColumns(WithImages) & " FROM Customers WHERE CustomerID = '" & SqlText(strUID) & "'"
             objReturnDataset = data.ExecuteDataset(data.GetConnectionString(), SQL)
             If objReturnDataset.Tables(0).Rows.Count = 0 Then
-                Throw New ApplicationException("Customer does not exist!")
+                Return Nothing
             Else
                 objReturnCustomer.strUID = objReturnDataset.Tables(0).Rows(0)("CustomerID").ToString
                 objReturnCustomer.BankID = objReturnDataset.Tables(0).Rows(0)("BankID").ToString
@@ -525,11 +555,14 @@ Public Class Customer
                 objReturnCustomer.SSN = objReturnDataset.Tables(0).Rows(0)("SSN")
                 objReturnCustomer.FeeTable = objReturnDataset.Tables(0).Rows(0)("FeeTable")
                 objReturnCustomer.bActive = (objReturnDataset.Tables(0).Rows(0)("Active"))
-                objReturnCustomer.binPicArray = CType(objReturnDataset.Tables(0).Rows(0)("Picture"), Byte())
-                objReturnCustomer.binImgArray1 = CType(objReturnDataset.Tables(0).Rows(0)("AddImage1"), Byte())
-                objReturnCustomer.binImgArray2 = CType(objReturnDataset.Tables(0).Rows(0)("AddImage2"), Byte())
+                If WithImages Then
+                    objReturnCustomer.binPicArray = CType(objReturnDataset.Tables(0).Rows(0)("Picture"), Byte())
+                    objReturnCustomer.binImgArray1 = CType(objReturnDataset.Tables(0).Rows(0)("AddImage1"), Byte())
+                    objReturnCustomer.binImgArray2 = CType(objReturnDataset.Tables(0).Rows(0)("AddImage2"), Byte())
+                End If
                 objReturnCustomer.CustomerType = objReturnDataset.Tables(0).Rows(0)("CustomerType")
                 objReturnCustomer.bActive = Convert.ToBoolean(objReturnDataset.Tables(0).Rows(0)("Active"))
+                objReturnCustomer.LoadDetails(objReturnDataset.Tables(0).Rows(0))
             End If
 
             Return objReturnCustomer

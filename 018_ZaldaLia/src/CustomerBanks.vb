@@ -5,7 +5,7 @@ Imports PeldaLin
 ''' carry the row's UID; a new object gets its UID from AddNew.
 ''' </summary>
 <Serializable()> _
-Public Class CustomerBanks
+Partial Public Class CustomerBanks
 
     Private data As PeldaLinHelper
 
@@ -175,6 +175,7 @@ Public Class CustomerBanks
             ' filters on that same active state.
             Banks(i).BankType = CInt(ds.Tables(0).Rows(i).Item("Active"))
             Banks(i).Memo = CStr(ds.Tables(0).Rows(i).Item("Memo"))
+            Banks(i).LoadMaker(ds.Tables(0).Rows(i))
         Next i
 
         Return Banks
@@ -205,6 +206,7 @@ Public Class CustomerBanks
         Bank.AccountNumber = ds.Tables(0).Rows(0)("AcctNo").ToString
         Bank.BankType = CInt(ds.Tables(0).Rows(0)("Active"))
         Bank.Memo = ds.Tables(0).Rows(0)("Memo")
+        Bank.LoadMaker(ds.Tables(0).Rows(0))
         Return Bank
 
     End Function
@@ -239,6 +241,7 @@ Public Class CustomerBanks
         Bank.AccountNumber = ds.Tables(0).Rows(0)("AcctNo").ToString
         Bank.BankType = CInt(ds.Tables(0).Rows(0)("Active"))
         Bank.Memo = ds.Tables(0).Rows(0)("Memo")
+        Bank.LoadMaker(ds.Tables(0).Rows(0))
         Return Bank
 
     End Function
@@ -269,6 +272,7 @@ Public Class CustomerBanks
             ' UID is set on this object only after the insert succeeds, so a failed insert
             ' leaves it unchanged.
             Me.strUID = strUID
+            SaveMaker()
 
         Catch ex As Exception When Err.Number <> 5
             ' Only exceptions with Err.Number other than 5 pass through here; all others still
@@ -280,7 +284,7 @@ Public Class CustomerBanks
     End Sub
 
     ''' <summary>
-    ''' Writes only AcctNo and Memo; customer, company, bank and active state keep their stored
+    ''' Writes only AcctNo, Memo and MakerID; customer, company, bank and active state keep their stored
     ''' values. Needs a UID from AddNew or a lookup.
     ''' </summary>
     Public Sub Update()
@@ -293,6 +297,7 @@ Public Class CustomerBanks
                       "UID = '" & strUID & "'"
 
         data.ExecuteNonQuery(data.GetConnectionString, strSQL)
+        SaveMaker()
 
     End Sub
 

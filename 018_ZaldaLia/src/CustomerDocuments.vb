@@ -72,9 +72,10 @@ Imports PeldaLin
         DeleteRow(data, "CustomerDocuments", "UID", Document.UID, True)
     End Sub
 
-    Public Sub DeleteAll(ByVal CustomerUID As String)
-        Run(data, "DELETE FROM CustomerDocuments WHERE CustomerUID = @p0", New Object() {CustomerUID})
-    End Sub
+    ''' <summary>False when the documents could not be deleted.</summary>
+    Public Function DeleteAll(ByVal CustomerUID As String) As Boolean
+        Return data.ExecuteNonQuery(data.GetConnectionString, "DELETE FROM CustomerDocuments WHERE CustomerUID = @p0", New Object() {CustomerUID})
+    End Function
 
     Public Sub New(ByVal DataObject As PeldaLinHelper)
         data = DataObject

@@ -313,6 +313,7 @@ Imports System.Data.SqlClient
             "," & intRoundType & ")"
             data.ExecuteNonQuery(data.GetConnectionString(), strSQL)
             strUID = strFeeID
+            SaveAdditionalCharge(strUID, AdditionalCharge)
         Catch ex As Exception
             Throw ex
         End Try
@@ -332,6 +333,7 @@ Imports System.Data.SqlClient
                     intRound & ", RoundType = " & _
                     intRoundType & " WHERE FeeID = '" & SqlQuote(Fee.UID) & "'"
             data.ExecuteNonQuery(data.GetConnectionString, strSQL)
+            SaveAdditionalCharge(Fee.UID, Fee.AdditionalCharge)
 
 
             ' Clearing every table first and then setting this one leaves at most one default.
@@ -439,6 +441,7 @@ Imports System.Data.SqlClient
                 fees(x).RoundType = CType(ds.Tables(0).Rows(x)("RoundType"), RoundTypes)
                 fees(x).Round = ds.Tables(0).Rows(x)("AutoRound")
                 fees(x).IsDefault = GetFeeTableDefault(ds.Tables(0).Rows(x)("FeeTableUID"))
+                fees(x).AdditionalCharge = CDbl(ds.Tables(0).Rows(x)("AdditionalCharge"))
             Next
             Return fees
         Catch ex As Exception
@@ -475,6 +478,7 @@ Imports System.Data.SqlClient
                 Fee.RoundType = CType(ds.Tables(0).Rows(0)("RoundType"), RoundTypes)
                 Fee.Round = ds.Tables(0).Rows(0)("AutoRound")
                 Fee.IsDefault = GetFeeTableDefault(ds.Tables(0).Rows(0)("FeeTableUID"))
+                Fee.AdditionalCharge = CDbl(ds.Tables(0).Rows(0)("AdditionalCharge"))
                 Return Fee
             End If
 

@@ -323,6 +323,7 @@ Imports PeldaLin
             data.ExecuteNonQuery(data.GetConnectionString, strSQL)
             ' UID is assigned only after the insert returns. A failed insert leaves UID as it was.
             UID = Id
+            SaveExtras()
         Catch ex As Exception
             Throw ex
         End Try
@@ -355,6 +356,7 @@ Imports PeldaLin
             End If
             ' Runs outside the If, so it executes in both cases.
             data.ExecuteNonQuery(data.GetConnectionString, strSQL)
+            SaveExtras()
         Catch ex As Exception
             Throw ex
         End Try
@@ -435,6 +437,7 @@ Imports PeldaLin
                     ' Corporate is stored as 1 or 0 and converts to True or False here.
                     Locs(i).IsCorporate = ds.Tables(0).Rows(i)("Corporate")
                     Locs(i).RentalCode = ds.Tables(0).Rows(i)("RentalCode")
+                    Locs(i).ReadExtras(ds.Tables(0).Rows(i))
                 Next
                 Return Locs
             Else
@@ -496,6 +499,7 @@ Imports PeldaLin
                 l.ReceiptNotes = ds.Tables(0).Rows(0)("ReceiptNote")
                 l.IsCorporate = ds.Tables(0).Rows(0)("Corporate")
                 l.RentalCode = ds.Tables(0).Rows(0)("RentalCode")
+                l.ReadExtras(ds.Tables(0).Rows(0))
                 Return l
             Else
                 Return Nothing
@@ -556,6 +560,7 @@ Imports PeldaLin
                 l.ReceiptNotes = ds.Tables(0).Rows(0)("ReceiptNote")
                 l.IsCorporate = ds.Tables(0).Rows(0)("Corporate")
                 l.RentalCode = ds.Tables(0).Rows(0)("RentalCode")
+                l.ReadExtras(ds.Tables(0).Rows(0))
                 Return l
             Else
                 Return Nothing

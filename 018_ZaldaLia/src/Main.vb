@@ -58,7 +58,7 @@ Module Main
 
         Select Case DataType
             Case Main.DataType.oDateTime
-                If oProperty <> "" And oProperty <> "12:00:00 AM" Then
+                If oProperty <> "" AndAlso CDate(oProperty) <> Nothing Then
                     'Date is set and not default
                     oSQL = FieldName & " BETWEEN '" & oProperty & " 12:00:00 AM' AND '" & oProperty & " 11:59:59 PM' AND "
                 End If

@@ -92,6 +92,22 @@ Public Class OtherChargesList
         End Try
     End Function
 
+    ''' <summary>
+    ''' The items whose name and description start with the ones set; an empty array when none does.
+    ''' </summary>
+    Public Function Find() As OtherChargesList()
+        Dim found As DataRowCollection = FindRows(data, "OtherChargesList", New String() {"ItemName", "ItemDescription"}, New String() {strItemName, strItemDescription}, "", "ItemName", 0)
+        Dim Items(found.Count - 1) As OtherChargesList
+        For i As Integer = 0 To found.Count - 1
+            Items(i) = New OtherChargesList(data)
+            Items(i).strUID = Text(found(i), "UID")
+            Items(i).ItemName = Text(found(i), "ItemName")
+            Items(i).ItemDescription = Text(found(i), "ItemDescription")
+            Items(i).DefaultPrice = CDbl(found(i)("DefaultPrice"))
+        Next
+        Return Items
+    End Function
+
     Public Sub AddNew()
         Dim strSQL As String
         Dim newUID As String

@@ -54,6 +54,9 @@ CREATE TABLE Location (
     RegKey citext NOT NULL DEFAULT '',
     AddParams citext NOT NULL DEFAULT '',
     MelvaLorVersion int NOT NULL DEFAULT 0,
+    Check21TestMode boolean NOT NULL DEFAULT false,
+    FinCENTIN citext NOT NULL DEFAULT '',
+    FinCENTCC citext NOT NULL DEFAULT '',
     CompanyLogo bytea NOT NULL DEFAULT '',
     DateCreated timestamp(3) NOT NULL DEFAULT localtimestamp(3)
 );

@@ -402,17 +402,17 @@ Partial Module mdlMain
     ''' </summary>
     Public Sub CreateDummyData()
         Try
-            Dim f As New Fee(DataObject)
+            Dim f As New ZaldaLia.Fee(DataObject)
             f.TableName = "Default"
             With f
-                Dim ff() As Fee = .Find("StartAmount", Fee.Direction.Ascending)
+                Dim ff() As ZaldaLia.Fee = .Find("StartAmount", ZaldaLia.Fee.Direction.Ascending)
                 If ff.Length = 0 Then
                     .StartAmount = 0
                     .EndAmount = 100000
                     .FeeAmount = "1%"
                     .TableName = "Default"
                     .Restricted = False
-                    .Round = Fee.eRound.None
+                    .Round = ZaldaLia.Fee.eRound.None
                     .AddNew()
                 End If
             End With

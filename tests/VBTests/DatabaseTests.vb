@@ -139,6 +139,102 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub KeepsACustomersDetailsAndFindsThemByCardAndByPage()
+        Dim ana As New ZaldaLia.Customer(data) With {.FirstName = "Ana", .LastName = "Pagewood", .RFID = "RF-0042", .Credit = 12.5, .DLExpireDate = "05/2027", .HomeOwnership = ZaldaLia.Customer.HomeOwnerships.Rent}
+        ana.Picture = New Drawing.Bitmap(4, 4)
+        ana.AddNew()
+        For i As Integer = 1 To 4
+            Dim other As New ZaldaLia.Customer(data) With {.FirstName = "P" & i, .LastName = "Pagewood"}
+            other.AddNew()
+        Next
+
+        Dim byCard = New ZaldaLia.Customer(data) With {.RFID = "RF-0042"}.FindNoImages()
+        Assert.Equal(ana.UID, byCard.Single.UID)
+        Assert.Null(byCard(0).Picture)
+        Assert.Equal(12.5, byCard(0).Credit)
+        Dim search As New ZaldaLia.Customer(data) With {.LastName = "Pagewood"}
+        Assert.Equal(3, search.Find("CustomerFirst", ZaldaLia.Customer.Direction.Ascending, False, 3).Length)
+        Dim page = search.FindNoImagesWithPaging("CustomerFirst", ZaldaLia.Customer.Direction.Ascending, False, 2, 2)
+        Assert.Equal({"P2", "P3"}, page.Select(Function(c) c.FirstName).ToArray)
+
+        ana.Delete(ana)
+        Assert.Equal(4, search.Find("", ZaldaLia.Customer.Direction.Ascending, False, 0).Length)
+        ana.UnDelete(ana)
+        Dim again = New ZaldaLia.Customer(data).GetCustomer(ana.UID)
+        Assert.True(again.Active)
+        Assert.Equal("05/2027", again.DLExpireDate)
+        Assert.Equal(ZaldaLia.Customer.HomeOwnerships.Rent, again.HomeOwnership)
+        Assert.NotNull(again.Picture)
+        again.DeleteCustomerPicture()
+        Assert.Null(New ZaldaLia.Customer(data).GetCustomer(ana.UID).Picture)
+        Assert.Null(New ZaldaLia.Customer(data).GetCustomerNoImages("no such customer"))
+    End Sub
+
+    <Fact>
+    Public Sub SavesTheSystemOptions()
+        Dim options As New ZaldaLia.SystemOptions(data)
+        options = New ZaldaLia.SystemOptions(data)
+        Assert.Equal(100, options.MaxSearch)
+        options.MaxSearch = 250
+        options.SuperimposeSide = ZaldaLia.SystemOptions.SuperimposeSides.Back
+        options.WarnOnExpiredID = False
+        options.CurrencySymbol = "€"
+        options.Update()
+        Dim again As New ZaldaLia.SystemOptions(data)
+        Assert.Equal(250, again.MaxSearch)
+        Assert.Equal(ZaldaLia.SystemOptions.SuperimposeSides.Back, again.SuperimposeSide)
+        Assert.False(again.WarnOnExpiredID)
+        Assert.Equal("€", again.CurrencySymbol)
+    End Sub
+
+    <Fact>
+    Public Sub MovesACheckToAnotherCustomerAndKeepsItsAccountsMaker()
+        Dim owner As New ZaldaLia.Customer(data) With {.FirstName = "Rui", .LastName = "Transferson"}
+        owner.AddNew()
+        Dim heir As New ZaldaLia.Customer(data) With {.FirstName = "Ines", .LastName = "Transferson"}
+        heir.AddNew()
+        Dim maker As New ZaldaLia.Company(data) With {.CompanyName = "Maker Mills", .CompanyType = ZaldaLia.Company.CompanyTypes.Payee}
+        maker.AddNew()
+        Dim bank As New ZaldaLia.Bank(data) With {.RoutingNo = "333000222", .BankName = "Third Bank"}
+        bank.AddNew()
+        Dim account As New ZaldaLia.CustomerBanks(data) With {.CustomerID = owner.UID, .CompanyID = maker.UID, .BankID = bank.UID, .MakerID = maker.UID, .AccountNumber = "9001", .Memo = ""}
+        account.AddNew()
+        Dim check As New ZaldaLia.Check(data) With {.LocationID = "", .TransID = "", .CheckNo = 77, .TransDate = Now, .TransAmount = 40, .RawMICR = "", .Memo = "", .FeeCharged = "", .FeeExpected = "", .CheckType = "Payroll"}
+        check.AddNew()
+        Dim trans As New ZaldaLia.Transaction(data) With {.Customer = owner, .Company = maker, .Bank = bank, .CustomerBanks = account, .Check = check, .TransDate = Now}
+        trans.AddNew()
+
+        Assert.Equal(maker.UID, New ZaldaLia.CustomerBanks(data).GetCustomerBank(account.UID).MakerID)
+        Dim byNumber = New ZaldaLia.Check(data) With {.TransactionNo = CStr(trans.TransactionNumber)}.Find("Checks.TransDate", ZaldaLia.Check.Direction.DirUp, 10)
+        Assert.Equal("Payroll", byNumber.Single.CheckType)
+        byNumber(0).TransferCheckTo(heir.UID)
+        Assert.Equal(heir.UID, New ZaldaLia.Transaction(data).GetTransaction(trans.UID).Customer.UID)
+
+        account.Delete()
+        account.UnDelete()
+        Assert.Single(New ZaldaLia.CustomerBanks(data) With {.CustomerID = owner.UID}.Find())
+        account.Delete(True)
+        Assert.Empty(New ZaldaLia.CustomerBanks(data) With {.CustomerID = owner.UID, .BankType = ZaldaLia.CustomerBanks.BankTypes.AllBanks}.Find())
+    End Sub
+
+    <Fact>
+    Public Sub KeepsAFeesAdditionalChargeAndFindsOtherCharges()
+        Dim fee As New ZaldaLia.Fee(data) With {.TableName = "Extra", .StartAmount = 0, .EndAmount = 1000, .FeeAmount = "1%", .AdditionalCharge = 1.5}
+        fee.AddNew()
+        Dim saved = New ZaldaLia.Fee(data).GetFee(fee.UID)
+        Assert.Equal(1.5, saved.AdditionalCharge)
+        saved.AdditionalCharge = 2
+        saved.Update(saved)
+        Assert.Equal(2.0, New ZaldaLia.Fee(data) With {.TableName = "Extra"}.Find().Single.AdditionalCharge)
+
+        Dim item As New ZaldaLia.OtherChargesList(data) With {.ItemName = "MASTERCARD LOAD"}
+        Assert.Empty(item.Find())
+        item.ItemDescription = ""
+        item.AddNew()
+        Assert.Equal(item.UID, New ZaldaLia.OtherChargesList(data) With {.ItemName = "MASTERCARD LOAD"}.Find().Single.UID)
+    End Sub
+
+    <Fact>
     Public Sub TheOdbcRouteRewritesTopAndBrackets()
         Assert.Equal("SELECT * FROM Checks WHERE Memo = 'a [b] TOP 1' ORDER BY CheckNo DESC LIMIT 100",
                      PeldaLinHelper.OdbcSql("SELECT TOP 100 * FROM [Checks] WHERE Memo = 'a [b] TOP 1' ORDER BY [CheckNo] DESC"))

@@ -120,32 +120,32 @@ Public Class FCSecurityTests
 
     <Fact>
     Public Sub ModulesAndRightsAreGrantedOnlyWhenTheirBitsAreSet()
-        Dim system = NortaVia.FCSecurity.SYSTEM_Access, user = NortaVia.FCSecurity.USER_Access
+        Dim system = NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access, user = NortaVia.NortaViaHelper.FCSecurity.USER_Access
         Try
-            NortaVia.FCSecurity.SYSTEM_Access = &H3FBF
-            Assert.True(NortaVia.FCSecurity.CheckSystemAccess(2))
-            Assert.False(NortaVia.FCSecurity.CheckSystemAccess(64))
-            Assert.False(NortaVia.FCSecurity.CheckSystemAccess(32768))
-            Assert.False(NortaVia.FCSecurity.CheckSystemAccess(NortaVia.eSystemOptions.UseIDVerification))
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = &H3FBF
+            Assert.True(NortaVia.NortaViaHelper.FCSecurity.CheckSystemAccess(2))
+            Assert.False(NortaVia.NortaViaHelper.FCSecurity.CheckSystemAccess(64))
+            Assert.False(NortaVia.NortaViaHelper.FCSecurity.CheckSystemAccess(32768))
+            Assert.False(NortaVia.NortaViaHelper.FCSecurity.CheckSystemAccess(NortaVia.NortaViaHelper.eSystemOptions.UseIDVerification))
 
-            NortaVia.FCSecurity.USER_Access = NortaVia.ePermissions.AddCustomer Or 34359738368L
-            Assert.True(NortaVia.FCSecurity.CheckUserAccess(512))
-            Assert.True(NortaVia.FCSecurity.CheckUserAccess(34359738368L))
-            Assert.False(NortaVia.FCSecurity.CheckUserAccess(NortaVia.ePermissions.MoneyServicesOFACOverride))
-            Assert.False(NortaVia.FCSecurity.CheckUserAccess(NortaVia.ePermissions.AddCustomer Or NortaVia.ePermissions.MoneyServices))
+            NortaVia.NortaViaHelper.FCSecurity.USER_Access = NortaVia.NortaViaHelper.ePermissions.AddCustomer Or 34359738368L
+            Assert.True(NortaVia.NortaViaHelper.FCSecurity.CheckUserAccess(512))
+            Assert.True(NortaVia.NortaViaHelper.FCSecurity.CheckUserAccess(34359738368L))
+            Assert.False(NortaVia.NortaViaHelper.FCSecurity.CheckUserAccess(NortaVia.NortaViaHelper.ePermissions.MoneyServicesOFACOverride))
+            Assert.False(NortaVia.NortaViaHelper.FCSecurity.CheckUserAccess(NortaVia.NortaViaHelper.ePermissions.AddCustomer Or NortaVia.NortaViaHelper.ePermissions.MoneyServices))
         Finally
-            NortaVia.FCSecurity.SYSTEM_Access = system
-            NortaVia.FCSecurity.USER_Access = user
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = system
+            NortaVia.NortaViaHelper.FCSecurity.USER_Access = user
         End Try
     End Sub
 
     <Fact>
     Public Sub ABumpCodeListsItsModules()
-        Dim modules = NortaVia.FCSecurity.GetBumpCodes(32768 + 64 + 2)
+        Dim modules = NortaVia.NortaViaHelper.FCSecurity.GetBumpCodes(32768 + 64 + 2)
         Assert.Equal({"Cash Drawers", "Multiple Store Locations", "Gold Exchange"}, modules.Where(Function(m) m IsNot Nothing).ToArray)
-        Assert.Equal("Loans", NortaVia.FCSecurity.GetBumpCodeDescription(65536))
-        Assert.Equal("", NortaVia.FCSecurity.GetBumpCodeDescription(3))
-        Assert.Equal("", NortaVia.FCSecurity.GetBumpCodeDescription(1L << 40))
+        Assert.Equal("Loans", NortaVia.NortaViaHelper.FCSecurity.GetBumpCodeDescription(65536))
+        Assert.Equal("", NortaVia.NortaViaHelper.FCSecurity.GetBumpCodeDescription(3))
+        Assert.Equal("", NortaVia.NortaViaHelper.FCSecurity.GetBumpCodeDescription(1L << 40))
     End Sub
 End Class
 

@@ -24,6 +24,13 @@ Namespace CheckGuard1
     ''' <summary>An earlier address that the ID check found for the person.</summary>
     <Serializable(), XmlType([Namespace]:="http://belmevik.com/CheckGuard")> _
     Public Class PreviousAddresses
+        Public Property Address As String
+        Public Property City As String
+        Public Property State As String
+        Public Property ZipCode As String
+        Public Property ZipPlus4 As String
+        Public Property ReportedDate As String
+        Public Property LastUpdated As String
     End Class
 
     <XmlType([Namespace]:="http://vendor.example/CheckGuard")> _
