@@ -27,7 +27,7 @@ Partial Public Class NortaViaHelper
         ''' "Reserved".
         ''' </summary>
         Private Shared ReadOnly BumpCodeDescriptions() As String = { _
-            "Data Backup", "Cash Drawers", "Reserved", "Remember Last Login", "CheckGuard Verification", _
+            "Data Backup", "Cash Drawers", "Network Database", "Remember Last Login", "CheckGuard Verification", _
             "Serial Check Scanner", "Multiple Store Locations", "Customer Camera", "Reserved", "Reserved", _
             "Reserved", "Reserved", "Reserved", "Reserved", "Store Credit", "Gold Exchange", "Loans", _
             "Prepaid MasterCard", "ID Verification"}

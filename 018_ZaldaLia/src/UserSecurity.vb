@@ -63,6 +63,13 @@ Imports PeldaLin
         Return Rows(data, "SELECT UID FROM Security", New Object() {}).Count = 0
     End Function
 
+    ''' <summary>Adds this user under a new UID.</summary>
+    Public Sub AddNew()
+        strUID = Guid.NewGuid.ToString
+        data.ExecuteNonQuery(data.GetConnectionString, "INSERT INTO Security (UID, UserName, UserType, Reports) VALUES (@p0, @p1, @p2, @p3)", _
+                             New Object() {strUID, UserName, CInt(UserType), Reports})
+    End Sub
+
     Public Sub New(ByVal DataObject As PeldaLinHelper)
         data = DataObject
     End Sub

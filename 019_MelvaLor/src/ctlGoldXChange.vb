@@ -139,8 +139,8 @@ Public Class ctlGoldXChange
                 End If
 
                 Dim custWizard As New frmGoldCustomer()
-                If txtFirstName.Text <> "" Then frmCustomerWizards.txtCustFirst.Text = txtFirstName.Text
-                If txtLastName.Text <> "" Then frmCustomerWizards.txtCustLast.Text = txtLastName.Text
+                If txtFirstName.Text <> "" Then custWizard.txtCustFirst.Text = txtFirstName.Text
+                If txtLastName.Text <> "" Then custWizard.txtCustLast.Text = txtLastName.Text
                 ' The boxes are emptied here and refilled from the chosen Customer in
                 ' SetCustomerInfo.
                 txtFirstName.Text = ""

@@ -1,7 +1,7 @@
 Partial Public Class frmCustomerWizard
     Inherits System.Windows.Forms.Form
 
-    Private Sub txtCustMI_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCustMI_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustMI.TextChanged
         ' ResetText below raises this event again. bInternal stops the cleared text from being
         ' parsed.
         If bInternal Then Exit Sub
@@ -65,7 +65,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub btnScanCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnScanCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanCheck.Click
         Try
             Dim bye As MsgBoxResult = DialogResult.None
             Dim bcontinue As Boolean = False
@@ -237,7 +237,7 @@ Partial Public Class frmCustomerWizard
 
     End Sub
 
-    Private Sub btnClearImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearImage_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearImage.Click
         ' The preview is closed before the picture is cleared and reopened afterwards, so a new
         ' photo can be taken.
         ClosePreviewWindow()
@@ -247,23 +247,23 @@ Partial Public Class frmCustomerWizard
         ShowPreview()
     End Sub
 
-    Private Sub btnClearCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearCustomer.Click
         ClearCustomerInfo()
     End Sub
 
-    Private Sub btnClearCompany_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearCompany_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearCompany.Click
         ClearCompanyInfo()
     End Sub
 
-    Private Sub btnClearMaker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearMaker_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearMaker.Click
         ClearCheckMakerInfo()
     End Sub
 
-    Private Sub btnClearBank_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnClearBank_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClearBank.Click
         ClearBankInfo()
     End Sub
 
-    Private Sub txtCustST_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCustST_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustST.TextChanged
         ' The list is rebuilt only while nothing past item 0 is selected (-1 or 0). Once the user
         ' picks DMV, SSA or US Armed Forces, later edits to the state keep that choice.
         If cboIssuedBy.SelectedIndex < 1 Then
@@ -283,7 +283,7 @@ Partial Public Class frmCustomerWizard
         End If
     End Sub
 
-    Private Sub txtCompanyST_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCompanyST_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCompanyST.TextChanged
         ' The officer ID list is maintained only while the company option is checked.
         If optCompany.Checked Then
             If cboOfficerIDIssuedBy.SelectedIndex < 1 Then
@@ -302,17 +302,17 @@ Partial Public Class frmCustomerWizard
         End If
     End Sub
 
-    Private Sub frmCustomerWizard_Move(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomerWizard_Move(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Move
     End Sub
 
-    Private Sub frmCustomerWizard_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs)
+    Private Sub frmCustomerWizard_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' Two lines, black and then dim gray one pixel lower, run from the bottom-right corner of
         ' PictureBox1 to the right edge of the form.
         Me.CreateGraphics.DrawLine(New Pen(Color.Black, 1), PictureBox1.Width, PictureBox1.Height, Me.Width, PictureBox1.Height)
         Me.CreateGraphics.DrawLine(New Pen(Color.DimGray, 1), PictureBox1.Width, PictureBox1.Height + 1, Me.Width, PictureBox1.Height + 1)
     End Sub
 
-    Private Sub txtCompanyAccountNo_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCompanyAccountNo_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCompanyAccountNo.Leave
         Try
             If txtCompanyName.Text = "" And txtBankRoutingNo.Text <> "" Then
                 ' With no customer loaded, CustBank is not looked up and keeps whatever value it
@@ -371,7 +371,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub txtCustFirst_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCustFirst_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustFirst.Leave, txtCustLast.Leave
         Dim frm As frmSelect
 
         Try
@@ -418,7 +418,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub txtCompanyAccountNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCompanyAccountNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCompanyAccountNo.TextChanged
         If bInternal Then Exit Sub
 
         ' Editing the account number after a company was filled clears that company, so it is not
@@ -428,7 +428,7 @@ Partial Public Class frmCustomerWizard
         End If
     End Sub
 
-    Private Sub txtBankRoutingNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtBankRoutingNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtBankRoutingNo.TextChanged
         If bInternal Then Exit Sub
 
         ' The same applies to the routing number and the bank filled from it.
@@ -437,7 +437,7 @@ Partial Public Class frmCustomerWizard
         End If
     End Sub
 
-    Private Sub txtIDNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtIDNo_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtIDNo.TextChanged
         Dim cust As ZaldaLia.Customer
         Dim custs() As ZaldaLia.Customer
 
@@ -481,7 +481,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub txtSSN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtSSN_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtSSN.TextChanged
         Try
         Catch ex As Exception
             bInternal = False
@@ -594,7 +594,7 @@ Partial Public Class frmCustomerWizard
     ''' Both steps go through Invoke, which runs them on the form's thread and waits for each one.
     ''' The cursor is reset first, then the result is handled.
     ''' </summary>
-    Private Sub TCFingerprint_OnEnrollmentComplete(ByVal CompleteStatus As TCFingerprint.TCFingerprint.eCompleteStatus, ByVal result As String)
+    Private Sub TCFingerprint_OnEnrollmentComplete(ByVal CompleteStatus As TCFingerprint.TCFingerprint.eCompleteStatus, ByVal result As String) Handles TCFingerprint.OnEnrollmentComplete
         Dim ab As New ResetFormCursorDelegate(AddressOf ResetFormCursor)
         Dim bc As OnEnrollmentCompleteDelegate
         ' The two slots must match the parameter order of OnEnrollmentComplete: status first, then
@@ -615,7 +615,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub cboTable_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub cboTable_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboTable.SelectedIndexChanged
         Try
             If cboTable.Text = "<Add New...>" Then
                 Dim frm As New frmFees

@@ -60,7 +60,7 @@ Partial Public Class frmCustomerWizard
     Friend WithEvents txtMakerName As System.Windows.Forms.TextBox
 
 
-    Private Sub btnFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFinish_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFinish.Click
         Try
             ' The summary frame is shown only after every frame passes validation.
             If Validation(eCurrentFrame.All) = True Then
@@ -72,7 +72,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub lnkVerifyCustomer_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub lnkVerifyCustomer_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles lnkVerifyCustomer.LinkClicked
         Try
             ' Fields are checked in the order of the form. The first empty one shows a message,
             ' takes focus and stops the verification call.
@@ -136,7 +136,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub txtConductor_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs)
+    Private Sub txtConductor_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtConductor.KeyPress
         ' Typing directly in the conductor field clears this flag.
         bChangeConductor = False
     End Sub
@@ -145,7 +145,7 @@ Partial Public Class frmCustomerWizard
     ''' The conductor name follows first plus last name for an individual, or the company name for a
     ''' company. This overwrites anything typed there.
     ''' </summary>
-    Private Sub txtCustFirst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtCustFirst_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCustFirst.TextChanged, txtCustLast.TextChanged, txtCompanyName.TextChanged
         If optIndividual.Checked = True Then
             txtConductor.Text = txtCustFirst.Text.Trim & " " & txtCustLast.Text.Trim
         ElseIf optCompany.Checked = True Then
@@ -153,7 +153,7 @@ Partial Public Class frmCustomerWizard
         End If
     End Sub
 
-    Private Sub tmrCheckForDocument_Tick(sender As Object, e As EventArgs)
+    Private Sub tmrCheckForDocument_Tick(sender As Object, e As EventArgs) Handles tmrCheckForDocument.Tick
         ' The timer is stopped while a scan runs so a slow scan cannot start a second tick on top
         ' of it. Errors are swallowed so the timer is turned back on.
         tmrCheckForDocument.Enabled = False
@@ -182,14 +182,14 @@ Partial Public Class frmCustomerWizard
         tmrCheckForDocument.Enabled = True
     End Sub
 
-    Private Sub dtDOB_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub dtDOB_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles dtDOB.KeyDown, txtDLExpireDate.KeyDown
         If e.KeyCode = Keys.Back Then
             ' Backspace clears the whole date instead of deleting one character.
             sender.Text = ""
         End If
     End Sub
 
-    Private Sub txtMaxDailyLimit_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMaxDailyLimit_GotFocus(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMaxDailyLimit.GotFocus
         Try
             ' Formatting is removed for editing and reapplied on leave. For example, 1500 shows as
             ' $1,500.00 under US culture.
@@ -199,7 +199,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub txtMaxDailyLimit_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub txtMaxDailyLimit_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtMaxDailyLimit.Leave
         Try
             sender.Text = Unformat(sender.Text).ToString("C2")
         Catch ex As Exception
@@ -207,7 +207,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub lblMakerName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub lblMakerName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblMakerName.Click, lblMakerName2.Click
         Me.Cursor = Cursors.AppStarting
         Try
             Dim sMakerName As String = ""
@@ -224,7 +224,7 @@ Partial Public Class frmCustomerWizard
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub picExternal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub picExternal_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picExternal.Click
         Try
             Dim frm As New frmPicture
             ' The viewer opens only when there is an image. Its capture button is hidden, so it
@@ -242,7 +242,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub btnFindCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnFindCustomer_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindCustomer.Click
         Try
             Dim frm As New frmSearch
             ' Results are loaded before the dialog opens. A customer is loaded only when a row is
@@ -261,7 +261,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub frmCustomerWizard_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomerWizard_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If My.Settings.TouchScreen Then
             If IsNothing(virtualKeyboard) = False Then
                 ' Example: with a form 800 wide and 600 high and the customer panel at top 20 and
@@ -283,7 +283,7 @@ Partial Public Class frmCustomerWizard
         End If
     End Sub
 
-    Private Sub txtMakerFax_TextChanged(sender As Object, e As EventArgs)
+    Private Sub txtMakerFax_TextChanged(sender As Object, e As EventArgs) Handles txtMakerFax.TextChanged
 
     End Sub
 End Class

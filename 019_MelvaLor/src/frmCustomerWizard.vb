@@ -205,7 +205,7 @@ Partial Public Class frmCustomerWizard
         End Try
     End Sub
 
-    Private Sub txtBankName_Leave(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtBankName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtBankName.Leave
         Try
             If bBankCancel = True Then Exit Sub
 
@@ -410,9 +410,9 @@ Partial Public Class frmCustomerWizard
                 Customer.AddNew()
             End If
 
-            If BioProvider = BioProvider.M2SYS Then
+            If mdlMain.BioProvider = BioProvider.M2SYS Then
 
-            ElseIf BioProvider = BioProvider.DigitalPersona Then
+            ElseIf mdlMain.BioProvider = BioProvider.DigitalPersona Then
                 ' The previous reader is closed before a new one is made, so only one is open at a
                 ' time.
                 If Not IsNothing(Me.TCFingerprint) Then
@@ -623,13 +623,13 @@ Partial Public Class frmCustomerWizard
         Me.AcceptButton = btnNext
     End Sub
 
-    Private Sub txtCustMI_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCustMI_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCustMI.GotFocus
         ' While txtCustMI has focus there is no accept button, so an Enter in the card or barcode
         ' input does not click Next.
         Me.AcceptButton = Nothing
     End Sub
 
-    Private Sub txtCustMI_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub txtCustMI_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCustMI.LostFocus
         ' Leaving txtCustMI ends the wait the same way as the cancel link. That handler does not
         ' read e, so Nothing is passed.
         lnkCancel_LinkClicked(sender, Nothing)

@@ -374,12 +374,12 @@ Partial Public Class frmCustomers
             LogError(ex)
         End Try
     End Sub
-    Private Sub frmCustomers_Activated(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomers_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Activated
         ' The reader stays suspended while this form is active and is resumed when the form
         ' closes.
         frmActive = Me.Name : ActiveCtrl = Me : frmMelvaLor.SuspendReader()
     End Sub
-    Private Sub frmCustomers_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmCustomers_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         ' The fingerprint device is stopped, closed and released before the reader is resumed.
         ClearCustomerInfo() : SaveTheme(Me)
         frmActive = ""
@@ -391,10 +391,10 @@ Partial Public Class frmCustomers
         End If
         frmMelvaLor.ResumeReader()
     End Sub
-    Private Sub frmCustomers_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomers_GotFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.GotFocus
         frmMelvaLor.SuspendReader()
     End Sub
-    Private Sub frmCustomers_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub frmCustomers_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
         Try
             ' F2 scans a check, F3 scans, F4 takes a picture and F6 reads the MAG stripe.
             If e.KeyCode = Keys.F2 Then

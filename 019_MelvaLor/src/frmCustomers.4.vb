@@ -9,7 +9,7 @@ Imports DevComponents.DotNetBar.Keyboard
 Partial Public Class frmCustomers
     Inherits System.Windows.Forms.Form
 
-    Private Sub frmCustomers_Load(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomers_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' The same object array goes to the pre and post extension calls, so both see the same
         ' settings, data and current Customer, Company and Bank objects.
         Dim params() As Object = {My.Settings, DataObject, MyTheme, StoreLocation, RS232, UserSecurity, Customer, Company, Bank}
@@ -481,7 +481,7 @@ Partial Public Class frmCustomers
     ''' <summary>
     ''' Saves the type that Load reads back: "0" for Individual, "1" for Company.
     ''' </summary>
-    Private Sub frmCustomers_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomers_Closed(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Closed
         If bSetDefaults Then
             If optIndividual.Checked Then
                 SaveDefaults("CustomerType", "0")

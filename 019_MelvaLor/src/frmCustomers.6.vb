@@ -487,7 +487,7 @@ Partial Public Class frmCustomers
         End Try
     End Sub
 
-    Private Sub TCFingerprint_OnEnrollmentComplete(ByVal CompleteStatus As Global.TCFingerprint.TCFingerprint.eCompleteStatus, ByVal result As String)
+    Private Sub TCFingerprint_OnEnrollmentComplete(ByVal CompleteStatus As Global.TCFingerprint.TCFingerprint.eCompleteStatus, ByVal result As String) Handles TCFingerprint.OnEnrollmentComplete
         Try
             Dim d As New OnEnrollmentCompleteDelegate(AddressOf OnEnrollmentComplete)
             Dim args(1) As Object

@@ -69,7 +69,7 @@ Partial Public Class frmCustomers
                     ' Fingerprint templates are removed only for the DigitalPersona provider. A
                     ' restore never brings them back, which is why the restore message asks staff
                     ' to re-scan.
-                    If BioProvider = BioProvider.DigitalPersona Then
+                    If mdlMain.BioProvider = BioProvider.DigitalPersona Then
                         ' Each fingerprint operation uses a fresh TCFingerprint that is closed and
                         ' set to Nothing straight away, so no reader object outlives the call.
                         TCFingerprint = New TCFingerprint.TCFingerprint(DataObject, Me)
@@ -499,7 +499,7 @@ Partial Public Class frmCustomers
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub frmCustomers_Resize(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub frmCustomers_Resize(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         If My.Settings.TouchScreen Then
             If Not IsNothing(virtualKeyboard) Then
                 virtualKeyboard.Width = Me.Width - 10

@@ -148,7 +148,7 @@ Public Class frmExport
             If chkUseDateAsFileName.Checked Then
                 ' Gives month, day, four-digit year, hour, minute and second with no separators:
                 ' 14 digits, then the extension.
-                tcRE.ExportPath = Path.Combine(txtExportPath.Text, Format(GetToday(True), "MMddyyyyhhmmss") & "." & FileExt)
+                tcRE.ExportPath = Path.Combine(txtExportPath.Text, Strings.Format(GetToday(True), "MMddyyyyhhmmss") & "." & FileExt)
             Else
                 tcRE.ExportPath = Path.Combine(txtExportPath.Text, txtFileName.Text & "." & FileExt)
             End If
@@ -272,7 +272,7 @@ Public Class frmExport
                         TableName = csvTableList.CheckedItems.Item(TableIndex)
                         NewFilePath = ""
                         If chkUseDateAsFileName.Checked Then
-                            NewFilePath = Path.Combine(txtExportPath.Text, Format(GetToday(True), "MMddyyyyhhmmss") & "_" & TableName & "." & FileExt)
+                            NewFilePath = Path.Combine(txtExportPath.Text, Strings.Format(GetToday(True), "MMddyyyyhhmmss") & "_" & TableName & "." & FileExt)
                         Else
                             NewFilePath = Path.Combine(txtExportPath.Text, txtFileName.Text & "_" & TableName & "." & FileExt)
                         End If
@@ -296,7 +296,7 @@ Public Class frmExport
                         TableName = xmlTableList.CheckedItems.Item(TableIndex)
                         NewFilePath = ""
                         If chkUseDateAsFileName.Checked Then
-                            NewFilePath = Path.Combine(txtExportPath.Text, Format(GetToday(True), "MMddyyyyhhmmss") & "_" & TableName & "." & FileExt)
+                            NewFilePath = Path.Combine(txtExportPath.Text, Strings.Format(GetToday(True), "MMddyyyyhhmmss") & "_" & TableName & "." & FileExt)
                         Else
                             NewFilePath = Path.Combine(txtExportPath.Text, txtFileName.Text & "_" & TableName & "." & FileExt)
                         End If

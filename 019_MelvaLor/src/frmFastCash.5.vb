@@ -201,7 +201,7 @@ Partial Public Class frmFastCash
             If My.Settings.ShowFavorites = False Then fav1.Visible = False
 
             'Biometric Stuff
-            If BioProvider = BioProvider.DigitalPersona Then
+            If mdlMain.BioProvider = BioProvider.DigitalPersona Then
                 Dim strUseBioFor As String = My.Settings.UseBioFor
                 If strUseBioFor = "Verification" Then
                     BioUse = UseBioAs.Verification
@@ -217,8 +217,8 @@ Partial Public Class frmFastCash
             ' load still runs.
             Try
 
-                If BioProvider = BioProvider.M2SYS Then
-                ElseIf BioProvider = BioProvider.DigitalPersona Then
+                If mdlMain.BioProvider = BioProvider.M2SYS Then
+                ElseIf mdlMain.BioProvider = BioProvider.DigitalPersona Then
                     ' Only the exact text "Freestyle" passes here, unlike the lower-cased checks
                     ' elsewhere; any other value shows the message and closes the program.
                     If My.Settings.FormStyle = "Freestyle" Then

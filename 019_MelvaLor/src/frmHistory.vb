@@ -9,7 +9,7 @@ Partial Public Class frmHistory
     Friend WithEvents lvHistory As System.Windows.Forms.ListView
     Friend WithEvents btnSwitch As System.Windows.Forms.Button
 
-    Private Sub mnuPrintCheckInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuPrintCheckInfo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintCheckInfo.Click
         Try
             ' An empty ReportPrinter setting shows the setup message instead of printing.
             If My.Settings.ReportPrinter <> "" Then
@@ -75,7 +75,7 @@ Partial Public Class frmHistory
             LogError(ex)
         End Try
     End Sub
-    Private Sub btnSwitch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnSwitch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnSwitch.Click
         Try
             Dim td = New PeldaLin.PeldaLinHelper
             td.LoginInfo = GetDataLogin()
@@ -95,7 +95,7 @@ Partial Public Class frmHistory
         End Try
     End Sub
 
-    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub btnAdd_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try
             If lvHistory.SelectedItems.Count > 0 Then
                 Dim f As New frmNote
@@ -133,7 +133,7 @@ Partial Public Class frmHistory
         Companies = 2
     End Enum
 
-    Private Sub mnuTransferCheckTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuTransferCheckTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuTransferCheckTo.Click
         Try
             If IsNothing(lvHistory.SelectedItems(0).Tag) Then Exit Sub
             Dim t As New ZaldaLia.Transaction(DataObject)
@@ -187,7 +187,7 @@ Partial Public Class frmHistory
         End Try
     End Sub
 
-    Private Sub mnuChangeConductor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuChangeConductor_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChangeConductor.Click
         Try
             If lvHistory.SelectedItems.Count > 0 Then
                 Dim t As New ZaldaLia.Transaction(DataObject)
@@ -215,7 +215,7 @@ Partial Public Class frmHistory
         End Try
     End Sub
 
-    Private Sub mnuChangeCheckTypeTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuChangeCheckTypeTo_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuChangeCheckTypeToPersonal.Click, mnuChangeCheckTypeToPayroll.Click, mnuChangeCheckTypeToGovernment.Click, mnuChangeCheckTypeToCorporate.Click, mnuChangeCheckTypeToThirdParty.Click, mnuChangeCheckTypeToOther.Click
         Try
             If lvHistory.SelectedItems.Count > 0 Then
                 ' The clicked menu item's text is used both in the prompt and as the new CheckType
@@ -241,7 +241,7 @@ Partial Public Class frmHistory
         End Try
     End Sub
 
-    Private Sub mnuPrintReceipt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub mnuPrintReceipt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintReceipt.Click
         Try
             If lvHistory.Items.Count > 0 Then
                 PrintReceipt(lvHistory.SelectedItems(0).Tag)

@@ -134,7 +134,7 @@ Partial Public Class frmMakePayment
 
 #End Region
 
-    Private Enum PaymentTypes
+    Private Enum PaymentType
         CreditCard = 1
         ElectronicCheck = 2
         MailedCheck = 3

@@ -9,7 +9,7 @@ Partial Public Class frmMakePayment
 
 #Region " Credit Card Information Events "
 
-    Private Sub txtNewCCNumber_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtNewCCNumber_KeyUp(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles txtNewCCNumber.KeyUp
 
         Me.ActualCCNumber = ""
         If (Me.txtNewCCNumber.Text.Length = 0) Then

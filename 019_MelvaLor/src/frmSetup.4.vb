@@ -499,7 +499,7 @@ Partial Public Class frmSetup
 
             BumpCode *= 256
             lblCurrentCode.Text = EncryptBumpCode("UC-" & GetProductIDValue() & "-" & _
-                                                  DateDiff(DateInterval.Day, "1/1/1995", _
+                                                  DateDiff(DateInterval.Day, #1/1/1995#, _
                                                   Today) & "-" & BumpCode.ToString)
 
         Catch ex As Exception

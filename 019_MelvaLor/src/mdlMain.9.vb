@@ -18,6 +18,7 @@ Partial Module mdlMain
     Public ReleaseFlag As String = ""
     Public LastRegisteredDate As String = ""
     Public HelpURL As String = "http://www.support.example/Support/Help.aspx"
+    Public ELearningURL As String = "http://www.support.example/Support/ELearning.aspx"
     Public TempPath As String = Path.GetTempPath()
     Public strCurrentLocation As String = ""
 
@@ -157,6 +158,13 @@ Partial Module mdlMain
 #End Region
 
 #Region " Themes and windows "
+    ''' <summary>Gives ctl the theme's colours, leaving the casing of its text boxes as it is.</summary>
+    Public Sub SetTheme(ByVal ctl As Control)
+        For Each c As Control In GetControls(ctl)
+            If TypeOf c Is Label Then c.ForeColor = MyTheme.FontColor
+        Next
+    End Sub
+
     Public Sub SetTheme(ByVal ctl As Control, ByVal Casing As CharacterCasing, ByVal RestorePosition As Boolean)
         SetTheme(ctl, Casing, MyTheme, RestorePosition)
     End Sub
@@ -168,7 +176,7 @@ Partial Module mdlMain
     Public Sub SetTheme(ByVal ctl As Control, ByVal Casing As CharacterCasing, ByVal Theme As Theme, ByVal RestorePosition As Boolean)
         If ctl Is Nothing Then Exit Sub
         For Each c As Control In GetControls(ctl)
-            If TypeOf c Is TextBox AndAlso Not TypeOf c Is MaskedTextBox Then CType(c, TextBox).CharacterCasing = Casing
+            If TypeOf c Is TextBox Then CType(c, TextBox).CharacterCasing = Casing
             If TypeOf c Is Label Then c.ForeColor = Theme.FontColor
         Next
         If RestorePosition And TypeOf ctl Is Form Then
@@ -245,6 +253,35 @@ Partial Module mdlMain
 
     Private Sub DoNothing()
     End Sub
+
+    ''' <summary>The customer screen that is open, if one is.</summary>
+    Public ReadOnly Property frmCustomer() As frmCustomers
+        Get
+            Return Application.OpenForms.OfType(Of frmCustomers)().FirstOrDefault
+        End Get
+    End Property
+
+    ''' <summary>The body of the page at URL ("" when it can't be had).</summary>
+    Public Function GetHTTPRequest(ByVal URL As String) As String
+        Try
+            Using web As New Net.WebClient
+                Return web.DownloadString(URL).Trim
+            End Using
+        Catch ex As Exception
+            Return ""
+        End Try
+    End Function
+
+    ''' <summary>
+    ''' A database on another computer needs the store's network module (bump code bit 4); one on
+    ''' this computer does not. A bump code of 0 is the standard edition.
+    ''' </summary>
+    Public Function CheckNetworkDB(ByVal ServerName As String, ByVal BumpCode As Long) As Boolean
+        Dim host As String = ServerName.Split("\"c, ","c)(0).Trim.ToLower
+        If host = "" Or host = "." Or host = "(local)" Or host = "localhost" Or host = "127.0.0.1" Or host = Environment.MachineName.ToLower Then Return True
+        If BumpCode = 0 Then BumpCode = &H3FBF
+        Return (BumpCode And 4) = 4
+    End Function
 #End Region
 
 #Region " Security "
@@ -324,7 +361,7 @@ Partial Module mdlMain
     End Function
 
     ''' <summary>An image from the TWAIN scanner of that name (Nothing when none was scanned).</summary>
-    Public Function ScanExternalImage(ByVal owner As Form, ByVal Scanner As String, ByVal ShowUI As String, ByVal DPI As Integer, ByVal PixelType As Integer) As Image
+    Public Function ScanExternalImage(ByVal owner As Form, ByVal Scanner As String, ByVal ShowUI As String, Optional ByVal DPI As Integer = 100, Optional ByVal PixelType As Integer = TelvoMex.TelvoMexHelper.PixelTypes.Color) As Image
         Try
             owner.Cursor = Cursors.WaitCursor
             Return New TelvoMex.TelvoMexHelper().ScanImage(If(Scanner = "", "None", Scanner), CBool(If(ShowUI = "", "False", ShowUI)), DPI, PixelType)
