@@ -102,6 +102,7 @@ namespace TCProcessor
 		{
 			Success = 0,
 			Failed = 1,
+			ProcessFailed = Failed,
 			Warning = 2,
 			Error = 4
 		}

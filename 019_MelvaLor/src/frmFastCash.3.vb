@@ -153,7 +153,7 @@ Partial Public Class frmFastCash
 #End Region
 
 #Region "Close Form"
-    Private Sub frmMelvaLor_Activated(sender As Object, e As EventArgs)
+    Private Sub frmMelvaLor_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         ' Records this form as the active one each time it gets focus.
         ActiveCtrl = Me
     End Sub
@@ -162,7 +162,7 @@ Partial Public Class frmFastCash
     ''' application. Because of On Error Resume Next, a failing step is skipped and the next one
     ''' still runs. That includes touching a thread or device that is Nothing.
     ''' </summary>
-    Private Sub frmMelvaLor_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs)
+    Private Sub frmMelvaLor_FormClosed(sender As Object, e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
         On Error Resume Next
 
         ' Abort raises ThreadAbortException inside the thread and returns without waiting for the

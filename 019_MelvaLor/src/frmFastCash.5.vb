@@ -13,7 +13,7 @@ Imports TCExtensionClasses.Classes
 Partial Public Class frmFastCash
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
 
-    Private Sub frmMelvaLor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMelvaLor_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             ' DebugPrint returns the time it is given, so each later call logs only the time since
             ' the step before.
@@ -237,7 +237,7 @@ Partial Public Class frmFastCash
                     End If
                 Else
                     ' Any provider other than M2SYS or DigitalPersona is reset to None.
-                    BioProvider = BioProvider.None
+                    mdlMain.BioProvider = BioProvider.None
                     btnScanFinger.Visible = False
                 End If
 
@@ -246,8 +246,8 @@ Partial Public Class frmFastCash
             End Try
             dtStart = DebugPrint("frmMelvaLor.debug", "SetBioProvider", dtStart, Now.Ticks)
 
-            Dim ThisBank As New Bank(DataObject)
-            Dim arrBanks() As Bank = ThisBank.Find
+            Dim ThisBank As New ZaldaLia.Bank(DataObject)
+            Dim arrBanks() As ZaldaLia.Bank = ThisBank.Find
             ' The question comes up only when the bank table is empty and this is the first use.
             If arrBanks.Length = 0 Then
                 If GetDefaults("IsFirstUse") = "True" Then

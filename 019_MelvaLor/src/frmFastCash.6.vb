@@ -104,7 +104,7 @@ Partial Public Class frmFastCash
         End Try
     End Sub
 
-    Private Sub tmrDateTimeUpdate_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tmrDateTimeUpdate_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrDateTimeUpdate.Tick
         Try
             If My.Settings.POSDisplayPort <> "None" Then
                 If AllowPOSTextRefresh = True Then
@@ -249,7 +249,7 @@ Partial Public Class frmFastCash
         Me.Cursor = Cursors.Default
     End Sub
 
-    Private Sub frmMelvaLor_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub frmMelvaLor_Resize(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Resize
         'When size is changed, move the virtual keyboard and maintain its original position:
         If Not IsNothing(Me.virtualKeyboard) Then
             ' Child positions are relative to xlTransaction, so its offset is added. The keyboard

@@ -4,6 +4,7 @@ Partial Class frmFastCash
     Public Sub New()
         MyBase.New()
         InitializeComponent()
+        ClearTransaction()
     End Sub
 
     'Form overrides dispose to clean up the component list.
@@ -495,6 +496,18 @@ Partial Class frmFastCash
         'Help
         Me.RibbonBar12.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnHelp, Me.tbHelp, Me.btnOnlineSupport, Me.btnRequestTechSupport, Me.btnJoinMeeting, Me.btnCheckUpdates, Me.btnRegister, Me.btnMakePayment, Me.btnAbout})
         Me.Bars(Me.RibbonPanel4, Me.RibbonBar12, Me.RibbonBarSpacer4)
+        Me.RibbonBar1.Text = "New"
+        Me.RibbonBar2.Text = "Customers"
+        Me.RibbonBar4.Text = "Scan"
+        Me.RibbonBar3.Text = "Checks"
+        Me.rbVirtualDrawers.Text = "Drawers"
+        Me.RibbonBar5.Text = "User"
+        Me.RibbonBar6.Text = "Setup"
+        Me.RibbonBar8.Text = "Lists"
+        Me.RibbonBar9.Text = "Reports"
+        Me.RibbonBar10.Text = "Deposit Slips"
+        Me.RibbonBar11.Text = "Tax Reports"
+        Me.RibbonBar12.Text = "Help"
         Me.RibbonBarSpacer.Text = ""
         Me.RibbonBarSpacer2.Text = ""
         Me.RibbonBarSpacer3.Text = ""
@@ -512,7 +525,7 @@ Partial Class frmFastCash
         Me.configButtonAbout.Text = "About"
         Me.RibbonControl1.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuFile, Me.rbHome, Me.rbTools, Me.rbReports, Me.rbHelp, Me.QatCustomizeItem1, Me.configButtonTheme, Me.configButtonAbout})
         Me.RibbonControl1.Dock = System.Windows.Forms.DockStyle.Top
-        Me.RibbonControl1.Height = 140
+        Me.RibbonControl1.Height = 160
         '
         'navLeft: today's figures for checks, sales, gold and loans, and the favourites
         '
@@ -646,6 +659,8 @@ Partial Class frmFastCash
         Me.SuperTabControlPanel7.Controls.Add(Me.navExport)
         y = Me.Fields(Me.SuperTabControlPanel7, 290, 300, 110, 230, Me.Label25, Me.dt1, Me.Label26, Me.dt2, Me.Label59, Me.txtExportPath, Me.Label27, Me.txtFileName)
         Me.btnLocateExportDir.Text = "..."
+        Me.Label25.Text = "Start Date:"
+        Me.Label26.Text = "End Date:"
         Me.btnLocateExportDir.SetBounds(635, Me.txtExportPath.Top, 30, Me.txtExportPath.Height)
         Me.SuperTabControlPanel7.Controls.Add(Me.btnLocateExportDir)
         Me.Stack(Me.SuperTabControlPanel7, 400, y, 230, Me.chkUseDateAsFileName, Me.btnExport, Me.pExport)
@@ -756,7 +771,7 @@ Partial Class frmFastCash
         For Each bar As DevComponents.DotNetBar.RibbonBar In RibbonBars
             Dim count As Integer = CountItems(bar.Items)
             Dim width As Integer = If(count = 0, 6, 125 * CInt(Math.Ceiling(count / 3)))
-            bar.SetBounds(x, 2, width, 106)
+            bar.SetBounds(x, 2, width, 124)
             bar.Anchor = System.Windows.Forms.AnchorStyles.Top Or System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Left
             Panel.Controls.Add(bar)
             x += width + 3

@@ -32,7 +32,7 @@ Partial Module mdlMain
             If New frmCashDrawer().ShowDialog() <> DialogResult.OK Then Exit Sub
         End If
 
-        frmMelvaLor = New frmFastCash
+        frmMelvaLor = My.Forms.frmFastCash
         Application.Run(frmMelvaLor)
     End Sub
 

@@ -245,6 +245,11 @@ Partial Module mdlMain
         Application.Restart()
     End Sub
 
+    ''' <summary>Backs the data up now, in the progress window (frmProgress runs the backup on Load).</summary>
+    Public Sub BackupData()
+        Call New frmProgress().ShowDialog()
+    End Sub
+
     Public Sub ForceShutDown(ByVal frm As Form)
         DisableShutdownPrompts = True
         frm.Close()
