@@ -674,14 +674,14 @@ Partial Public Class frmCustomerWizard
                 ' The images go on the customer, or on the officer's company record for a company.
                 Dim ci As Object = If(optIndividual.Checked, CObj(Customer), CObj(Company))
                 If bTookPicture Then
-                    If My.Settings.ImageStoringType = 0 Or Not My.Settings.BackupFSIncludeCustomerPictures Then
+                    If My.Settings.ImageStoringType = 0 Or Not CBool(My.Settings.BackupFSIncludeCustomerPictures) Then
                         ci.Picture = picPicture.Image
                     Else
                         ci.PicturePath = SaveImageToFileStore(ImageTypes.CustomerPicture, Imaging.ImageFormat.Jpeg, ci, picPicture.Image, "")
                     End If
                 End If
                 If bScannedID Then
-                    If My.Settings.ImageStoringType = 0 Or Not My.Settings.BackupFSIncludeCustomerIDs Then
+                    If My.Settings.ImageStoringType = 0 Or Not CBool(My.Settings.BackupFSIncludeCustomerIDs) Then
                         ci.AdditionalImage1 = picExternal.Image
                     Else
                         ci.AdditionalImage1Path = SaveImageToFileStore(ImageTypes.CustomerID, Imaging.ImageFormat.Jpeg, ci, picExternal.Image, "")

@@ -585,7 +585,7 @@ Partial Public Class frmFastCash
     ''' <summary>Every 10 seconds: whether the serial check scanner still answers.</summary>
     Private Sub tmrCheckSTX_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrCheckSTX.Tick
         ExcellaSTXPresent = IsScannerInitialized AndAlso Not IsNothing(ChkReader)
-        btnScanCheck.Enabled = ExcellaSTXPresent OrElse Not My.Settings.UseRS232
+        btnScanCheck.Enabled = ExcellaSTXPresent OrElse Not CBool(My.Settings.UseRS232)
     End Sub
 
     ''' <summary>Every 20 minutes with PreloadData: reads the customer list once on its own thread so later searches are quick.</summary>

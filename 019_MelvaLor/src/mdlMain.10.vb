@@ -9,6 +9,7 @@ Partial Module mdlMain
     Public Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
+        My.User.InitializeWithWindowsUser()
 
         ApplicationPath = Application.StartupPath
         CommonDataPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CyviNia", "MelvaLor")
@@ -63,8 +64,10 @@ Partial Module mdlMain
     ''' </summary>
     Private Function LoadStore() As Boolean
         Dim loc As New ZaldaLia.Location(DataObject)
-        strCurrentLocation = GetCurrentLocation()
-        If strCurrentLocation = "" Then strCurrentLocation = GetFirstLocation()
+        If loc.GetLocations() IsNot Nothing Then
+            strCurrentLocation = GetCurrentLocation()
+            If strCurrentLocation = "" Then strCurrentLocation = GetFirstLocation()
+        End If
         If strCurrentLocation = "" Then
             loc.CompanyName = My.Application.Info.CompanyName
             loc.IsCorporate = True
@@ -105,6 +108,8 @@ Partial Module mdlMain
         ElseIf code.Trim = "" Or code.Trim.ToUpper = "DEMO" Then
             IsDEMO = True
             ValidateDemo(Nothing)
+            ' ValidateDemo sets the demo's expiry on the store (AddParams); it is kept for the next start.
+            StoreLocation.Update()
         Else
             Dim license As New TCLicense.TCLicenseHelper
             Dim product As Integer = If(StoreLocation.MelvaLorVersion = 1, 26533, 16533)

@@ -170,8 +170,8 @@ Partial Module mdlMain
     End Sub
 
     ''' <summary>
-    ''' Gives the text boxes of ctl the casing, its labels the theme's font colour, and, for a form
-    ''' with RestorePosition, the place and size SaveTheme kept.
+    ''' Gives the text boxes of ctl the casing, its labels the theme's font colour, and, for a
+    ''' sizable form with RestorePosition, the size SaveTheme kept.
     ''' </summary>
     Public Sub SetTheme(ByVal ctl As Control, ByVal Casing As CharacterCasing, ByVal Theme As Theme, ByVal RestorePosition As Boolean)
         If ctl Is Nothing Then Exit Sub
@@ -180,19 +180,13 @@ Partial Module mdlMain
             If TypeOf c Is Label Then c.ForeColor = Theme.FontColor
         Next
         If RestorePosition And TypeOf ctl Is Form Then
-            Dim place As String = GetDefaults(ctl.Name & ".Location")
             Dim size As String = GetDefaults(ctl.Name & ".Size")
-            If place <> "" Then
-                CType(ctl, Form).StartPosition = FormStartPosition.Manual
-                ctl.Location = CType(New PointConverter().ConvertFromInvariantString(place), Point)
-            End If
             If size <> "" AndAlso CType(ctl, Form).FormBorderStyle = FormBorderStyle.Sizable Then ctl.Size = CType(New SizeConverter().ConvertFromInvariantString(size), Size)
         End If
     End Sub
 
     Public Sub SaveTheme(ByVal frm As Form)
         If frm.WindowState <> FormWindowState.Normal Then Exit Sub
-        SaveDefaults(frm.Name & ".Location", New PointConverter().ConvertToInvariantString(frm.Location))
         SaveDefaults(frm.Name & ".Size", New SizeConverter().ConvertToInvariantString(frm.Size))
     End Sub
 

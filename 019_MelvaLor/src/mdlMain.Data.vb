@@ -65,6 +65,10 @@ Partial Module mdlMain
     ''' </summary>
     Public Sub SaveConfig(ByVal Key As String, ByVal Value As Object)
         My.Settings(Key) = CStr(Value)
+        ' Mono writes a user setting that was never set as empty, so every one is set before saving.
+        For Each setting As Configuration.SettingsProperty In My.Settings.Properties
+            If setting.Attributes.ContainsKey(GetType(Configuration.UserScopedSettingAttribute)) Then My.Settings(setting.Name) = My.Settings(setting.Name)
+        Next
         My.Settings.Save()
     End Sub
 
