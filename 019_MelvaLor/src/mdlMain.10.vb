@@ -9,8 +9,14 @@ Partial Module mdlMain
     Public Sub Main()
         Application.EnableVisualStyles()
         Application.SetCompatibleTextRenderingDefault(False)
-        My.User.InitializeWithWindowsUser()
+        If Not StartUp() Then Exit Sub
+        frmMelvaLor = My.Forms.frmFastCash
+        Application.Run(frmMelvaLor)
+    End Sub
 
+    ''' <summary>Everything before the main window; False when the user or the licence stops the start.</summary>
+    Friend Function StartUp() As Boolean
+        My.User.InitializeWithWindowsUser()
         ApplicationPath = Application.StartupPath
         CommonDataPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CyviNia", "MelvaLor")
         Directory.CreateDirectory(CommonDataPath)
@@ -19,23 +25,21 @@ Partial Module mdlMain
         NortaVia = New NortaVia.NortaViaHelper
         TCDebug.Debugging.DebugMode = My.Settings.DebugMode.ToLower = "true"
 
-        If Not ConnectToDatabase() Then Exit Sub
-        If Not LoadStore() Then Exit Sub
-        If Not CheckLicence() Then Exit Sub
+        If Not ConnectToDatabase() Then Return False
+        If Not LoadStore() Then Return False
+        If Not CheckLicence() Then Return False
 
         CreateDummyData()
         UpdateLatestData()
         SetupMasterCardDefaults()
         Call New ZaldaLia.Drawer(DataObject).CloseAllDrawersBeforeToday()
 
-        If Not LogOn() Then Exit Sub
+        If Not LogOn() Then Return False
         If StoreLocation.DrawerCount > 0 And CheckSystemAccess(2) Then
-            If New frmCashDrawer().ShowDialog() <> DialogResult.OK Then Exit Sub
+            If New frmCashDrawer().ShowDialog() <> DialogResult.OK Then Return False
         End If
-
-        frmMelvaLor = My.Forms.frmFastCash
-        Application.Run(frmMelvaLor)
-    End Sub
+        Return True
+    End Function
 
     ''' <summary>
     ''' Connects with the login of the settings; while there is none, or it fails, the database

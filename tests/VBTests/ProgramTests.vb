@@ -1,0 +1,103 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
+
+''' <summary>
+''' The program started by its own start-up (mdlMain.StartUp) on SQL Server's stand-in, with the
+''' settings the database setup leaves for it, on a new database: a demo's first day.
+''' </summary>
+Public Class StartedProgram
+    Public ReadOnly Started As Boolean
+    Public ReadOnly Errors As New List(Of String)
+    Private WithEvents Watchdog As New Timer With {.Interval = 200}
+
+    Public Sub New()
+        Dim db As New MelvaLorDatabase
+        Dim options As New ZaldaLia.SystemOptions(db.Data)
+        options.DisableLoginScreen = True
+        options.Update()
+
+        Dim crypt As New NortaVia.NortaViaHelper
+        With MelvaLor.My.MySettings.Default
+            .Item("FCVal4") = ""
+            .Item("FCVal5") = "0"
+            .Item("Server") = "MelvaLor"
+            .Item("Database") = "MelvaLor"
+            .Item("UserName") = crypt.Encrypt3DES("melvalor")
+            .Item("Password") = crypt.Encrypt3DES("melvalor")
+            .Item("DatabaseVersion") = "5"
+            .Item("UseDSN") = "True"
+            .Item("ConnectionString") = db.Data.LoginInfo.ConnectionString
+            .Item("ShowTips") = "False"
+        End With
+        Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
+        Watchdog.Start()
+        Started = MelvaLor.mdlMain.StartUp()
+    End Sub
+
+    ''' <summary>Closes the dialogs a screen opens on its own; the error screen counts as a failure.</summary>
+    Private Sub Watchdog_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Watchdog.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If TypeOf f Is MelvaLor.frmNewError Then
+                Errors.Add(CType(f, MelvaLor.frmNewError).lblError.Text & ": " & CType(f, MelvaLor.frmNewError).txtError.Text)
+                f.DialogResult = DialogResult.OK
+            ElseIf f.Modal Then
+                f.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+End Class
+
+Public Class ProgramTests
+    Implements IClassFixture(Of StartedProgram)
+    Private ReadOnly Program As StartedProgram
+
+    Public Sub New(ByVal program As StartedProgram)
+        Me.Program = program
+    End Sub
+
+    <Fact>
+    Public Sub ANewInstallStartsAsADemoIntoTheMainWindow()
+        Assert.True(Program.Started)
+        Assert.True(MelvaLor.mdlMain.IsDEMO)
+        Dim expires As Date = CDate(New NortaVia.NortaViaHelper().Decrypt3DES(MelvaLor.mdlMain.StoreLocation.AddParams))
+        Assert.Equal(Today.AddDays(14), expires)
+        Assert.Equal("Administrator", MelvaLor.mdlMain.UserSecurity.UserName)
+
+        Dim main As MelvaLor.frmFastCash = MelvaLor.My.MyProject.Forms.frmFastCash
+        MelvaLor.mdlMain.frmMelvaLor = main
+        main.Show()
+        Application.DoEvents()
+        Assert.True(main.RibbonControl1.Visible)
+        Assert.True(main.txtFirstName.Visible)
+        Assert.True(main.lvTransactions.Visible)
+        MelvaLor.mdlMain.DisableShutdownPrompts = True
+        main.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub EveryScreenOpens()
+        Assert.True(Program.Started)
+        MelvaLor.mdlMain.frmMelvaLor = MelvaLor.My.MyProject.Forms.frmFastCash
+        Dim failed As New List(Of String), opened As Integer
+        For Each t As Type In GetType(MelvaLor.frmFastCash).Assembly.GetTypes
+            If Not GetType(Form).IsAssignableFrom(t) OrElse t.IsAbstract OrElse t.GetConstructor(Type.EmptyTypes) Is Nothing Then Continue For
+            Program.Errors.Clear()
+            Try
+                Using f As Form = CType(Activator.CreateInstance(t), Form)
+                    f.Show()
+                    Application.DoEvents()
+                    f.Close()
+                End Using
+                opened += 1
+            Catch ex As Exception
+                failed.Add(t.Name & ": " & ex.ToString)
+            End Try
+            If Program.Errors.Count > 0 Then failed.Add(t.Name & ": " & String.Join(" | ", Program.Errors))
+        Next
+        Assert.True(failed.Count = 0, String.Join(vbNewLine & vbNewLine, failed))
+        Assert.True(opened > 50, opened & " screens opened")
+    End Sub
+End Class
