@@ -46,6 +46,23 @@ Public Class DatabaseTests
     End Sub
 
     <Fact>
+    Public Sub ABackupIsMadeAndImportedBack()
+        Dim c As New ZaldaLia.Customer(data) With {.FirstName = "Teodoro", .LastName = "Backupson"}
+        c.AddNew()
+        Dim folder = IO.Path.Combine(IO.Path.GetTempPath, "backup-" & Guid.NewGuid.ToString)
+        Dim backup As New TCBackup.TCBackupHelper(data) With {.DestinationPath = folder}
+        backup.Backup(New String() {}, New String() {})
+        Assert.False(backup.CancelBackup)
+        Assert.True(IO.File.Exists(IO.Path.Combine(folder, "customers.xml")) Or IO.File.Exists(IO.Path.Combine(folder, "Customers.xml")))
+
+        data.ExecuteNonQuery(data.GetConnectionString, "UPDATE Customers SET CustomerLast = @p0 WHERE CustomerID = @p1", New Object() {"Changed", c.UID})
+        backup.Import(folder)
+        Assert.False(backup.CancelBackup)
+        Assert.Equal("Backupson", New ZaldaLia.Customer(data).GetCustomer(c.UID).LastName)
+        IO.Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
     Public Sub SavesFindsAndUpdatesACustomer()
         Dim c As New ZaldaLia.Customer(data) With {.FirstName = "Maria", .LastName = "Quintero", .City = "Austin", .DOB = "3/7/1980"}
         c.AddNew()

@@ -15,9 +15,17 @@ Public Class WebServiceTests
 
     <Fact>
     Public Sub OFACFlagsANameOnTheWatchListAndNotOneThatIsNot()
+        Dim service As New MelvaLor.CheckGuard1.CheckGuard With {.Url = BaseUrl & "checkguard.asmx"}
         Dim store As New Location With {.UID = "STORE1"}
-        Assert.True(CheckGuard().CheckOFACQuick("Boris", "Listedman", store))
-        Assert.False(CheckGuard().CheckOFACQuick("Jane", "Sample", store))
+        Assert.True(service.CheckOFACQuick("Boris", "Listedman", store))
+        Assert.False(service.CheckOFACQuick("Jane", "Sample", store))
+    End Sub
+
+    <Fact>
+    Public Sub ARentalRenewalIsRefused()
+        MelvaLor.mdlMain.StoreLocation = New ZaldaLia.Location(Nothing) With {.UID = "STORE1", .AccountNumber = "A1"}
+        MelvaLor.mdlMain.CorporateLocation = MelvaLor.mdlMain.StoreLocation
+        Assert.True(MelvaLor.mdlMain.GetExpirationDate() < Today)
     End Sub
 
     <Fact>
