@@ -55,6 +55,7 @@ Public Class TCPrintHelper
 
     ''' <summary>The report files (*.rpt) in a folder, as FolderPath\name; none when it is missing.</summary>
     Public Function EnumerateReports(ByVal FolderPath As String) As String()
+        If Not Directory.Exists(FolderPath) Then FolderPath = FolderPath.Replace("\"c, Path.DirectorySeparatorChar)
         If Not Directory.Exists(FolderPath) Then Return New String() {}
         Dim files() As String = Directory.GetFiles(FolderPath, "*.rpt")
         Array.Sort(files, StringComparer.OrdinalIgnoreCase)

@@ -37,6 +37,17 @@ Public Class Product
         If Not ok Then Throw data.LastDataError.GetException
     End Sub
 
+    Public Sub Update()
+        Dim ok As Boolean = data.ExecuteNonQuery(data.GetConnectionString, _
+            "UPDATE Products SET SKU = @p1, ProductName = @p2, Description = @p3, Price = @p4, ExtPrice = @p5, Taxable = @p6, MinimumAge = @p7 WHERE UID = @p0", _
+            New Object() {strUID, SKU, Name, Description, Price, ExtPrice, If(Taxable, 1, 0), MinimumAge})
+        If Not ok Then Throw data.LastDataError.GetException
+    End Sub
+
+    Public Sub Delete()
+        If Not data.ExecuteNonQuery(data.GetConnectionString, "DELETE FROM Products WHERE UID = @p0", New Object() {strUID}) Then Throw data.LastDataError.GetException
+    End Sub
+
     ''' <summary>Returns Nothing when no product has this UID.</summary>
     Public Function GetProduct(ByVal ProductUID As String) As Product
         Return First(Read("SELECT * FROM Products WHERE UID = @p0", New Object() {ProductUID}))

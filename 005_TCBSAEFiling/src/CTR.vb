@@ -17,7 +17,7 @@ Public Class CTR
     ''' </summary>
     Public CommonDataPath As String = Path.Combine(
        Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData),
-       "CyviNia\" & Application.ProductName)
+       "CyviNia", Application.ProductName)
     Private StoreLocation As ZaldaLia.Location
 #End Region
 
@@ -577,7 +577,7 @@ Public Class CTR
                 Dim ProcessToLaunch As New Process()
                 ' Opens Explorer on the output folder once the file is closed.
                 ProcessToLaunch.StartInfo = New ProcessStartInfo("explorer.exe", Path.GetDirectoryName(OutFileName))
-                ProcessToLaunch.Start()
+                If Environment.OSVersion.Platform = PlatformID.Win32NT Then ProcessToLaunch.Start()
                 ' LineCount is the number of customer-days reported.
                 MessageBox.Show("Number of forms processed: " & LineCount & ".", "Export Complete", MessageBoxButtons.OK, MessageBoxIcon.Information)
             Else

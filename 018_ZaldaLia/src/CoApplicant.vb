@@ -13,6 +13,8 @@ Imports PeldaLin
             Return strUID
         End Get
     End Property
+    ''' <summary>The customer (loan applicant) this co-applicant applies with.</summary>
+    Public Property ReferenceUID As String = ""
     Public Property FirstName As String = ""
     Public Property LastName As String = ""
     Public Property Address1 As String = ""
@@ -51,14 +53,15 @@ Imports PeldaLin
         DirDown = 2
     End Enum
 
-    Private Shared ReadOnly Columns() As String = {"FirstName", "LastName", "Address1", "Address2", "City", "State", "ZipCode", "HomePhone", "WorkPhone", "CellPhone", "Email", "IDNumber", "IDType", "IDIssuedBy", "IDExpireDate", "DOB", "SSN", "Sex", "HomeOwnership", "HomePayment", "HomeLength"}
+    Private Shared ReadOnly Columns() As String = {"FirstName", "LastName", "Address1", "Address2", "City", "State", "ZipCode", "HomePhone", "WorkPhone", "CellPhone", "Email", "IDNumber", "IDType", "IDIssuedBy", "IDExpireDate", "DOB", "SSN", "Sex", "HomeOwnership", "HomePayment", "HomeLength", "ReferenceUID"}
     Private Function Values() As Object()
-        Return New Object() {FirstName, LastName, Address1, Address2, City, State, ZipCode, HomePhone, WorkPhone, CellPhone, Email, IDNumber, IDType, IDIssuedBy, IDExpireDate, DOB, SSN, CInt(Sex), CInt(HomeOwnership), HomePayment, HomeLength}
+        Return New Object() {FirstName, LastName, Address1, Address2, City, State, ZipCode, HomePhone, WorkPhone, CellPhone, Email, IDNumber, IDType, IDIssuedBy, IDExpireDate, DOB, SSN, CInt(Sex), CInt(HomeOwnership), HomePayment, HomeLength, ReferenceUID}
     End Function
 
     Private Function Load(ByVal row As DataRow) As CoApplicant
         Dim c As New CoApplicant(data)
         c.strUID = Text(row, "UID")
+        c.ReferenceUID = Text(row, "ReferenceUID")
         c.FirstName = Text(row, "FirstName")
         c.LastName = Text(row, "LastName")
         c.Address1 = Text(row, "Address1")
@@ -87,6 +90,16 @@ Imports PeldaLin
         Dim found As DataRowCollection = Rows(data, "SELECT * FROM CoApplicant WHERE UID = @p0", New Object() {UID})
         If found.Count = 0 Then Throw New ApplicationException("Co-applicant does not exist!")
         Return Load(found(0))
+    End Function
+
+    ''' <summary>The customer's co-applicants.</summary>
+    Public Function GetCoApplicants(ByVal ReferenceUID As String) As CoApplicant()
+        Dim found As DataRowCollection = Rows(data, "SELECT * FROM CoApplicant WHERE ReferenceUID = @p0 AND Active = 1", New Object() {ReferenceUID})
+        Dim result(found.Count - 1) As CoApplicant
+        For i As Integer = 0 To found.Count - 1
+            result(i) = Load(found(i))
+        Next
+        Return result
     End Function
 
     ''' <summary>

@@ -67,6 +67,16 @@ Imports PeldaLin
         Return Load(found(0))
     End Function
 
+    ''' <summary>The employers of a customer or co-applicant.</summary>
+    Public Function GetEmployers(ByVal ReferenceUID As String) As Employer()
+        Dim found As DataRowCollection = Rows(data, "SELECT * FROM Employer WHERE ReferenceUID = @p0 AND Active = 1", New Object() {ReferenceUID})
+        Dim result(found.Count - 1) As Employer
+        For i As Integer = 0 To found.Count - 1
+            result(i) = Load(found(i))
+        Next
+        Return result
+    End Function
+
     Public Function Find(ByVal MaxRecords As Integer) As Employer()
         Dim found As DataRowCollection = FindRows(data, "Employer", _
             New String() {"CompanyName", "Address1", "City", "State", "ZipCode", "OfficePhone", "OfficeFax"}, _

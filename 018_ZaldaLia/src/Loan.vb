@@ -134,6 +134,16 @@ Imports PeldaLin
         Return Load(found(0))
     End Function
 
+    ''' <summary>The customer's loans, newest first.</summary>
+    Public Function GetLoans(ByVal CustomerUID As String) As Loan()
+        Dim found As DataRowCollection = Rows(data, "SELECT * FROM Loan WHERE CustomerUID = @p0 AND Active = 1 ORDER BY LoanDate DESC", New Object() {CustomerUID})
+        Dim result(found.Count - 1) As Loan
+        For i As Integer = 0 To found.Count - 1
+            result(i) = Load(found(i))
+        Next
+        Return result
+    End Function
+
     ''' <summary>
     ''' Loans by number (start of it), and by start date, end date, type and status when set.
     ''' </summary>

@@ -70,6 +70,16 @@ Imports PeldaLin
                              New Object() {strUID, UserName, CInt(UserType), Reports})
     End Sub
 
+    ''' <summary>Writes this user's name, type and hidden reports back to its row.</summary>
+    Public Sub Update()
+        data.ExecuteNonQuery(data.GetConnectionString, "UPDATE Security SET UserName = @p0, UserType = @p1, Reports = @p2 WHERE UID = @p3", _
+                             New Object() {UserName, CInt(UserType), Reports, strUID})
+    End Sub
+
+    Public Sub Delete()
+        data.ExecuteNonQuery(data.GetConnectionString, "DELETE FROM Security WHERE UID = @p0", New Object() {strUID})
+    End Sub
+
     Public Sub New(ByVal DataObject As PeldaLinHelper)
         data = DataObject
     End Sub

@@ -51,31 +51,40 @@ Imports PeldaLin
         Return New Object() {VIN, Year, Make, Model, Body, InteriorColor, ExteriorColor, Mileage, Features, TagNumber, Notes, TitleImageS1Path, TitleImageS2Path, binTitleS1, binTitleS2}
     End Function
 
+    Private Function Load(ByVal row As DataRow) As Vehicle
+        Dim v As New Vehicle(data)
+        v.strUID = Text(row, "UID")
+        v.VIN = Text(row, "VIN")
+        v.Year = Text(row, "Year")
+        v.Make = Text(row, "Make")
+        v.Model = Text(row, "Model")
+        v.Body = Text(row, "Body")
+        v.InteriorColor = Text(row, "InteriorColor")
+        v.ExteriorColor = Text(row, "ExteriorColor")
+        v.Mileage = Text(row, "Mileage")
+        v.Features = Text(row, "Features")
+        v.TagNumber = Text(row, "TagNumber")
+        v.Notes = Text(row, "Notes")
+        v.TitleImageS1Path = Text(row, "TitleImageS1Path")
+        v.TitleImageS2Path = Text(row, "TitleImageS2Path")
+        v.binTitleS1 = Bytes(row, "TitleImageS1")
+        v.binTitleS2 = Bytes(row, "TitleImageS2")
+        Return v
+    End Function
+
+    Public Function GetVehicle(ByVal UID As String) As Vehicle
+        Dim found As DataRowCollection = Rows(data, "SELECT * FROM Vehicle WHERE UID = @p0", New Object() {UID})
+        If found.Count = 0 Then Throw New ApplicationException("Vehicle does not exist!")
+        Return Load(found(0))
+    End Function
+
     Public Function Find(ByVal MaxRecords As Integer) As Vehicle()
         Dim found As DataRowCollection = FindRows(data, "Vehicle", _
             New String() {"VIN", "Year", "Make", "Model", "Body", "ExteriorColor"}, _
             New String() {VIN, Year, Make, Model, Body, ExteriorColor}, "Active = 1", "VIN", MaxRecords)
         Dim result(found.Count - 1) As Vehicle
         For i As Integer = 0 To found.Count - 1
-            Dim v As New Vehicle(data)
-            Dim row As DataRow = found(i)
-            v.strUID = Text(row, "UID")
-            v.VIN = Text(row, "VIN")
-            v.Year = Text(row, "Year")
-            v.Make = Text(row, "Make")
-            v.Model = Text(row, "Model")
-            v.Body = Text(row, "Body")
-            v.InteriorColor = Text(row, "InteriorColor")
-            v.ExteriorColor = Text(row, "ExteriorColor")
-            v.Mileage = Text(row, "Mileage")
-            v.Features = Text(row, "Features")
-            v.TagNumber = Text(row, "TagNumber")
-            v.Notes = Text(row, "Notes")
-            v.TitleImageS1Path = Text(row, "TitleImageS1Path")
-            v.TitleImageS2Path = Text(row, "TitleImageS2Path")
-            v.binTitleS1 = Bytes(row, "TitleImageS1")
-            v.binTitleS2 = Bytes(row, "TitleImageS2")
-            result(i) = v
+            result(i) = Load(found(i))
         Next
         Return result
     End Function

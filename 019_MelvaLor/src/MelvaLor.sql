@@ -473,6 +473,7 @@ GO
 DROP TABLE IF EXISTS CoApplicant;
 CREATE TABLE CoApplicant (
     UID citext NOT NULL PRIMARY KEY DEFAULT gen_random_uuid(),
+    ReferenceUID citext NOT NULL DEFAULT '',
     FirstName citext NOT NULL DEFAULT '',
     LastName citext NOT NULL DEFAULT '',
     Address1 citext NOT NULL DEFAULT '',
@@ -501,6 +502,9 @@ GO
 DROP TABLE IF EXISTS LoanReference;
 CREATE TABLE LoanReference (
     UID citext NOT NULL PRIMARY KEY DEFAULT gen_random_uuid(),
+    ReferenceUID citext NOT NULL DEFAULT '',
+    Relationship citext NOT NULL DEFAULT '',
+    CellPhone citext NOT NULL DEFAULT '',
     FirstName citext NOT NULL DEFAULT '',
     LastName citext NOT NULL DEFAULT '',
     Address1 citext NOT NULL DEFAULT '',
@@ -592,5 +596,36 @@ DROP TABLE IF EXISTS Fingerprints;
 CREATE TABLE Fingerprints (
     CustomerUID citext NOT NULL PRIMARY KEY,
     FingerprintTemplate citext NOT NULL DEFAULT ''
+);
+GO
+DROP TABLE IF EXISTS GoldPurchases;
+CREATE TABLE GoldPurchases (
+    UID citext NOT NULL PRIMARY KEY DEFAULT gen_random_uuid(),
+    PurchaseNo int NOT NULL DEFAULT 0,
+    CustomerID citext NOT NULL DEFAULT '',
+    LocationID citext NOT NULL DEFAULT '',
+    DrawerID citext NOT NULL DEFAULT '',
+    UserName citext NOT NULL DEFAULT '',
+    Status int NOT NULL DEFAULT 0,
+    PurchaseDate timestamp(3) NOT NULL DEFAULT localtimestamp(3),
+    Total numeric(19,4) NOT NULL DEFAULT 0
+);
+GO
+DROP TABLE IF EXISTS GoldPurchaseItems;
+CREATE TABLE GoldPurchaseItems (
+    UID citext NOT NULL PRIMARY KEY DEFAULT gen_random_uuid(),
+    PurchaseUID citext NOT NULL DEFAULT '',
+    Metal citext NOT NULL DEFAULT '',
+    Quantity int NOT NULL DEFAULT 0,
+    Description citext NOT NULL DEFAULT '',
+    Carats citext NOT NULL DEFAULT '',
+    Grams numeric(19,4) NOT NULL DEFAULT 0,
+    Ounces numeric(19,4) NOT NULL DEFAULT 0,
+    Diameter citext NOT NULL DEFAULT '',
+    Depth citext NOT NULL DEFAULT '',
+    DiamondType citext NOT NULL DEFAULT '',
+    Cut citext NOT NULL DEFAULT '',
+    Promotion citext NOT NULL DEFAULT '',
+    Value numeric(19,4) NOT NULL DEFAULT 0
 );
 GO

@@ -879,6 +879,7 @@ Partial Class ctlGoldXChange
         Me.lvItems.Name = "lvItems"
         Me.lvItems.UseCompatibleStateImageBehavior = False
         Me.lvItems.View = System.Windows.Forms.View.Details
+        Me.lvItems.ContextMenuStrip = Me.ContextMenuStrip2
         '
         'colQty
         '

@@ -19,8 +19,25 @@ Public Class ctlGoldXChange
     Public Customer As GXAPI.Customer
     Dim bNameChanged As Boolean = True
 
-    Public Sub ClearAllSales()
+    ''' <summary>The number of the last purchase saved here, offered when a receipt is reprinted or a purchase voided.</summary>
+    Dim LastPurchaseNo As Long = 0
 
+    ''' <summary>Starts a new purchase: no customer, no items, every item tab emptied.</summary>
+    Public Sub ClearAllSales()
+        Try
+            Customer = Nothing
+            txtFirstName.ResetText()
+            txtLastName.ResetText()
+            bNameChanged = True
+            lvItems.Items.Clear()
+            For Each tab As TabPage In tbItems.TabPages
+                ClearItem(tab)
+            Next
+            CalculatePayout()
+            txtFirstName.Focus()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
     End Sub
 
     ''' <summary>
@@ -162,6 +179,18 @@ Public Class ctlGoldXChange
 
                 SetTransactionData()
             End If
+            bNameChanged = False
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    ''' <summary>Makes the customer with this UID the one the items are bought from (a results link picked on the gold panel).</summary>
+    Public Sub SetCustomer(ByVal CustomerUID As String)
+        Try
+            Customer = New GXAPI.Customer(DataObject).GetCustomer(CustomerUID)
+            If IsNothing(Customer) Then Exit Sub
+            SetTransactionData()
             bNameChanged = False
         Catch ex As Exception
             LogError(ex)
@@ -346,6 +375,212 @@ Public Class ctlGoldXChange
 
 
     Private Sub btnClear_Click(sender As Object, e As EventArgs) Handles btnClear.Click
-
+        ClearAllSales()
     End Sub
+
+    Private Sub txtName_TextChanged(sender As Object, e As EventArgs) Handles txtFirstName.TextChanged, txtLastName.TextChanged
+        bNameChanged = True
+    End Sub
+
+#Region " Items "
+
+    ''' <summary>Empties the fields of one item tab.</summary>
+    Private Sub ClearItem(ByVal tab As TabPage)
+        For Each c As Control In tab.Controls
+            If TypeOf c Is NumericUpDown Then
+                CType(c, NumericUpDown).Value = CType(c, NumericUpDown).Minimum
+            ElseIf TypeOf c Is TextBox Or TypeOf c Is ComboBox Then
+                c.ResetText()
+            End If
+        Next
+    End Sub
+
+    ''' <summary>
+    ''' The payout is the sum of the lines' values, each the quantity times the value of one piece;
+    ''' for example 2 x $150.00 and 1 x $40.00 pay out $340.00.
+    ''' </summary>
+    Private Function CalculatePayout() As Double
+        Dim total As Double = 0
+        For Each itm As ListViewItem In lvItems.Items
+            total += Unformat(itm.SubItems(colValue.Index).Text)
+        Next
+        lblTotalPayout.Text = total.ToString("C2")
+        Return total
+    End Function
+
+    ''' <summary>
+    ''' Adds the item of the tab whose Add button was pressed as a line of lvItems, its metal in Tag.
+    ''' A line needs a value; grams give the troy ounces (31.1034768 g each).
+    ''' </summary>
+    Private Sub btnAddItem_Click(sender As Object, e As EventArgs) Handles btnAddItem.Click, ButtonX2.Click, ButtonX4.Click, ButtonX6.Click
+        Try
+            Dim tab As TabPage = CType(CType(sender, Control).Parent, TabPage)
+            Dim qty As NumericUpDown = txtGQty, grams As NumericUpDown = txtGGrams, value As TextBox = txtGValue, description As TextBox = txtGDescription, promotion As ComboBox = cboGPromotion
+            Dim carats As String = cboGCarats.Text
+            If tab Is tbSilver Then
+                qty = txtSQty : grams = txtSGrams : value = txtSValue : description = txtSDescription : promotion = cboSPromotion : carats = ""
+            ElseIf tab Is tbPlatinum Then
+                qty = txtPQty : grams = txtPGrams : value = txtPValue : description = txtPDescription : promotion = cboPPromotion : carats = ""
+            ElseIf tab Is tbDiamond Then
+                qty = txtDQty : grams = Nothing : value = txtDValue : description = txtDDescription : promotion = cboDPromotion : carats = cboDCarats.Text
+            End If
+            If Unformat(value.Text) <= 0 Then
+                MessageBox.Show(TranslateText("You cannot add a zero dollar item to this purchase."), TranslateText("Validation Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                value.Focus()
+                Exit Sub
+            End If
+            Dim itm As ListViewItem = lvItems.Items.Add(CStr(qty.Value))
+            itm.Tag = tab.Text
+            itm.SubItems.Add(description.Text.Trim)
+            itm.SubItems.Add(carats)
+            If grams Is Nothing Then
+                itm.SubItems.AddRange(New String() {"", ""})
+            Else
+                itm.SubItems.Add(grams.Value.ToString("0.0"))
+                itm.SubItems.Add((grams.Value / GXAPI.PurchaseItem.GramsPerTroyOunce).ToString("0.000"))
+            End If
+            If tab Is tbDiamond Then
+                itm.SubItems.AddRange(New String() {cboDDiameter.Text, cboDDepth.Text, cboDType.Text, cboDCut.Text})
+            Else
+                itm.SubItems.AddRange(New String() {"", "", "", ""})
+            End If
+            itm.SubItems.Add(promotion.Text)
+            itm.SubItems.Add((qty.Value * Unformat(value.Text)).ToString("C2"))
+            lvItems.EnsureVisible(itm.Index)
+            ClearItem(tab)
+            CalculatePayout()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    Private Sub btnDeleteItem_Click(sender As Object, e As EventArgs) Handles btnDeleteItem.Click, ButtonX1.Click, ButtonX3.Click, ButtonX5.Click
+        Try
+            If lvItems.SelectedItems.Count = 0 Then Exit Sub
+            If MessageBox.Show(TranslateText("Are you sure you wish to remove this item from the purchase?"), TranslateText("Remove Item?"), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
+            lvItems.Items.Remove(lvItems.SelectedItems(0))
+            CalculatePayout()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    ''' <summary>The quick calculator is the cash register's keypad; what it finishes with becomes the gold item's value.</summary>
+    Private Sub btnQuickCalc_Click(sender As Object, e As EventArgs) Handles btnQuickCalc.Click
+        Try
+            Dim calc As New frmCashRegister
+            calc.lblCalculator.Text = ""
+            calc.lblTotal.Text = ""
+            calc.ShowDialog(Me)
+            If calc.DialogResult = DialogResult.OK Then txtGValue.Text = Unformat(calc.lblCalculator.Text).ToString("C2")
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+#End Region
+
+#Region " Purchases "
+
+    ''' <summary>
+    ''' Saves the purchase once its payout is confirmed: the purchase and its items, the cash paid out
+    ''' of the drawer and, for Save and Print, the receipt. It needs a customer and at least one item.
+    ''' </summary>
+    Private Sub btnSave_Click(sender As Object, e As EventArgs) Handles btnSaveNew.Click, btnSavePrint.Click
+        Try
+            If IsNothing(Customer) Then
+                MessageBox.Show(TranslateText("Choose the customer the items are bought from."), TranslateText("Validation Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                txtFirstName.Focus()
+                Exit Sub
+            End If
+            If lvItems.Items.Count = 0 Then
+                MessageBox.Show(TranslateText("Add the items bought to this purchase."), TranslateText("Validation Error"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            Dim purchase As New GXAPI.Purchase(DataObject)
+            Dim items As New List(Of GXAPI.PurchaseItem)
+            For Each itm As ListViewItem In lvItems.Items
+                items.Add(New GXAPI.PurchaseItem With {.Metal = CStr(itm.Tag), .Quantity = CInt(itm.Text), .Description = itm.SubItems(colDescription.Index).Text, _
+                    .Carats = itm.SubItems(colCarats.Index).Text, .Grams = Val(itm.SubItems(colGrams.Index).Text), .Ounces = Val(itm.SubItems(colOunces.Index).Text), _
+                    .Diameter = itm.SubItems(colDiameter.Index).Text, .Depth = itm.SubItems(colDepth.Index).Text, .DiamondType = itm.SubItems(colType.Index).Text, _
+                    .Cut = itm.SubItems(colCut.Index).Text, .Promotion = itm.SubItems(colPromotion.Index).Text, .Value = Unformat(itm.SubItems(colValue.Index).Text)})
+            Next
+            purchase.Items = items.ToArray
+            Dim payout As New frmChangeDue
+            payout.Text = TranslateText("Total Payout")
+            payout.lblCaption.Text = TranslateText("Total Payout:")
+            payout.lblTransNoCaption.Text = TranslateText("Customer:")
+            payout.lblTransNo.Text = Customer.First & " " & Customer.Last
+            payout.txtAmountDue.Text = purchase.Total.ToString("C2")
+            payout.ShowDialog(Me)
+            If payout.DialogResult <> DialogResult.OK Then Exit Sub
+
+            purchase.CustomerID = Customer.UID
+            purchase.LocationID = StoreLocation.UID
+            purchase.DrawerID = DrawerID
+            purchase.UserName = UserSecurity.UserName
+            purchase.AddNew()
+            LastPurchaseNo = purchase.PurchaseNo
+            If DrawerID <> "" Then
+                Dim dr As New ZaldaLia.Drawer(DataObject)
+                dr = dr.GetDrawer(DrawerID)
+                dr.TransactionID = purchase.UID
+                dr.DeductFromDrawer(purchase.Total, ZaldaLia.Drawer.eEntryType.NewTransaction, "GOLD PURCHASE -- NO: " & purchase.PurchaseNo)
+                frmMelvaLor.txtDrawerBalance.Text = ConvertCurrencyHelper(GetDrawerBalance())
+            End If
+            ClearAllSales()
+            If sender Is btnSavePrint Then PrintGoldReceipt(purchase.UID, My.Settings.ReceiptCount)
+            frmMelvaLor.SetGoldStats()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    Private Sub PrintGoldReceipt(ByVal PurchaseUID As String, ByVal Copies As String)
+        PrintReceiptReport("Gold Receipt.rpt", New String() {"PurchaseUID"}, New String() {PurchaseUID}, CInt(Val(Copies)))
+    End Sub
+
+    ''' <summary>Asks for the number of a saved purchase, the last one saved here by default; Nothing when none is given or found.</summary>
+    Private Function AskPurchase() As GXAPI.Purchase
+        Dim answer As String = InputBox(TranslateText("Purchase number:"), TranslateText("Gold Purchase"), If(LastPurchaseNo > 0, CStr(LastPurchaseNo), ""))
+        If Val(answer) <= 0 Then Return Nothing
+        Dim purchase As GXAPI.Purchase = New GXAPI.Purchase(DataObject).GetPurchase(CLng(Val(answer)))
+        If IsNothing(purchase) Then MessageBox.Show(TranslateText("There is no purchase with that number."), TranslateText("Gold Purchase"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Return purchase
+    End Function
+
+    Private Sub ctxMenuPrintMicroSaleReceipt_Click(sender As Object, e As EventArgs) Handles ctxMenuPrintMicroSaleReceipt.Click
+        Try
+            Dim purchase As GXAPI.Purchase = AskPurchase()
+            If Not IsNothing(purchase) Then PrintGoldReceipt(purchase.UID, "1")
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    ''' <summary>Voids a purchase and puts its payout back in the drawer.</summary>
+    Private Sub ctxMenuVoidMicroSale_Click(sender As Object, e As EventArgs) Handles ctxMenuVoidMicroSale.Click
+        Try
+            Dim purchase As GXAPI.Purchase = AskPurchase()
+            If IsNothing(purchase) Then Exit Sub
+            If purchase.Status = GXAPI.Purchase.StatusTypes.Void Then
+                MessageBox.Show(TranslateText("This purchase has already been voided."), TranslateText("Invalid Procedure"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            If MessageBox.Show(TranslateText("Are you sure you want to VOID this purchase?"), TranslateText("Void Purchase?"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Exit Sub
+            purchase.Void()
+            If DrawerID <> "" Then
+                Dim dr As New ZaldaLia.Drawer(DataObject)
+                dr = dr.GetDrawer(DrawerID)
+                dr.TransactionID = purchase.UID
+                dr.AddToDrawer(purchase.Total, ZaldaLia.Drawer.eEntryType.VoidedTransaction, "GOLD PURCHASE VOIDED -- NO: " & purchase.PurchaseNo)
+                frmMelvaLor.txtDrawerBalance.Text = ConvertCurrencyHelper(GetDrawerBalance())
+            End If
+            frmMelvaLor.SetGoldStats()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+#End Region
 End Class

@@ -136,7 +136,7 @@ Public Class ctlMiniPOS
                 txtTax.Text = CDbl("0").ToString("C2")
             End If
             ' This reads txtTax, so CalculateTax, or the zero branch, must run first.
-            subTotal = CDbl(txtQty.Value) * (Unformat(txtProductPrice.Text) + Unformat(txtExtPrice.Text) + Unformat(txtTax.Text))
+            subTotal = CDbl(txtQty.Value) * (Unformat(txtProductPrice.Text) + Unformat(txtExtPrice.Text)) + Unformat(txtTax.Text)
             txtTotal.Text = (subTotal).ToString("C2")
         Catch ex As Exception
             LogError(ex)
@@ -772,7 +772,7 @@ Public Class ctlMiniPOS
     Private Sub FocusSet(sender As Object, e As EventArgs) Handles txtSKU.GotFocus, cboProduct.GotFocus, txtInvoiceDescription.GotFocus, _
         txtItemDescription.GotFocus, txtProductPrice.GotFocus, txtQty.GotFocus, txtExtPrice.GotFocus
         ' Selecting everything on focus lets a scan or new entry replace the old value.
-        sender.SelectAll()
+        If TypeOf sender Is NumericUpDown Then sender.Select(0, sender.Text.Length) Else sender.SelectAll()
     End Sub
 
 End Class

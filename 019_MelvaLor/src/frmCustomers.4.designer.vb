@@ -49,5 +49,5 @@ Partial Class frmCustomers
     Friend WithEvents mnuSetCustomerCredit As System.Windows.Forms.ToolStripMenuItem
     Friend WithEvents mnuRemoveCustomerCredit As System.Windows.Forms.ToolStripMenuItem
     Private WithEvents m_AlertOnLoad As DevComponents.DotNetBar.Balloon
-    Private WithEvents tmrPopup As System.Windows.Forms.Timer
+    Private WithEvents tmrPopup As New System.Windows.Forms.Timer
 End Class

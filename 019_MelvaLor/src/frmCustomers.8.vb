@@ -611,4 +611,134 @@ Partial Public Class frmCustomers
 
 #End Region
 
+#Region " Events "
+
+    ''' <summary>
+    ''' The boxes that look a record up when they are left, and their labels, say so in a balloon
+    ''' (TT) while the mouse is over them.
+    ''' </summary>
+    Private Sub FieldHelp_MouseEnter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label18.MouseEnter, Label19.MouseEnter, Label20.MouseEnter, Label33.MouseEnter, lblMakerName.MouseEnter, txtBankName.MouseEnter, txtBankRoutingNo.MouseEnter, txtCompanyAccountNo.MouseEnter, txtCompanyName.MouseEnter, txtCustFirst.MouseEnter, txtCustLast.MouseEnter
+        Try
+            Dim ctl As Control = CType(sender, Control)
+            Dim sHelp As String
+            Select Case ctl.Name
+                Case "Label33", "txtCustFirst", "txtCustLast"
+                    sHelp = "Type a first or last name and leave the box to list the customers who match."
+                Case "Label19", "txtBankRoutingNo"
+                    sHelp = "Type the 9 digit routing number and leave the box to look the bank up."
+                Case "Label20", "txtCompanyAccountNo"
+                    sHelp = "Type the account number and leave the box to find the company that has this account."
+                Case "Label18", "txtBankName"
+                    sHelp = "With no routing number, type part of the bank's name and leave the box to choose the bank."
+                Case Else
+                    sHelp = "Type part of the name and leave the box to choose from the companies on file. Click the label to research the check maker."
+            End Select
+            If IsNothing(TT) Then TT = New BalloonToolTips
+            TT.ToolTipTitle = TranslateText("Look up")
+            TT.Show(TranslateText(sHelp), ctl, ctl.Width \ 2, ctl.Height)
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    Private Sub FieldHelp_MouseLeave(ByVal sender As Object, ByVal e As System.EventArgs) Handles Label18.MouseLeave, Label19.MouseLeave, Label20.MouseLeave, Label33.MouseLeave, lblMakerName.MouseLeave, txtBankName.MouseLeave, txtBankRoutingNo.MouseLeave, txtCompanyAccountNo.MouseLeave, txtCompanyName.MouseLeave, txtCustFirst.MouseLeave, txtCustLast.MouseLeave
+        If Not IsNothing(TT) Then TT.Hide(CType(sender, Control))
+    End Sub
+
+    ''' <summary>Closes the form; in the fixed (MDI) style Cancel's dialog result does not.</summary>
+    Private Sub btnCancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnCancel.Click, mnuExit.Click
+        Me.Close()
+    End Sub
+
+    Private Sub mnuNew_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuNew.Click
+        ClearCustomerInfo()
+        ClearCompanyInfo()
+        ClearCheckMakerInfo()
+        ClearBankInfo()
+        ClearAll()
+        optIndividual.Checked = True
+        SetupScreen(ScreenType.stIndividual)
+        txtCustFirst.Focus()
+    End Sub
+
+    ''' <summary>
+    ''' Shortly after the form opens, or a customer is loaded, the customer's notes pop up in a
+    ''' balloon (m_AlertOnLoad) beside the form.
+    ''' </summary>
+    Private Sub tmrPopup_Tick(ByVal sender As Object, ByVal e As System.EventArgs) Handles tmrPopup.Tick
+        tmrPopup.Enabled = False
+        Try
+            If IsNothing(Customer) OrElse Customer.UID = "" Then Exit Sub
+            Dim notes() As CustomerNotes = New CustomerNotes(DataObject).GetCustomerNotes(Customer.UID)
+            If notes.Length = 0 Then Exit Sub
+            Dim sText As String = ""
+            For Each n As CustomerNotes In notes
+                sText &= "[" & n.NoteDate.ToString & "] " & n.Note & vbNewLine
+            Next
+            If Not IsNothing(m_AlertOnLoad) Then m_AlertOnLoad.Close()
+            m_AlertOnLoad = New DevComponents.DotNetBar.Balloon
+            m_AlertOnLoad.Text = TranslateText("Customer Notes") & ": " & Customer.FirstName & " " & Customer.LastName
+            m_AlertOnLoad.FormBorderStyle = FormBorderStyle.FixedToolWindow
+            m_AlertOnLoad.StartPosition = FormStartPosition.Manual
+            m_AlertOnLoad.Size = New Size(320, 160)
+            m_AlertOnLoad.Location = New Point(Me.Right - 340, Me.Top + 40)
+            m_AlertOnLoad.Controls.Add(New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill, .BackColor = Color.LightYellow, .Text = sText})
+            m_AlertOnLoad.Show(Me)
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    Private Sub m_AlertOnLoad_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles m_AlertOnLoad.FormClosed
+        m_AlertOnLoad = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' A new account number is another account: the loaded one is dropped, so leaving the box
+    ''' looks it up again and a save adds it.
+    ''' </summary>
+    Private Sub txtCompanyAccountNo_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles txtCompanyAccountNo.KeyPress
+        CustBank = Nothing
+    End Sub
+
+    ''' <summary>
+    ''' With a routing number and no company yet, the customer's account with this routing and
+    ''' account number gives the company; else the bank is looked up and the check service asked
+    ''' for the company.
+    ''' </summary>
+    Private Sub txtCompanyAccountNo_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCompanyAccountNo.Leave
+        Try
+            If txtCompanyName.Text = "" And txtBankRoutingNo.Text <> "" And txtCompanyAccountNo.Text <> "" Then
+                If Not IsNothing(Customer) Then
+                    CustBank = New CustomerBanks(DataObject).GetCustomerBank(Customer.UID, txtBankRoutingNo.Text, txtCompanyAccountNo.Text)
+                End If
+                If Not IsNothing(CustBank) Then
+                    SetCompany(CustBank.CompanyID)
+                Else
+                    If txtBankName.Text = "" Then txtBankRoutingNo_Leave(sender, e)
+                    If txtCompanyName.Text = "" And InetConnected And Not WorkingOffline And StoreLocation.UseCheckGuard And StoreLocation.CheckGuardMode = ZaldaLia.Location.CheckGuardModes.OnlineMode And MelvaLorVersion = MelvaLorVersions.Full Then
+                        Dim cgo As New CheckGuard1.CheckGuard
+                        cgo.Timeout = SystemOptions.ServiceTimeout * 1000
+                        Dim sinfo As CheckGuardAPI.CheckGuard1.sInfoData = cgo.GetInfoData(GetStoreInfo(), txtBankRoutingNo.Text, txtCompanyAccountNo.Text)
+                        If sinfo.CompanyExists Then
+                            txtCompanyName.Text = sinfo.CompanyName
+                            txtCompanyAdd1.Text = sinfo.CompanyAddress1
+                            txtCompanyAdd2.Text = sinfo.CompanyAddress2
+                            txtCompanyCity.Text = sinfo.CompanyCity
+                            txtCompanyST.Text = sinfo.CompanyState
+                            txtCompanyZip.Text = sinfo.CompanyZip
+                            txtCompanyPhone.Text = sinfo.CompanyPhone
+                            txtCompanyFax.Text = sinfo.CompanyFax
+                        End If
+                    End If
+                End If
+            End If
+        Catch wex As System.Net.WebException
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+#End Region
+
 End Class

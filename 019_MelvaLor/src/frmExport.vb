@@ -324,7 +324,7 @@ Public Class frmExport
             ' Opens Explorer on the export folder so the new files can be found.
             ProcessStart.StartInfo.FileName = "explorer.exe"
             ProcessStart.StartInfo.Arguments = txtExportPath.Text
-            ProcessStart.Start()
+            If Environment.OSVersion.Platform = PlatformID.Win32NT Then ProcessStart.Start()
             Me.Cursor = System.Windows.Forms.Cursors.Default
         Catch ex As Exception
             ' Restores the cursor on failure too, since the line before Catch is skipped.

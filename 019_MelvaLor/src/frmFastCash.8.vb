@@ -46,11 +46,13 @@ Partial Public Class frmFastCash
     Private Sub CustomerLink_LinkClicked(ByVal sender As Object, ByVal e As LinkLabelLinkClickedEventArgs)
         Try
             Dim Key As String = CStr(CType(sender, LinkLabel).Tag)
+            If CurXObject Is frmGold AndAlso Key <> "New" Then frmGold.SetCustomer(Key) : Exit Sub
             If Key = "New" Then
                 AddNewCustomer()
             Else
                 Customer = New ZaldaLia.Customer(DataObject).GetCustomer(Key)
                 If Not IsNothing(Customer) Then SetCustomerInfo()
+                If frmLoan.Visible Then frmLoan.SetCustomer(Customer)
             End If
         Catch ex As Exception
             LogError(ex)
@@ -300,7 +302,7 @@ Partial Public Class frmFastCash
 
     ''' <summary>
     ''' Works out the fee of the check amount from the chosen fee table, as frmMultiCheck does,
-    ''' then the amount due less the other charges.
+    ''' then the amount due with the checks added to it (frmMultiCheck), less the other charges.
     ''' </summary>
     Private Sub CalculateFee(ByVal sender As Object, ByVal e As EventArgs) Handles txtCheckAmount.Leave, cboTable.SelectedIndexChanged
         Try
@@ -339,7 +341,11 @@ Partial Public Class frmFastCash
             txtCheckFee.Text = FeeAmount.ToString("C2")
             txtExpectedFee.Text = Fee.FeeAmount
             txtActualFee.Text = sActualFee
-            txtAmountDue.Text = (CheckAmount - FeeAmount - OtherCharges).ToString("C2")
+            Dim MoreChecks As Double = 0
+            For Each itm As ListViewItem In MultiCheckList.Items
+                MoreChecks += Unformat(itm.SubItems(2).Text) - Unformat(itm.SubItems(3).Text)
+            Next
+            txtAmountDue.Text = (CheckAmount - FeeAmount + MoreChecks - OtherCharges).ToString("C2")
             ExpectedFee = Fee.FeeAmount
             ActualFee = sActualFee
             dblFeeAmount = FeeAmount

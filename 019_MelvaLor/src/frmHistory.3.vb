@@ -120,4 +120,28 @@ Partial Public Class frmHistory
         PrintReceiptReport("Check Receipt.rpt", New String() {"TransID"}, New String() {TransID.ToString}, CInt(Val(My.Settings.ReceiptCount)))
     End Sub
 
+    ''' <summary>Voids the selected transaction as the main window's list does, then shows the history again.</summary>
+    Private Sub mnuVoidTransaction_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuVoidTransaction.Click
+        Try
+            If lvHistory.SelectedItems.Count = 0 OrElse IsNothing(lvHistory.SelectedItems(0).Tag) Then Exit Sub
+            If lvHistory.SelectedItems(0).Tag.ToString.Contains("[CheckRecord]") Then Exit Sub
+            If frmMelvaLor.VoidTransaction(Me, lvHistory.SelectedItems(0).Tag.ToString) Then GetHistoryByCustomer(UID)
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    Private Sub mnuGetCheck21Status_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuGetCheck21Status.Click
+        Try
+            If lvHistory.SelectedItems.Count = 0 OrElse IsNothing(lvHistory.SelectedItems(0).Tag) Then Exit Sub
+            frmMelvaLor.ShowCheck21Status(Me, lvHistory.SelectedItems(0).Tag.ToString)
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
+    Private Sub btnClose_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClose.Click
+        Me.Close()
+    End Sub
+
 End Class

@@ -89,11 +89,11 @@ Partial Public Class frmLoanWizard
     End Sub
 
     ''' <summary>
-    ''' Checks every page before the summary, in wizard order, and stops at the first that fails.
+    ''' Checks every page in use before the summary, in wizard order, and stops at the first that fails.
     ''' </summary>
     Private Function Validation() As Boolean
         For Each page As DevComponents.DotNetBar.WizardPage In Wizard1.WizardPages
-            If page.Name <> "wpSummary" AndAlso Not ValidatePage(page, True) Then
+            If page.Name <> "wpSummary" AndAlso PageInUse(page) AndAlso Not ValidatePage(page, True) Then
                 Wizard1.SelectedPage = page
                 Return False
             End If

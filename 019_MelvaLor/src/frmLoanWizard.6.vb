@@ -33,7 +33,7 @@ Partial Public Class frmLoanWizard
             Customer.DOB = txtCustDOB.Text
             Customer.SSN = txtCustSSN.Text
 
-            If Not IsNothing(txtCustSex.SelectedItem) Then Customer.Sex = CType(CInt(txtCustSex.SelectedItem.ToString()), Customer.Sexes)
+            If Not IsNothing(txtCustSex.SelectedItem) Then Customer.Sex = CType(txtCustSex.SelectedIndex, Customer.Sexes)
             Customer.DLExpireDate = txtCustIDExpirationDate.Value
             Customer.IssuedBy = txtCustIDIssuedBy.Text
             Customer.IDType = txtCustIDType.Text
@@ -89,6 +89,7 @@ Partial Public Class frmLoanWizard
             If txtCoFirstName.Text <> "" Then
                 If IsNothing(CoApplicant) Then CoApplicant = New CoApplicant(DataObject)
 
+                CoApplicant.ReferenceUID = Customer.UID
                 CoApplicant.FirstName = txtCoFirstName.Text
                 CoApplicant.LastName = txtCoLastName.Text
                 CoApplicant.Address1 = txtCoAddress1.Text
@@ -158,10 +159,11 @@ Partial Public Class frmLoanWizard
 
             ' References
             For i As Integer = 0 To lvReferences.Items.Count - 1
-                Reference = New LoanReference(DataObject)
+                Reference = DirectCast(lvReferences.Items(i).Tag, LoanReference)
                 Reference.DataConnection = DataObject
+                Reference.ReferenceUID = Customer.UID
 
-                Reference.AddNew()
+                If Reference.UID = "" Then Reference.AddNew() Else Reference.Update()
             Next i
 
 
@@ -169,6 +171,7 @@ Partial Public Class frmLoanWizard
             If txtBankRoutingNo.Text <> "" And txtLoanType.SelectedItem.ToString = "Payday Loan" Then
                 If IsNothing(Bank) Then Bank = New Bank(DataObject)
 
+                Bank.RoutingNo = txtBankRoutingNo.Text
                 Bank.BankName = txtBankName.Text
                 Bank.Address1 = txtBankAddress1.Text
                 Bank.Address2 = txtBankAddress2.Text
@@ -179,7 +182,7 @@ Partial Public Class frmLoanWizard
                 Bank.Fax = txtBankFax.Text
 
                 If txtBankNSFCharge.Text <> "" Then
-                    Bank.NSFCharge = Convert.ToDouble(txtBankNSFCharge.Text)
+                    Bank.NSFCharge = Unformat(txtBankNSFCharge.Text)
                 End If
 
                 If Bank.UID = "" Then
@@ -231,9 +234,9 @@ Partial Public Class frmLoanWizard
             If IsNothing(Loan) Then Loan = New Loan(DataObject)
 
             Loan.CustomerUID = Customer.UID
-            Loan.CustomerEmployerUID = CustomerEmployer.UID
-            Loan.CoApplicantUID = CoApplicant.UID
-            Loan.CoApplicantEmployerUID = CoApplicantEmployer.UID
+            If Not IsNothing(CustomerEmployer) Then Loan.CustomerEmployerUID = CustomerEmployer.UID
+            If Not IsNothing(CoApplicant) Then Loan.CoApplicantUID = CoApplicant.UID
+            If Not IsNothing(CoApplicantEmployer) Then Loan.CoApplicantEmployerUID = CoApplicantEmployer.UID
             If Not IsNothing(Bank) Then
                 Loan.BankUID = Bank.UID
             End If
@@ -249,7 +252,7 @@ Partial Public Class frmLoanWizard
             Loan.EndDate = txtLoanEndDate.Value
 
             Loan.LoanAmount = Unformat(txtLoanAmount.Text)
-            Loan.LoanTerm = CInt(txtLoanTerm.Value = 14)
+            Loan.LoanTerm = txtLoanTerm.Value
             Loan.LoanRate = txtLoanRate.Text
             Loan.LoanFee = txtLoanFee.Text
 
@@ -377,6 +380,22 @@ Partial Public Class frmLoanWizard
     Public Sub SetLoan(ByVal oReference As ZaldaLia.Loan)
 
         Try
+            If IsNothing(oReference) Then Exit Sub
+            Loan = oReference
+            txtLoanNumber.Text = oReference.LoanNumber
+            txtLoanType.SelectedIndex = CInt(oReference.LoanType)
+            txtLoanStartDate.Value = oReference.LoanDate
+            txtLoanAmount.Text = oReference.LoanAmount.ToString("C2")
+            txtLoanRate.Text = oReference.LoanRate
+            txtLoanFee.Text = oReference.LoanFee
+            txtLoanFrequency.Text = oReference.LoanFrequency
+            txtLoanTerm.Value = oReference.LoanTerm
+            txtLoanEndDate.Value = oReference.EndDate
+            txtBankAccountNo.Text = oReference.BankAccountNo
+            txtBankCheckNo.Text = oReference.BankCheckNo
+            txtLoanNotes.Text = oReference.Notes
+            If oReference.BankUID <> "" Then SetBank(oReference.BankUID)
+            If oReference.VehicleUID <> "" Then SetVehicle(New Vehicle(DataObject).GetVehicle(oReference.VehicleUID))
 
         Catch ex As Exception
             LogError(ex)
@@ -464,6 +483,25 @@ Partial Public Class frmLoanWizard
     Public Sub SetCustomerEmployer(ByVal oCustomerEmployer As Employer)
 
         Try
+            If IsNothing(oCustomerEmployer) Then Exit Sub
+            CustomerEmployer = oCustomerEmployer
+            txtCustEmpName.Text = oCustomerEmployer.CompanyName
+            txtCustEmpAddress1.Text = oCustomerEmployer.Address1
+            txtCustEmpAddress2.Text = oCustomerEmployer.Address2
+            txtCustEmpCity.Text = oCustomerEmployer.City
+            txtCustEmpState.Text = oCustomerEmployer.State
+            txtCustEmpZipCode.Text = oCustomerEmployer.ZipCode
+            txtCustEmpPhone.Text = oCustomerEmployer.OfficePhone
+            txtCustEmpFax.Text = oCustomerEmployer.OfficeFax
+            txtCustEmpExt.Text = oCustomerEmployer.Extension
+            txtCustEmpEmail.Text = oCustomerEmployer.Email
+            txtCustEmpWebsite.Text = oCustomerEmployer.Website
+            txtCustEmpStartDate.Value = oCustomerEmployer.StartDate
+            txtCustEmpIncome.Text = oCustomerEmployer.Income.ToString("C2")
+            txtCustEmpNotes.Text = oCustomerEmployer.Notes
+            txtCustEmpPayFrequency.Text = oCustomerEmployer.PayFrequency
+            txtCustEmpPosition.Text = oCustomerEmployer.Position
+            txtCustEmpSupervisor.Text = oCustomerEmployer.Supervisor
 
         Catch ex As Exception
             LogError(ex)

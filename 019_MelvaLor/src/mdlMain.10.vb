@@ -20,6 +20,8 @@ Partial Module mdlMain
         ApplicationPath = Application.StartupPath
         CommonDataPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CyviNia", "MelvaLor")
         Directory.CreateDirectory(CommonDataPath)
+        ' The bank list (aba.xml) that ships beside the program is read from the data folder.
+        If Not File.Exists(Path.Combine(CommonDataPath, "aba.xml")) And File.Exists(Path.Combine(ApplicationPath, "aba.xml")) Then File.Copy(Path.Combine(ApplicationPath, "aba.xml"), Path.Combine(CommonDataPath, "aba.xml"))
         TempPath = Path.Combine(Path.GetTempPath, "MelvaLor")
         Directory.CreateDirectory(TempPath)
         NortaVia = New NortaVia.NortaViaHelper
@@ -68,6 +70,7 @@ Partial Module mdlMain
     ''' </summary>
     Private Function LoadStore() As Boolean
         Dim loc As New ZaldaLia.Location(DataObject)
+        strCurrentLocation = ""
         If loc.GetLocations() IsNot Nothing Then
             strCurrentLocation = GetCurrentLocation()
             If strCurrentLocation = "" Then strCurrentLocation = GetFirstLocation()
@@ -126,7 +129,7 @@ Partial Module mdlMain
     ''' Signs a user on: with the log-on screen off, the first administrator; else the log-on screen.
     ''' A new database gets its administrator first.
     ''' </summary>
-    Private Function LogOn() As Boolean
+    Friend Function LogOn() As Boolean
         Dim users As New ZaldaLia.UserSecurity(DataObject)
         If users.IsEmpty Then
             users.UserName = "Administrator"

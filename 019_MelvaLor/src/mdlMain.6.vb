@@ -388,7 +388,8 @@ Partial Module mdlMain
     End Function
     Public Function GetSalesCount() As Long
         Try
-            GetSalesCount = -1
+            ' The Lite edition counts its sales (voided ones aside); the full edition has no limit.
+            GetSalesCount = If(MelvaLorVersion = CheckGuardAPI.CheckGuard1.MelvaLorVersions.Lite, CLng(DataObject.ExecuteScalar(DataObject.GetConnectionString, "SELECT COUNT(*) FROM Invoices WHERE Status <> 99")), -1)
             Exit Function
         Catch ex As Exception
             LogError(ex)

@@ -3,7 +3,8 @@
 // database logon and a data source, and prints, exports or (through CrystalReportViewer) previews
 // a plain rendering: the title, the parameters and the rows of its data.
 //
-// Report files: a real .rpt (binary) gives only its title (the file name); a text report file in
+// Report files are found as Windows finds them (backslashes part folders, any letter case).
+// A real .rpt (binary) gives only its title (the file name); a text report file in
 // the stand-in's format (lines "Key=Value") may also give
 //   Title=<title>
 //   Parameters=<name>,<name>,...        (the report's parameters, in order)
@@ -126,6 +127,7 @@ namespace CrystalDecisions.CrystalReports.Engine
         /// <summary>Loads a report file.</summary>
         public void Load(string filename)
         {
+            filename = WindowsPath(filename);
             if (!File.Exists(filename)) throw new FileNotFoundException("Load report failed: the report file does not exist.", filename);
             path = filename;
             title = Path.GetFileNameWithoutExtension(filename);
@@ -145,6 +147,26 @@ namespace CrystalDecisions.CrystalReports.Engine
                 else if (key == "parameters")
                     foreach (string name in value.Split(',')) if (name.Trim() != "") DataDefinition.ParameterFields.Get(name.Trim());
             }
+        }
+
+        /// <summary>
+        /// The file a Windows path names ("Reports\Drawer Report.Rpt"): where it does not exist as given,
+        /// backslashes part folders and names match in any letter case, as on Windows.
+        /// </summary>
+        static string WindowsPath(string path)
+        {
+            if (File.Exists(path) || Path.DirectorySeparatorChar == '\\') return path;
+            string[] parts = path.Replace('\\', '/').Split('/');
+            string current = parts[0] == "" ? "/" : parts[0];
+            for (int i = 1; i < parts.Length; i++)
+            {
+                if (parts[i] == "") continue;
+                string next = Path.Combine(current, parts[i]);
+                if (!File.Exists(next) && !Directory.Exists(next) && Directory.Exists(current))
+                    next = Directory.GetFileSystemEntries(current).FirstOrDefault(e => string.Equals(Path.GetFileName(e), parts[i], StringComparison.OrdinalIgnoreCase)) ?? next;
+                current = next;
+            }
+            return current;
         }
 
         /// <summary>Gives a parameter its value.</summary>

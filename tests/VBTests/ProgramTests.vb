@@ -8,11 +8,13 @@ Imports Xunit
 ''' settings the database setup leaves for it, on a new database: a demo's first day.
 ''' </summary>
 Public Class StartedProgram
+    Implements IDisposable
     Public ReadOnly Started As Boolean
     Public ReadOnly Errors As New List(Of String)
-    Private WithEvents Watchdog As New Timer With {.Interval = 200}
+    Public WithEvents Watchdog As New Timer With {.Interval = 200}
 
     Public Sub New()
+        MelvaLor.mdlMain.bShuttingDown = False
         Dim db As New MelvaLorDatabase
         Dim options As New ZaldaLia.SystemOptions(db.Data)
         options.DisableLoginScreen = True
@@ -34,6 +36,32 @@ Public Class StartedProgram
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
         Watchdog.Start()
         Started = MelvaLor.mdlMain.StartUp()
+    End Sub
+
+    ''' <summary>
+    ''' Cancels a dialog left open for more than 10 seconds whatever the test does, so that a test
+    ''' whose own dialog handling misses one fails instead of hanging the run.
+    ''' </summary>
+    Private Shared ReadOnly LastResort As New Threading.Timer(AddressOf CloseStuckDialogs, Nothing, 1000, 1000)
+    Private Shared ReadOnly Seen As New Dictionary(Of Form, Date)
+
+    Private Shared Sub CloseStuckDialogs(ByVal state As Object)
+        Try
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                If Not f.Modal Then Continue For
+                SyncLock Seen
+                    If Not Seen.ContainsKey(f) Then Seen(f) = Now : Continue For
+                    If (Now - Seen(f)).TotalSeconds < 10 Then Continue For
+                    Seen.Remove(f)
+                End SyncLock
+                f.BeginInvoke(New Action(Sub() f.DialogResult = DialogResult.Cancel))
+            Next
+        Catch
+        End Try
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Watchdog.Stop()
     End Sub
 
     ''' <summary>Closes the dialogs a screen opens on its own; the error screen counts as a failure.</summary>

@@ -1,0 +1,347 @@
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Customers, search and history in the started program: the customer screen's own buttons and
+''' menus, with the dialogs they open answered as a clerk would.
+''' </summary>
+Public Class CustomerTests
+    Implements IClassFixture(Of StartedProgram), IDisposable
+    Private ReadOnly Program As StartedProgram
+    Private ReadOnly Data As PeldaLin.PeldaLinHelper = MelvaLor.mdlMain.DataObject
+    Private WithEvents Answer As New Timer With {.Interval = 20}
+    Private ReadOnly Watchdog As Timer
+    ''' <summary>The captions of the message boxes shown.</summary>
+    Private ReadOnly Messages As New List(Of String)
+    ''' <summary>Message boxes answered No by their caption; every other question is answered Yes.</summary>
+    Private ReadOnly AnswerNo As New List(Of String)
+    ''' <summary>What is typed into an input box or a note.</summary>
+    Private Typed As String = ""
+    ''' <summary>What the search screen is asked for when another screen opens it as a picker.</summary>
+    Private SearchFirstName As String = ""
+    ''' <summary>The text of the report previews shown.</summary>
+    Private Previewed As String = ""
+
+    Public Sub New(ByVal program As StartedProgram)
+        Me.Program = program
+        Assert.True(program.Started)
+        Watchdog = program.Watchdog
+        Watchdog.Stop()
+        program.Errors.Clear()
+        MelvaLor.mdlMain.frmMelvaLor = MelvaLor.My.MyProject.Forms.frmFastCash
+        MelvaLor.mdlMain.DisableShutdownPrompts = True
+        Answer.Start()
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answer.Stop()
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If TypeOf f Is MelvaLor.frmCustomers Or TypeOf f Is MelvaLor.frmCustomerWizard Or TypeOf f Is MelvaLor.frmHistory Then f.Close()
+        Next
+        Watchdog.Start()
+    End Sub
+
+    Private Sub Answer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If TypeOf f Is MelvaLor.frmNewError Then
+                Program.Errors.Add(CType(f, MelvaLor.frmNewError).txtError.Text)
+                f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is MelvaLor.frmSelect Then
+                f.DialogResult = If(CType(f, MelvaLor.frmSelect).lvSelect.SelectedItems.Count > 0, DialogResult.OK, DialogResult.Cancel)
+            ElseIf TypeOf f Is MelvaLor.frmSearch AndAlso f.Modal Then
+                Dim s As MelvaLor.frmSearch = CType(f, MelvaLor.frmSearch)
+                s.txtCustomerFirst.Text = SearchFirstName
+                s.btnSearch.PerformClick()
+                If s.lvResults.Items.Count > 0 Then s.lvResults.Items(0).Selected = True
+                f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is MelvaLor.frmNote AndAlso f.Modal Then
+                CType(f, MelvaLor.frmNote).txtNote.Text = Typed
+                FindButton(f, "OK", "Save", "Add").PerformClick()
+            ElseIf f.Modal AndAlso FindViewerPage(f) IsNot Nothing Then
+                Previewed &= FindViewerPage(f).Text
+                f.DialogResult = DialogResult.Cancel
+            ElseIf f.Modal Then
+                Messages.Add(f.Text)
+                Dim box As TextBox = FindTextBox(f)
+                If f.GetType.Name = "MessageBoxForm" Then
+                    f.DialogResult = If(AnswerNo.Contains(f.Text), DialogResult.No, If(FindButton(f, "Yes") Is Nothing, DialogResult.OK, DialogResult.Yes))
+                ElseIf box IsNot Nothing AndAlso FindButton(f, "OK") IsNot Nothing Then
+                    box.Text = Typed
+                    FindButton(f, "OK").PerformClick()
+                Else
+                    f.DialogResult = DialogResult.Cancel
+                End If
+            End If
+        Next
+    End Sub
+
+    Private Shared Function FindButton(ByVal parent As Control, ByVal ParamArray texts() As String) As Button
+        For Each c As Control In parent.Controls
+            If TypeOf c Is Button AndAlso texts.Contains(c.Text.Replace("&", ""), StringComparer.OrdinalIgnoreCase) Then Return CType(c, Button)
+            Dim inner As Button = FindButton(c, texts)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function FindViewerPage(ByVal parent As Control) As TextBox
+        For Each c As Control In parent.Controls
+            If TypeOf c Is CrystalDecisions.Windows.Forms.CrystalReportViewer Then Return c.Controls.OfType(Of TextBox).First
+            Dim inner As TextBox = FindViewerPage(c)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    Private Shared Function FindTextBox(ByVal parent As Control) As TextBox
+        For Each c As Control In parent.Controls
+            If TypeOf c Is TextBox AndAlso c.Enabled AndAlso Not CType(c, TextBox).ReadOnly Then Return CType(c, TextBox)
+            Dim inner As TextBox = FindTextBox(c)
+            If inner IsNot Nothing Then Return inner
+        Next
+        Return Nothing
+    End Function
+
+    Private Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Return Data.ExecuteScalar(Data.GetConnectionString, sql, values)
+    End Function
+
+    Private Function Count(ByVal sql As String, ByVal ParamArray values() As Object) As Integer
+        Return CInt(Scalar(sql, values))
+    End Function
+
+    ''' <summary>The customer screen, opened as the main window's Manage Customers button does, with a new individual typed in.</summary>
+    Private Function NewCustomerScreen(ByVal first As String, ByVal last As String) As MelvaLor.frmCustomers
+        Dim f As New MelvaLor.frmCustomers
+        f.Show()
+        Application.DoEvents()
+        f.txtCustFirst.Text = first
+        f.txtCustLast.Text = last
+        f.txtCustAdd1.Text = "7 Test Lane"
+        f.txtCustCity.Text = "Springfield"
+        Return f
+    End Function
+
+    Private Function SavedCustomer(ByVal first As String, ByVal last As String) As MelvaLor.frmCustomers
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen(first, last)
+        f.btnApply.PerformClick()
+        Assert.NotNull(f.Customer)
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub ACustomerWithCompanyAndBankIsSavedAndFoundBySearch()
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Rosalind", "Testerly")
+        f.txtCompanyName.Text = "ACME SAMPLE PAYROLL INC"
+        f.txtBankRoutingNo.Text = "999888773"
+        f.txtBankName.Text = "FIRST SAMPLE BANK"
+        f.txtCompanyAccountNo.Text = "123456789"
+        f.btnApply.PerformClick()
+
+        Dim uid As String = f.Customer.UID
+        Assert.Equal("Rosalind", Scalar("SELECT CustomerFirst FROM Customers WHERE CustomerID = @p0", uid))
+        Assert.Equal(1, Count("SELECT COUNT(*) FROM CustBanks cb INNER JOIN Banks b ON cb.BankID = b.BankID INNER JOIN Company c ON cb.CompanyID = c.CompanyID WHERE cb.CustomerID = @p0 AND cb.AcctNo = '123456789' AND b.RoutingNo = '999888773' AND c.CompanyName = 'ACME SAMPLE PAYROLL INC'", uid))
+        f.Close()
+
+        Dim s As New MelvaLor.frmSearch
+        s.SearchCustomers()
+        s.txtCustomerFirst.Text = "Rosalind"
+        s.btnSearch.PerformClick()
+        Assert.Contains(uid, s.lvResults.Items.Cast(Of ListViewItem).Select(Function(i) i.Tag.ToString))
+        s.Close()
+
+        ' Opened again with the customer, the screen shows its company, bank and account.
+        Dim again As New MelvaLor.frmCustomers
+        again.Customer = New ZaldaLia.Customer(Data).GetCustomer(uid)
+        again.Show()
+        Application.DoEvents()
+        Assert.Equal("ACME SAMPLE PAYROLL INC", again.txtCompanyName.Text)
+        Assert.Equal("FIRST SAMPLE BANK", again.txtBankName.Text)
+        Assert.Equal("123456789", again.txtCompanyAccountNo.Text)
+        again.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub ACustomerIsDeletedAndUndeleted()
+        Dim f As MelvaLor.frmCustomers = SavedCustomer("Delia", "Gonewell")
+        Dim uid As String = f.Customer.UID
+        Assert.True(f.mnuDelete.Enabled)
+        f.mnuDelete.PerformClick()
+        Assert.Contains("Confirm Delete", Messages)
+        Assert.False(CBool(Scalar("SELECT Active FROM Customers WHERE CustomerID = @p0", uid)))
+        Assert.Equal("", f.txtCustFirst.Text)
+        f.Close()
+
+        ' Found again, a deleted customer is brought back from the same menu item.
+        f = New MelvaLor.frmCustomers
+        f.Show()
+        f.SetCustomer(uid)
+        Assert.Equal("Undelete Customer", f.mnuDelete.Text)
+        f.mnuDelete.PerformClick()
+        Assert.True(CBool(Scalar("SELECT Active FROM Customers WHERE CustomerID = @p0", uid)))
+        Assert.Equal("Delia", f.txtCustFirst.Text)
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub RefusalsShowTheirMessageAndSaveNothing()
+        ' No last name.
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Nolast", "")
+        f.btnApply.PerformClick()
+        ' A routing number without its account number.
+        f.txtCustLast.Text = "Routingonly"
+        f.txtBankRoutingNo.Text = "999888773"
+        f.btnApply.PerformClick()
+        ' A routing number that is not nine digits.
+        f.txtCompanyAccountNo.Text = "42"
+        f.txtBankRoutingNo.Text = "12345"
+        f.btnApply.PerformClick()
+        Assert.Equal(3, Messages.Where(Function(m) m = "Validation Failed").Count)
+        Assert.Equal(0, Count("SELECT COUNT(*) FROM Customers WHERE CustomerFirst = 'Nolast'"))
+        f.Close()
+
+        ' A name on the watch list, not overridden.
+        AnswerNo.Add("OFAC Validation Failure")
+        MelvaLor.mdlMain.InetConnected = True
+        f = NewCustomerScreen("Boris", "Listedman")
+        f.btnApply.PerformClick()
+        Assert.Contains("OFAC Validation Failure", Messages)
+        Assert.Equal(0, Count("SELECT COUNT(*) FROM Customers WHERE CustomerLast = 'Listedman'"))
+        f.Close()
+
+        ' A name on the Do-Not-Cash list.
+        Dim dnc As New ZaldaLia.DNCList(Data) With {.MatchText = "Carl Nocash", .MatchType = ZaldaLia.DNCList.Types.Customer, .Prevent = True}
+        dnc.Add()
+        f = NewCustomerScreen("Carl", "Nocash")
+        f.btnApply.PerformClick()
+        Assert.Equal(0, Count("SELECT COUNT(*) FROM Customers WHERE CustomerLast = 'Nocash'"))
+        f.Close()
+    End Sub
+
+    <Fact>
+    Public Sub TheWizardSavesACustomerWithCompanyAndBank()
+        Dim w As New MelvaLor.frmCustomerWizard
+        w.Show()
+        Application.DoEvents()
+        w.txtCustFirst.Text = "Wilma"
+        w.txtCustLast.Text = "Wizardly"
+        w.txtBankRoutingNo.Text = "999888760"
+        w.txtBankName.Text = "SECOND EXAMPLE SAVINGS"
+        w.txtCompanyAccountNo.Text = "777"
+        w.txtCompanyName.Text = "WIZARD WORKS"
+        w.btnFinish.PerformClick()
+        w.btnNext.PerformClick()
+        Assert.Equal(DialogResult.OK, w.DialogResult)
+        Assert.Equal(1, Count("SELECT COUNT(*) FROM Customers cu INNER JOIN CustBanks cb ON cb.CustomerID = cu.CustomerID INNER JOIN Company c ON cb.CompanyID = c.CompanyID WHERE cu.CustomerLast = 'Wizardly' AND cb.AcctNo = '777' AND c.CompanyName = 'WIZARD WORKS'"))
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub ANoteIsAddedAndPopsUpWhenTheCustomerIsShown()
+        Dim f As MelvaLor.frmCustomers = SavedCustomer("Nora", "Notesworth")
+        Dim uid As String = f.Customer.UID
+        Typed = "Asks for large bills"
+        f.mnuAddNote.PerformClick()
+        Assert.Equal("Asks for large bills", Scalar("SELECT Note FROM CustomerNotes WHERE CustomerUID = @p0", uid))
+        f.Close()
+
+        Dim again As New MelvaLor.frmCustomers
+        again.Customer = New ZaldaLia.Customer(Data).GetCustomer(uid)
+        again.Show()
+        Dim until As Date = Now.AddSeconds(3)
+        Do Until Application.OpenForms.OfType(Of DevComponents.DotNetBar.Balloon).Any Or Now > until
+            Application.DoEvents()
+        Loop
+        Dim popup As DevComponents.DotNetBar.Balloon = Application.OpenForms.OfType(Of DevComponents.DotNetBar.Balloon).Single
+        Assert.Contains("Asks for large bills", popup.Controls(0).Text)
+        again.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub StoreCreditAndTheDailyLimitAreSetAndRemoved()
+        Dim f As MelvaLor.frmCustomers = SavedCustomer("Cyrus", "Creditson")
+        Dim uid As String = f.Customer.UID
+        Typed = "125.50"
+        f.mnuSetCustomerCredit.PerformClick()
+        Typed = "900"
+        f.mnuSetMaxDailyLimit.PerformClick()
+        Assert.Equal(125.5, CDbl(Scalar("SELECT Credit FROM Customers WHERE CustomerID = @p0", uid)), 2)
+        Assert.Equal(900.0, CDbl(Scalar("SELECT MaxDailyLimit FROM Customers WHERE CustomerID = @p0", uid)), 2)
+        f.mnuRemoveCustomerCredit.PerformClick()
+        f.mnuRemoveMaxDailyLimit.PerformClick()
+        Assert.Equal(0.0, CDbl(Scalar("SELECT Credit FROM Customers WHERE CustomerID = @p0", uid)), 2)
+        Assert.Equal(0.0, CDbl(Scalar("SELECT MaxDailyLimit FROM Customers WHERE CustomerID = @p0", uid)), 2)
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub AnOfficerIsCopiedToTheCheckMakerAndSaved()
+        Dim f As New MelvaLor.frmCustomers
+        f.Show()
+        f.optCompany.Checked = True
+        f.txtCustFirst.Text = "OFFICER HOLDINGS"
+        f.txtCompanyName.Text = "Olga Officer"
+        f.txtCompanyCity.Text = "Springfield"
+        f.mnuCopyOfficerToMaker.PerformClick()
+        Assert.Equal("Olga Officer", f.txtMakerName.Text)
+        f.btnApply.PerformClick()
+        Dim uid As String = f.Customer.UID
+        Assert.Equal("Olga Officer", Scalar("SELECT c.CompanyName FROM CustBanks cb INNER JOIN Company c ON cb.MakerID = c.CompanyID WHERE cb.CustomerID = @p0", uid))
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub TheCustomerListAndReportArePrinted()
+        MelvaLor.My.MySettings.Default.Item("ReportPrinter") = "Reports"
+        MelvaLor.mdlMain.ApplicationPath = AppDomain.CurrentDomain.BaseDirectory
+        ' The test data source names its own database.
+        MelvaLor.mdlMain.Database = ""
+        Dim f As MelvaLor.frmCustomers = SavedCustomer("Priya", "Printwell")
+        f.mnuPrintCustomerList.PerformClick()
+        Assert.Equal("", String.Join("|", Program.Errors))
+        Assert.Contains("Printwell", Previewed)
+        Previewed = ""
+        f.mnuPrintCustomerReport.PerformClick()
+        Assert.Contains("Printwell", Previewed)
+        Assert.DoesNotContain("Rosalind", Previewed)
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub HistoryShowsTheCustomersChecksAndChangesTheConductor()
+        Dim from As MelvaLor.frmCustomers = SavedCustomer("Hector", "Historian")
+        Dim fromUID As String = from.Customer.UID
+        from.Close()
+
+        Dim chk As New ZaldaLia.Check(Data) With {.CheckNo = 4711, .TransDate = Now, .TransAmount = 250, .TotalAmount = 245, .CheckType = "Payroll"}
+        chk.AddNew()
+        Dim t As New ZaldaLia.Transaction(Data)
+        t.Customer = New ZaldaLia.Customer(Data).GetCustomer(fromUID)
+        t.Check = chk
+        t.TransDate = Now
+        t.Conductor = "Hector Historian"
+        t.AddNew()
+
+        Dim h As New MelvaLor.frmHistory
+        h.GetHistoryByCustomer(fromUID)
+        h.Show()
+        Assert.Equal("", String.Join("|", Program.Errors))
+        Assert.Equal(1, Count("SELECT COUNT(*) FROM Transactions WHERE CustomerID = @p0", fromUID))
+        Assert.Equal("4711", h.lvHistory.Items(0).SubItems(1).Text)
+        h.lvHistory.Items(0).Selected = True
+        Assert.Equal("Hector Historian", h.txtConductor.Text)
+
+        Typed = "Hal Historian"
+        h.mnuChangeConductor.PerformClick()
+        Assert.Equal("Hal Historian", Scalar("SELECT Conductor FROM Transactions WHERE TransID = @p0", t.UID))
+        Assert.Equal("Hal Historian", h.txtConductor.Text)
+        h.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+End Class

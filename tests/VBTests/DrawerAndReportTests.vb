@@ -1,0 +1,152 @@
+Imports System.IO
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Cash drawers, reports, deposit slips and exports through the main window and the forms that
+''' the program starts for them, on the program started by its own start-up (StartedProgram).
+''' </summary>
+Public Class DrawerAndReportTests
+    Implements IClassFixture(Of StartedProgram)
+    Private ReadOnly Program As StartedProgram
+    Private ReadOnly Main As MelvaLor.frmFastCash
+    Private WithEvents Answer As New Timer With {.Interval = 20}
+    Private AnswerFunds As String
+
+    Public Sub New(ByVal program As StartedProgram)
+        Me.Program = program
+        Main = MelvaLor.My.MyProject.Forms.frmFastCash
+        MelvaLor.mdlMain.frmMelvaLor = Main
+        ' The program's report files are beside the tests; the test host runs from elsewhere.
+        MelvaLor.mdlMain.ApplicationPath = AppDomain.CurrentDomain.BaseDirectory
+        Main.Show()
+        Application.DoEvents()
+    End Sub
+
+    ''' <summary>Answers frmFunds with AnswerFunds and closes the messages after it, in place of the fixture's watchdog.</summary>
+    Private Sub Answer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If TypeOf f Is MelvaLor.frmFunds Then
+                CType(f, MelvaLor.frmFunds).txtAmount.Text = AnswerFunds
+                f.DialogResult = DialogResult.OK
+            ElseIf f.Modal Then
+                f.DialogResult = DialogResult.Cancel
+            End If
+        Next
+    End Sub
+
+    Private Function Scalar(ByVal sql As String, ByVal ParamArray values() As Object) As Object
+        Return MelvaLor.mdlMain.DataObject.ExecuteScalar(MelvaLor.mdlMain.DataObject.GetConnectionString, sql, values)
+    End Function
+
+    ''' <summary>A check cashed by a new customer at the store on a day; returns the customer's ID.</summary>
+    Private Function CashCheck(ByVal Last As String, ByVal Day As Date, ByVal ParamArray Amounts() As Double) As String
+        Dim db As PeldaLin.PeldaLinHelper = MelvaLor.mdlMain.DataObject
+        Dim customer As String = Guid.NewGuid.ToString
+        db.ExecuteNonQuery(db.GetConnectionString, "INSERT INTO Customers (CustomerID, CustomerFirst, CustomerLast) VALUES (@p0, @p1, @p2)", New Object() {customer, "Test", Last})
+        For Each amount As Double In Amounts
+            Dim check As String = Guid.NewGuid.ToString, trans As String = Guid.NewGuid.ToString
+            db.ExecuteNonQuery(db.GetConnectionString, "INSERT INTO Checks (CheckID, TransID, CheckNo, TransDate, TransAmount, TransFee, TotalAmount, LocationID) VALUES (@p0, @p1, 1001, @p2, @p3, 0, @p3, @p4)", New Object() {check, trans, Day, amount, MelvaLor.mdlMain.StoreLocation.UID})
+            db.ExecuteNonQuery(db.GetConnectionString, "INSERT INTO Transactions (TransID, CheckID, CustomerID, LocationID, UserName, TransDate) VALUES (@p0, @p1, @p2, @p3, 'Administrator', @p4)", New Object() {trans, check, customer, MelvaLor.mdlMain.StoreLocation.UID, Day})
+        Next
+        Return customer
+    End Function
+
+    ''' <summary>An item of the backstage's lists, which the main window keeps private.</summary>
+    Private Function Backstage(ByVal Name As String) As DevComponents.DotNetBar.BaseItem
+        Return CType(GetType(MelvaLor.frmFastCash).GetProperty(Name, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(Main), DevComponents.DotNetBar.BaseItem)
+    End Function
+
+    <Fact>
+    Public Sub ADrawerSignedOutHoldsItsCountLessCashOutsPlusFunds()
+        Assert.True(Program.Started)
+        MelvaLor.mdlMain.StoreLocation.DrawerCount = 2
+        Using frm As New MelvaLor.frmCashDrawer
+            frm.Show()
+            Application.DoEvents()
+            frm.cboDrawer.SelectedIndex = 1
+            frm.txt20.Text = "10"
+            frm.txt25c.Text = "1.50"
+            frm.btnOpen.PerformClick()
+        End Using
+        Assert.NotEqual("", MelvaLor.mdlMain.DrawerID)
+        Dim drawer As ZaldaLia.Drawer = New ZaldaLia.Drawer(MelvaLor.mdlMain.DataObject).GetDrawer(MelvaLor.mdlMain.DrawerID)
+        Assert.Equal(2, drawer.DrawerNumber)
+        Assert.Equal(201.5, drawer.GetDrawerOpeningBalance)
+
+        drawer.DeductFromDrawer(50, ZaldaLia.Drawer.eEntryType.NewTransaction, "")
+        Dim watchdog As Timer = Program.Watchdog
+        watchdog.Stop()
+        Answer.Start()
+        AnswerFunds = "75"
+        Main.mnuAddToDrawer.RaiseClick()
+        AnswerFunds = "500"
+        Main.mnuRemoveFromDrawer.RaiseClick()
+        Answer.Stop()
+        watchdog.Start()
+        Assert.Equal(226.5, MelvaLor.mdlMain.GetDrawerBalance)
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub TheCTRReportHoldsTheCustomersOverTheThresholdOnly()
+        Assert.True(Program.Started)
+        Dim day As Date = Today.AddDays(-3)
+        Dim over As String = CashCheck("CtrOver", day.AddHours(10), 2000, 1500)
+        Dim under As String = CashCheck("CtrUnder", day.AddHours(11), 2999)
+        Dim report As New CrystalDecisions.CrystalReports.Engine.ReportDocument
+        report.Load(Path.Combine(MelvaLor.mdlMain.ApplicationPath, "Reports\Currency Transaction Report.Rpt"))
+        report.SetDatabaseLogon("melvalor", "melvalor", MelvaLor.mdlMain.ConnectionString, "")
+        report.SetParameterValue("StartDate", day.ToShortDateString)
+        report.SetParameterValue("EndDate", day.ToShortDateString & " 11:59:59 PM")
+        report.SetParameterValue("Store", MelvaLor.mdlMain.StoreLocation.UID)
+        report.SetParameterValue("Teller", "ALL")
+        Dim file As String = Path.Combine(Path.GetTempPath, "ctr-" & Guid.NewGuid.ToString & ".csv")
+        report.ExportToDisk(CrystalDecisions.Shared.ExportFormatType.CharacterSeparatedValues, file)
+        Dim text As String = IO.File.ReadAllText(file)
+        Assert.Contains(over, text)
+        Assert.Contains("3500", text)
+        Assert.DoesNotContain(under, text)
+    End Sub
+
+    <Fact>
+    Public Sub AllDepositSlipsPrintTheUnprintedChecksAndMarkThemPrinted()
+        Assert.True(Program.Started)
+        CashCheck("Deposit", Now, 120)
+        Main.mnuPrintAllDepositSlips.RaiseClick()
+        Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Transactions WHERE Printed = 0 AND LocationID = @p0", MelvaLor.mdlMain.StoreLocation.UID)))
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub TheExportPanelWritesTheChosenTablesAndTheTransactionsOfTheDates()
+        Assert.True(Program.Started)
+        Dim day As Date = Today.AddDays(-40)
+        CashCheck("Exported", day.AddHours(9), 321.25)
+        CashCheck("Later", day.AddDays(2), 99)
+        Dim folder As String = Path.Combine(Path.GetTempPath, "export-" & Guid.NewGuid.ToString)
+
+        Backstage("btnExportXML").RaiseClick()
+        Main.txtExportPath.Text = folder
+        Main.txtFileName.Text = "t"
+        Main.chkUseDateAsFileName.Checked = False
+        For i As Integer = 0 To Main.xmlTableList.Items.Count - 1
+            Main.xmlTableList.SetItemChecked(i, CStr(Main.xmlTableList.Items(i)).ToLower = "customers")
+        Next
+        Main.btnExport.PerformClick()
+        Dim ds As New DataSet
+        ds.ReadXml(Path.Combine(folder, "t_customers.xml"))
+        Assert.Equal(CInt(Scalar("SELECT COUNT(*) FROM Customers")), ds.Tables(0).Rows.Count)
+        Assert.Single(Directory.GetFiles(folder))
+
+        Backstage("btnExportQuickBooks").RaiseClick()
+        Main.dt1.Value = day
+        Main.dt2.Value = day
+        Main.btnExport.PerformClick()
+        Dim iif As String = IO.File.ReadAllText(Path.Combine(folder, "t.IIF"))
+        Assert.Contains(vbTab & "321.25" & vbTab, iif)
+        Assert.Contains(vbTab & "-321.25" & vbTab, iif)
+        Assert.DoesNotContain("99.00", iif)
+        Assert.Empty(Program.Errors)
+    End Sub
+End Class

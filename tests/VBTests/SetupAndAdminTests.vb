@@ -1,0 +1,220 @@
+Imports System.IO
+Imports System.Reflection
+Imports System.Windows.Forms
+Imports Xunit
+
+''' <summary>
+''' Setup, registration, users, administration and updates, through the started program's own
+''' screens and main-window commands (the web services' stand-in must run for the update check).
+''' </summary>
+Public Class SetupAndAdminTests
+    Implements IClassFixture(Of StartedProgram)
+    Private ReadOnly Program As StartedProgram
+
+    Public Sub New(ByVal program As StartedProgram)
+        Me.Program = program
+        Assert.True(program.Started)
+        MelvaLor.mdlMain.frmMelvaLor = MelvaLor.My.MyProject.Forms.frmFastCash
+    End Sub
+
+    Private Shared Function Main() As MelvaLor.frmFastCash
+        Dim f As MelvaLor.frmFastCash = MelvaLor.My.MyProject.Forms.frmFastCash
+        MelvaLor.mdlMain.frmMelvaLor = f
+        If Not f.Visible Then f.Show()
+        Application.DoEvents()
+        Return f
+    End Function
+
+    ''' <summary>A main-window command, private ones included.</summary>
+    Private Shared Sub Click(ByVal name As String)
+        Dim item = GetType(MelvaLor.frmFastCash).GetProperty(name, BindingFlags.Instance Or BindingFlags.Public Or BindingFlags.NonPublic).GetValue(Main)
+        CType(item, DevComponents.DotNetBar.ButtonItem).RaiseClick()
+    End Sub
+
+    ''' <summary>
+    ''' Answers the message boxes by their caption while it lives (the fixture's watchdog, which
+    ''' cancels every box, rests meanwhile); any other modal box is cancelled.
+    ''' </summary>
+    Private Class Answers
+        Implements IDisposable
+        Private ReadOnly Watchdog As Timer
+        Private WithEvents Answerer As New Timer With {.Interval = 100}
+        Private ReadOnly Replies As Dictionary(Of String, DialogResult)
+        Public ReadOnly Captions As New List(Of String)
+
+        Public Sub New(ByVal program As StartedProgram, ByVal replies As Dictionary(Of String, DialogResult))
+            Watchdog = CType(GetType(StartedProgram).GetField("_Watchdog", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(program), Timer)
+            Watchdog.Stop()
+            Me.Replies = replies
+            Answerer.Start()
+        End Sub
+
+        Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
+            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+                If Not f.Modal Then Continue For
+                Captions.Add(f.Text)
+                f.DialogResult = If(Replies.ContainsKey(f.Text), Replies(f.Text), DialogResult.Cancel)
+            Next
+        End Sub
+
+        Public Sub Dispose() Implements IDisposable.Dispose
+            Answerer.Stop()
+            Watchdog.Start()
+        End Sub
+    End Class
+
+    <Fact>
+    Public Sub StoreAndSystemOptionsAreSavedAndReadBack()
+        Program.Errors.Clear()
+        Using setup As New MelvaLor.frmSetup
+            setup.Show()
+            Application.DoEvents()
+            setup.txtCompanyName.Text = "Harbor Check Cashing"
+            setup.txtCity.Text = "Springfield"
+            setup.txtST.Text = "IL"
+            setup.txtZip.Text = "62701"
+            setup.txtOwner1.Text = "Ann Owner"
+            setup.txtCTRMin.Text = "12345"
+            setup.chkWarnSequential.Checked = True
+            setup.btnOK.PerformClick()
+            Assert.Equal(DialogResult.OK, setup.DialogResult)
+        End Using
+        Assert.Empty(Program.Errors)
+        Dim options As New ZaldaLia.SystemOptions(MelvaLor.mdlMain.DataObject)
+        Assert.Equal(12345.0, options.CTRMinimumAmount)
+        Assert.True(options.WarnOnSequentialCheck)
+        Assert.Equal("Harbor Check Cashing", New ZaldaLia.Location(MelvaLor.mdlMain.DataObject).GetLocation(MelvaLor.mdlMain.StoreLocation.UID).CompanyName)
+        Using again As New MelvaLor.frmSetup
+            again.Show()
+            Application.DoEvents()
+            Assert.Equal(12345.0, MelvaLor.mdlMain.Unformat(again.txtCTRMin.Text))
+            Assert.Equal("Harbor Check Cashing", again.txtCompanyName.Text)
+            again.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ASetupMissingTheStoreNameIsNotSaved()
+        Using setup As New MelvaLor.frmSetup
+            setup.Show()
+            Application.DoEvents()
+            setup.txtCompanyName.Text = ""
+            setup.txtCTRMin.Text = "777"
+            setup.btnOK.PerformClick()
+            Assert.NotEqual(DialogResult.OK, setup.DialogResult)
+            setup.Close()
+        End Using
+        Assert.NotEqual(777.0, New ZaldaLia.SystemOptions(MelvaLor.mdlMain.DataObject).CTRMinimumAmount)
+    End Sub
+
+    <Fact>
+    Public Sub AUserIsAddedChangedAndDeletedOnTheSecurityScreen()
+        Dim data = MelvaLor.mdlMain.DataObject
+        Using screen As New MelvaLor.frmSecurity
+            screen.Show()
+            Application.DoEvents()
+            screen.btnNew.PerformClick()
+            screen.txtUserName.Text = "Teller One"
+            screen.cboUserType.SelectedIndex = ZaldaLia.UserSecurity.UserTypes.Supervisor
+            screen.btnSave.PerformClick()
+            Dim added = New ZaldaLia.UserSecurity(data) With {.UserName = "Teller One"}.Find
+            Assert.Single(added)
+            Assert.Equal(ZaldaLia.UserSecurity.UserTypes.Supervisor, added(0).UserType)
+
+            ' The same name again is refused.
+            screen.btnNew.PerformClick()
+            screen.txtUserName.Text = "Teller One"
+            screen.btnSave.PerformClick()
+            Assert.Single(New ZaldaLia.UserSecurity(data) With {.UserName = "Teller One"}.Find)
+
+            screen.lvUsers.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Teller One").Selected = True
+            screen.lstReports.Items.Add("Customer List")
+            screen.lstReports.SetItemChecked(screen.lstReports.Items.Count - 1, True)
+            screen.btnSave.PerformClick()
+            Assert.Equal(",Customer List,", New ZaldaLia.UserSecurity(data).GetUser(added(0).UID).Reports)
+
+            Using New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Users and Security", DialogResult.Yes}})
+                screen.lvUsers.Items.Cast(Of ListViewItem).First(Function(i) i.Text = "Teller One").Selected = True
+                screen.btnDelete.PerformClick()
+                ' The signed-in administrator stays.
+                screen.lvUsers.Items.Cast(Of ListViewItem).First(Function(i) i.Text = MelvaLor.mdlMain.UserSecurity.UserName).Selected = True
+                screen.btnDelete.PerformClick()
+            End Using
+            screen.Close()
+        End Using
+        Assert.Empty(New ZaldaLia.UserSecurity(data) With {.UserName = "Teller One"}.Find)
+        Assert.Single(New ZaldaLia.UserSecurity(data) With {.UserName = MelvaLor.mdlMain.UserSecurity.UserName}.Find)
+    End Sub
+
+    <Fact>
+    Public Sub TheABABankListIsImportedIntoBanks()
+        Main()
+        Dim aba As String = Path.Combine(MelvaLor.mdlMain.CommonDataPath, "aba.xml")
+        Dim shipped As String = If(File.Exists(aba), File.ReadAllText(aba), Nothing)
+        File.WriteAllText(aba,
+            "<Banks><Bank><RoutingNo>011000015</RoutingNo><BankName>FEDERAL RESERVE BANK</BankName><City>BOSTON</City><State>MA</State></Bank>" &
+            "<Bank><RoutingNo>021000021</RoutingNo><BankName>HARBOR TRUST</BankName><City>NEW YORK</City><State>NY</State></Bank></Banks>")
+        Click("mnuImportABABanks")
+        Dim until As Date = Now.AddSeconds(30)
+        Do While New ZaldaLia.Bank(MelvaLor.mdlMain.DataObject).Find.Length < 2 And Now < until
+            Application.DoEvents()
+            Threading.Thread.Sleep(50)
+        Loop
+        If shipped IsNot Nothing Then File.WriteAllText(aba, shipped)
+        Dim banks = New ZaldaLia.Bank(MelvaLor.mdlMain.DataObject).Find
+        Assert.Contains(banks, Function(b) b.RoutingNo = "021000021" And b.BankName = "HARBOR TRUST")
+        Assert.Equal(2, banks.Length)
+    End Sub
+
+    <Fact>
+    Public Sub TheUpdateCheckAsksTheServiceAndDownloadsItsFiles()
+        Main()
+        Dim folder As String = Path.Combine(MelvaLor.mdlMain.CommonDataPath, "Updates")
+        If Directory.Exists(folder) Then Directory.Delete(folder, True)
+        Using a As New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Check for Updates", DialogResult.Yes}})
+            Main().btnCheckUpdates.RaiseClick()
+            Assert.DoesNotContain(a.Captions, Function(c) c.Contains("Error"))
+        End Using
+        Assert.True(File.Exists(Path.Combine(folder, "ReleaseNotes.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub AGeneratedErrorIsShownAndLogged()
+        Main()
+        Dim log As String = Path.Combine(MelvaLor.mdlMain.CommonDataPath, "MelvaLor.log")
+        Dim before As Long = If(File.Exists(log), New FileInfo(log).Length, 0)
+        Program.Errors.Clear()
+        Click("mnuGenerateError")
+        Assert.Contains(Program.Errors, Function(e) e.Contains("This is a test error."))
+        Program.Errors.Clear()
+        Assert.True(New FileInfo(log).Length > before)
+    End Sub
+
+    <Fact>
+    Public Sub WorkingOfflineTakesTheProgramOffTheInternet()
+        Main()
+        MelvaLor.mdlMain.WorkingOffline = False
+        Main().mnuWorkOffline.RaiseClick()
+        Assert.True(MelvaLor.mdlMain.WorkingOffline)
+        Assert.False(MelvaLor.mdlMain.InetConnected)
+        Assert.True(Main().mnuWorkOffline.Checked)
+        Main().mnuWorkOffline.RaiseClick()
+        Assert.False(MelvaLor.mdlMain.WorkingOffline)
+    End Sub
+
+    <Fact>
+    Public Sub ARegistrationSerialIsRefusedAndTheDemoStays()
+        Dim code As String = MelvaLor.mdlMain.StoreLocation.RegistrationCode
+        Using reg As New MelvaLor.frmRegister
+            reg.Show()
+            Application.DoEvents()
+            reg.txtSerialNumber.Text = "ABCDE-12345-FGHIJ-67890"
+            reg.btnRegister.PerformClick()
+            Assert.NotEqual(DialogResult.OK, reg.DialogResult)
+            reg.Close()
+        End Using
+        Assert.Equal(code, New ZaldaLia.Location(MelvaLor.mdlMain.DataObject).GetLocation(MelvaLor.mdlMain.StoreLocation.UID).RegistrationCode)
+        Assert.True(MelvaLor.mdlMain.IsDEMO)
+    End Sub
+
+End Class
