@@ -292,6 +292,14 @@ Partial Class frmFastCash
         request.TenderType = TCProcessor.TCProcessorHelper.TenderTypes.Check21
         request.RequestCommand = TCProcessor.TCProcessorHelper.RequestCommands.Status
         request.TransactionID = t.Check21ID
+        ' A Check21 request always carries the check's details: those of its MICR line.
+        Dim micr As TCReader.CheckInfo = New TCReader.TCReader().ParseMICRString(If(t.Check.RawMICR, ""))
+        Dim details As New TCProcessor.TCProcessorHelper.Check
+        details.RoutingNumber = If(micr.RoutingNumber, "")
+        details.AccountNumber = If(micr.AccountNumber, "")
+        details.CheckNumber = If(micr.CheckNumber, "")
+        details.RawMICR = If(t.Check.RawMICR, "")
+        request.CheckDetails = details
         Dim result As TCProcessor.TCProcessorHelper.Results = request.SendTransactions()
         If result.Status = TCProcessor.TCProcessorHelper.StatusCodes.Success Then
             MessageBox.Show(owner, TranslateText("Check21 batch") & " " & t.Check21ID & ": " & result.TransactionStatus, TranslateText("Check21 Status"), MessageBoxButtons.OK, MessageBoxIcon.Information)

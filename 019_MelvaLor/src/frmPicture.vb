@@ -38,7 +38,8 @@ Public Class frmPicture
 
          ' The frame is copied to the clipboard before the camera is disposed, because disposing
          ' first would leave nothing to copy.
-         Clipboard.SetDataObject(cam.GetCurrentImage)
+         Dim frame As Object = cam.GetCurrentImage
+         Clipboard.SetDataObject(frame)
 
          cam.Dispose()
          cam = Nothing
@@ -47,7 +48,8 @@ Public Class frmPicture
          picBox.Dispose()
          picBox = Nothing
 
-         data = Clipboard.GetDataObject()
+         ' Mono's clipboard gives no bitmap back, so the frame is read from a data object of its own.
+         data = New DataObject(frame)
 
          If data.GetDataPresent(GetType(Drawing.Bitmap)) Then
             img = CType(data.GetData(GetType(Drawing.Bitmap)), System.Drawing.Image)

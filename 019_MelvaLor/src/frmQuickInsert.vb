@@ -119,14 +119,14 @@ Public Class frmQuickInsert
             checkRecord.CheckDate = Convert.ToDateTime(txtCheckDate.Value)
             checkRecord.CheckAmount = Convert.ToDouble(txtCheckAmount.Text)
 
-            ' Items are added as StatusTypes values, so the text is the enum name: BadCheck
-            ' lowercases to "badcheck". Any other text leaves CurrentStatus unassigned here.
+            ' Items are added as StatusTypes values, so the text is the enum name: BadCheck is
+            ' an alias of Bad and shows as "Bad". Any other text leaves CurrentStatus unassigned here.
             Select Case cboCheckStatus.Text.ToLower()
 
                 Case "pending"
                     checkRecord.CurrentStatus = ZaldaLia.CheckRecord.StatusTypes.Pending
 
-                Case "bad_check", "badcheck"
+                Case "bad_check", "badcheck", "bad"
                     checkRecord.CurrentStatus = ZaldaLia.CheckRecord.StatusTypes.BadCheck
 
             End Select

@@ -142,6 +142,11 @@ Partial Public Class frmSearch
     SaveTheme(Me)
   End Sub
 
+  Private Sub frmSearch_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+    ' Mono's ShowDialog disables the forms already open, this one too when a SearchX call showed it first.
+    If Modal Then Enabled = True
+  End Sub
+
   Private Sub frmSearch_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
 
     ' Pressing Enter anywhere on the form clicks btnSearch.

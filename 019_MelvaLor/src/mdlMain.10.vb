@@ -27,6 +27,20 @@ Partial Module mdlMain
         NortaVia = New NortaVia.NortaViaHelper
         TCDebug.Debugging.DebugMode = My.Settings.DebugMode.ToLower = "true"
 
+        ' The devices of the settings: the serial ports (opened by the screens that use them), the INI files of the
+        ' MICR reader and the fingerprint plug-in, and the fingerprint server.
+        RS232 = New IO.Ports.SerialPort : BarCodeRS232 = New IO.Ports.SerialPort : RFIDRS232 = New IO.Ports.SerialPort : POSDisplayRS232 = New IO.Ports.SerialPort
+        If My.Settings.RS232Port.ToUpper.StartsWith("COM") Then
+            RS232.PortName = My.Settings.RS232Port
+            If Val(My.Settings.RS232Baud) > 0 Then RS232.BaudRate = CInt(Val(My.Settings.RS232Baud))
+            If Val(My.Settings.RS232DataBits) > 0 Then RS232.DataBits = CInt(Val(My.Settings.RS232DataBits))
+        End If
+        MICRDevPath = Path.Combine(ApplicationPath, "micrdev.ini")
+        BioPluginINIClientPath = Path.Combine(ApplicationPath, "BioPluginClient.ini")
+        BioPluginINIServerPath = Path.Combine(ApplicationPath, "BioPluginServer.ini")
+        BioServer = My.Settings.BioServer
+        BioPort = CInt(Val(My.Settings.BioPort))
+
         If Not ConnectToDatabase() Then Return False
         If Not LoadStore() Then Return False
         If Not CheckLicence() Then Return False

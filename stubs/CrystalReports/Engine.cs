@@ -409,8 +409,9 @@ namespace CrystalDecisions.CrystalReports.Engine
             List<string> lines = Render(out rows);
             bool landscape = PrintOptions.PaperOrientation == PaperOrientation.Landscape;
             PrinterSettings settings = new PrinterSettings();
-            if (!string.IsNullOrEmpty(PrintOptions.PrinterName)) settings.PrinterName = PrintOptions.PrinterName;
-            if (PrinterSettings.InstalledPrinters.Count == 0 || !settings.IsValid)
+            bool noPrinter = PrinterSettings.InstalledPrinters.Count == 0;
+            if (!noPrinter && !string.IsNullOrEmpty(PrintOptions.PrinterName)) settings.PrinterName = PrintOptions.PrinterName;
+            if (noPrinter || !settings.IsValid)
             {
                 string folder = ConfigurationManager.AppSettings["ReportOutputFolder"];
                 if (string.IsNullOrEmpty(folder)) folder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments);

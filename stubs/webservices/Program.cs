@@ -9,7 +9,9 @@
 //   lists in the data folder (watchlist.tsv, accounts.tsv, banks.tsv, identities.tsv);
 // - notices, the latest version and the files on offer come from notices.txt, version.txt and files/;
 //   GET /files/<name> hands a file over; a meeting ID is made for each meeting request;
-// - error reports are accepted and discarded.
+// - error reports are accepted and discarded;
+// - Check21 batches (the processor's XML, posted to the store's Check21 URL) are accepted check by
+//   check and their status answered from what was received.
 // Usage: mono WebServices.exe [port] [data folder]. On start it points the program's RenewURL
 // registry override (HKLM\SOFTWARE\CyviNia\MelvaLor\Configuration) at itself.
 using System;
@@ -81,7 +83,16 @@ namespace WebServices
                 }
                 else
                 {
-                    var request = XDocument.Load(context.Request.InputStream);
+                    var request = XDocument.Parse(new StreamReader(context.Request.InputStream).ReadToEnd());
+                    if (request.Root.Name.LocalName == "TransactionRequest")
+                    {
+                        response.ContentType = "text/xml";
+                        reply = Processor(request.Root).ToString(SaveOptions.DisableFormatting);
+                        byte[] answer = Encoding.UTF8.GetBytes(reply);
+                        response.OutputStream.Write(answer, 0, answer.Length);
+                        response.Close();
+                        return;
+                    }
                     var call = request.Root.Element(Soap + "Body").Elements().First();
                     response.ContentType = "text/xml; charset=utf-8";
                     try
@@ -105,6 +116,45 @@ namespace WebServices
             {
                 Console.WriteLine(ex);
                 try { response.StatusCode = 400; response.Close(); } catch { }
+            }
+        }
+
+        // The payment processor's XML interface (TCProcessor), used here for Check21: each check of a
+        // batch is a payment request carrying the batch ID, which is accepted and counted; a status
+        // request answers what the batch holds, an unknown batch fails.
+        static readonly Dictionary<string, List<decimal>> Batches = new Dictionary<string, List<decimal>>();
+
+        static XElement Processor(XElement request)
+        {
+            var auth = request.Element("Authentication");
+            var req = request.Element("Request");
+            string id = (string)req.Attribute("id") ?? "";
+            Func<string, string, XElement> failed = (status, message) =>
+                new XElement("TransactionResponse", new XElement("Response", new XAttribute("id", id), new XAttribute("status", status), message));
+            if (auth == null || string.IsNullOrEmpty((string)auth.Attribute("username")))
+                return failed("failed", "Authentication failed: no user name");
+            string command = (string)req.Attribute("command") ?? "";
+            string batch = (string)req.Descendants("TransactionID").FirstOrDefault()?.Attribute("value") ?? id;
+            lock (Batches)
+            {
+                if (command == "status")
+                {
+                    if (!Batches.ContainsKey(batch)) return failed("failed", "Unknown batch " + batch);
+                    var checks = Batches[batch];
+                    return new XElement("TransactionResponse", new XElement("Response", new XAttribute("id", id), new XAttribute("status", "successful"),
+                        new XElement("Status", new XAttribute("value", "Received: " + checks.Count + " check(s), " + checks.Sum().ToString("0.00")))));
+                }
+                var details = req.Descendants("CheckDetails").FirstOrDefault();
+                if (command != "payment" || details == null) return failed("error", "Unsupported request: " + command);
+                if (string.IsNullOrEmpty((string)details.Attribute("routing")) || string.IsNullOrEmpty((string)details.Attribute("account")))
+                    return new XElement("TransactionResponse", new XElement("Response", new XAttribute("id", id), new XAttribute("status", "successful"),
+                        new XElement("TransactionID", new XAttribute("value", batch), new XAttribute("status", "failed"), "The check has no routing or account number")));
+                if (!Batches.ContainsKey(batch)) Batches[batch] = new List<decimal>();
+                decimal amount;
+                decimal.TryParse((string)req.Descendants("Payment").FirstOrDefault()?.Attribute("amount"), System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.InvariantCulture, out amount);
+                Batches[batch].Add(amount);
+                return new XElement("TransactionResponse", new XElement("Response", new XAttribute("id", id), new XAttribute("status", "successful"),
+                    new XElement("TransactionID", new XAttribute("value", batch), new XAttribute("status", "accepted"), "Check " + (string)details.Attribute("check") + " accepted")));
             }
         }
 

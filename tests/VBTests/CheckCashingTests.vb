@@ -33,6 +33,8 @@ Public Class CheckCashingTests
     ''' <summary>The answer the teller gives to Yes/No questions; Shown lists their captions.</summary>
     Private Accept As Boolean = True
     Private Shown As New List(Of String)
+    ''' <summary>What the teller does in the next screen the test opens, in place of cancelling it.</summary>
+    Private Fill As Action(Of Form)
 
     Private ReadOnly Property Db As PeldaLin.PeldaLinHelper
         Get
@@ -82,7 +84,14 @@ Public Class CheckCashingTests
                 f.DialogResult = DialogResult.OK
             ElseIf f.GetType.Name = "MessageBoxForm" Then
                 Shown.Add(f.Text)
+                Dim message As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                If message IsNot Nothing Then Shown.Add(CStr(message.GetValue(f)))
                 f.DialogResult = If(Accept, DialogResult.Yes, DialogResult.No)
+            ElseIf f.Modal AndAlso Fill IsNot Nothing AndAlso f.Visible Then
+                Dim work As Action(Of Form) = Fill
+                Fill = Nothing
+                work(f)
+                If f.Visible Then f.DialogResult = DialogResult.Cancel
             ElseIf f.Modal Then
                 f.DialogResult = DialogResult.Cancel
             End If
@@ -116,6 +125,34 @@ Public Class CheckCashingTests
         If DrawerID <> "" AndAlso New ZaldaLia.Drawer(Db).GetDrawer(DrawerID) IsNot Nothing Then Exit Sub
         Dim d As New ZaldaLia.Drawer(Db) With {.LocationID = StoreLocation.UID, .UserID = UserSecurity.UserName, .CurrentFunds = 1000}
         DrawerID = d.CreateDrawer()
+    End Sub
+
+    ''' <summary>The customer's checking account at a bank, with its maker, as the customer wizard leaves it.</summary>
+    Private Function NewAccount(ByVal c As ZaldaLia.Customer, ByVal Routing As String, ByVal Account As String) As ZaldaLia.Company
+        Dim b As New ZaldaLia.Bank(Db) With {.RoutingNo = Routing, .BankName = "FIRST TEST BANK"}
+        b.AddNew()
+        Dim maker As New ZaldaLia.Company(Db) With {.CompanyName = "ACME " & Account}
+        maker.AddNew()
+        Dim cb As New ZaldaLia.CustomerBanks(Db) With {.CustomerID = c.UID, .BankID = b.UID, .CompanyID = maker.UID, .AccountNumber = Account, .BankType = ZaldaLia.CustomerBanks.BankTypes.ACH, .Active = True}
+        cb.AddNew()
+        Return maker
+    End Function
+
+    ''' <summary>Puts a check in the scanner (its MICR line and both sides) and presses Scan Check.</summary>
+    Private Sub ScanCheck(ByVal MICR As String)
+        Dim folder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices")
+        Directory.CreateDirectory(folder)
+        File.WriteAllText(Path.Combine(folder, "micr.txt"), MICR)
+        For Each side As String In New String() {"check-front.png", "check-back.png"}
+            Using bmp As New Drawing.Bitmap(60, 30)
+                bmp.Save(Path.Combine(folder, side), Drawing.Imaging.ImageFormat.Png)
+            End Using
+        Next
+        If IsNothing(ChkReader) Then
+            ChkReader = New ZaldaLia.CheckReader With {.ReadType = ZaldaLia.CheckReader.ReadTypes.OCRRead, .DeviceName = "STX_USB"}
+            IsScannerInitialized = ChkReader.InitializeScanner
+        End If
+        Main.btnScanCheck.RaiseClick()
     End Sub
 
     <Fact>
@@ -208,6 +245,193 @@ Public Class CheckCashingTests
             Assert.Contains("Maximum Amount", Shown)
         Finally
             SystemOptions.MaxAmount = 0
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub AReceiptIsPrintedAgainFromTodaysList()
+        OpenDrawer()
+        Dim folder As String = If(Configuration.ConfigurationManager.AppSettings("ReportOutputFolder"), "")
+        If folder = "" Then folder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
+        Dim c As ZaldaLia.Customer = NewCustomer("Rita")
+        EnterCheck(c, "31", "80")
+        Main.btnSaveNew.PerformClick()
+        Dim TransID As String = Transactions(c)(0)("TransID").ToString
+        Dim before As Date = Now.AddSeconds(-1)
+        Main.lvTransactions.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = TransID).Selected = True
+        Main.ctxMenuPrintReceipt.PerformClick()
+        Dim receipt As FileInfo = New DirectoryInfo(folder).GetFiles("Check Cashing Receipt*.pdf").Where(Function(f) f.LastWriteTime >= before).OrderBy(Function(f) f.LastWriteTime).LastOrDefault
+        Assert.NotNull(receipt)
+        Assert.Contains("TransID: " & TransID, File.ReadAllText(receipt.FullName))
+    End Sub
+
+    <Fact>
+    Public Sub AQuickInsertRecordsTheCheckForTheStore()
+        Dim no As String = CStr(New Random().Next(100000, 999999))
+        Fill = Sub(f)
+                   Dim q As MelvaLor.frmQuickInsert = CType(f, MelvaLor.frmQuickInsert)
+                   q.txtRoutingNo.Text = "011000015"
+                   q.txtAcctNo.Text = "4455"
+                   q.txtBankName.Text = "FIRST TEST BANK"
+                   q.txtCheckNo.Text = no
+                   q.txtCheckAmount.Text = "125.50"
+                   q.txtCompanyName.Text = "ACME"
+                   q.txtCustomerName.Text = "QUENTIN CASHINGTON"
+                   q.btnAdd.PerformClick()
+               End Sub
+        Main.tbQuickInsert.RaiseClick()
+        Dim rows As DataRowCollection = Db.ExecuteDataset(Db.GetConnectionString, "SELECT LocationID, CheckAmount, CurrentStatus FROM CheckRecord WHERE CheckNo = @p0", New Object() {CLng(no)}).Tables(0).Rows
+        Assert.Equal(1, rows.Count)
+        Assert.Equal("QI-" & StoreLocation.UID, rows(0)("LocationID").ToString)
+        Assert.Equal(125.5, CDbl(rows(0)("CheckAmount")))
+        Assert.Equal(CInt(ZaldaLia.CheckRecord.StatusTypes.Bad), CInt(rows(0)("CurrentStatus")))
+    End Sub
+
+    <Fact>
+    Public Sub AFeeTableMadeInManageFeesIsOfferedOnTheMainWindow()
+        Dim name As String = "F" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Fill = Sub(f)
+                   Dim q As MelvaLor.frmFees = CType(f, MelvaLor.frmFees)
+                   q.cboTable.Text = name
+                   q.txtStart.Text = "0"
+                   q.txtEnd.Text = "500"
+                   q.txtFee.Text = "3%"
+                   q.btnAdd.PerformClick()
+               End Sub
+        Main.tbManageFees.RaiseClick()
+        Assert.Contains(name, Main.cboTable.Items.Cast(Of Object).Select(Function(i) CStr(i)))
+        EnterCheck(NewCustomer("Felix"), "8", "100")
+        Main.cboTable.SelectedItem = name
+        Assert.Equal(3.0.ToString("C2"), Main.txtCheckFee.Text)
+    End Sub
+
+    <Fact>
+    Public Sub AMakerPutOnTheDoNotCashListIsStored()
+        Dim name As String = "MAKER " & Guid.NewGuid.ToString("N").Substring(0, 8).ToUpper
+        Fill = Sub(f)
+                   Dim q As MelvaLor.frmDNCList = CType(f, MelvaLor.frmDNCList)
+                   q.optCompany.Checked = True
+                   q.txtMatch.Text = name
+                   q.chkPrevent.Checked = True
+                   q.btnAdd.PerformClick()
+                   q.btnOK.PerformClick()
+               End Sub
+        Main.mnuDoNotCashList.RaiseClick()
+        Dim found() As ZaldaLia.DNCList = New ZaldaLia.DNCList(Db) With {.MatchText = name}.Find()
+        Assert.Equal(1, found.Length)
+        Assert.Equal(ZaldaLia.DNCList.Types.Business, found(0).MatchType)
+        Assert.True(found(0).Prevent)
+    End Sub
+
+    <Fact>
+    Public Sub AnOtherChargeAddedToTheListIsStored()
+        Dim name As String = "NOTARY " & Guid.NewGuid.ToString("N").Substring(0, 6).ToUpper
+        Fill = Sub(f)
+                   Dim q As MelvaLor.frmOthers = CType(f, MelvaLor.frmOthers)
+                   q.txtItemName.Text = name
+                   q.txtDescription.Text = "NOTARY STAMP"
+                   q.txtDefaultPrice.Text = "4.25"
+                   q.btnAdd.PerformClick()
+                   q.btnOK.PerformClick()
+               End Sub
+        Main.mnuManageOtherCharges.RaiseClick()
+        Dim item As ZaldaLia.OtherChargesList = New ZaldaLia.OtherChargesList(Db).GetAllOtherCharges.Single(Function(o) o.ItemName = name)
+        Assert.Equal(4.25, item.DefaultPrice)
+    End Sub
+
+    <Fact>
+    Public Sub AScannedCheckFillsTheScreenWithTheMakerOfTheAccount()
+        Dim c As ZaldaLia.Customer = NewCustomer("Sam")
+        Dim maker As ZaldaLia.Company = NewAccount(c, "011000015", "55120")
+        Main.ClearTransaction()
+        Main.Customer = c
+        ScanCheck("T011000015T55120U4101$0000012345$")
+        Assert.Equal("4101", Main.txtCheckNo.Text)
+        Assert.Equal(123.45.ToString("C2"), Main.txtCheckAmount.Text)
+        Assert.Equal(maker.UID, Main.Company.UID)
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub ACheckAddedInAddCheckIsCashedWithTheFirst()
+        OpenDrawer()
+        Dim c As ZaldaLia.Customer = NewCustomer("Molly")
+        NewAccount(c, "021000021", "7788")
+        EnterCheck(c, "61", "100")
+        Fill = Sub(f)
+                   Dim m As MelvaLor.frmMultiCheck = CType(f, MelvaLor.frmMultiCheck)
+                   m.txtRoutingNo.Text = "021000021"
+                   m.txtAcctNo.Text = "7788"
+                   m.txtCheckNo.Text = "62"
+                   m.txtCheckAmount.Text = "50"
+                   m.btnAdd.PerformClick()
+                   m.btnOK.PerformClick()
+               End Sub
+        Main.btnAddCheck.PerformClick()
+        Assert.Equal(1, Main.MultiCheckList.Items.Count)
+        Main.btnSaveNew.PerformClick()
+        Dim rows As DataRowCollection = Transactions(c)
+        Assert.Equal(2, rows.Count)
+        Assert.Equal(150.0, rows.Cast(Of DataRow).Sum(Function(r) CDbl(r("TransAmount"))))
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub ACheckMarkedBadGetsItsStatusAndACheckRecord()
+        OpenDrawer()
+        Dim c As ZaldaLia.Customer = NewCustomer("Betty")
+        NewAccount(c, "026009593", "90910")
+        Main.ClearTransaction()
+        Main.Customer = c
+        ScanCheck("T026009593T90910U7301$0000020000$")
+        Main.btnSaveNew.PerformClick()
+        Assert.Equal(1, Transactions(c).Count)
+        Fill = Sub(f)
+                   Dim b As MelvaLor.frmBadCheck = CType(f, MelvaLor.frmBadCheck)
+                   b.txtBankRoutingNo.Text = "026009593"
+                   b.txtAcctNo.Text = "90910"
+                   b.txtCheckNo.Text = "7301"
+                   b.LookupCheck(Nothing, Nothing)
+                   b.chkAccept.Checked = True
+                   b.cboReason.SelectedIndex = 0
+                   b.btnOK.PerformClick()
+               End Sub
+        Main.tbBadChecks.RaiseClick()
+        Assert.Equal(CInt(ZaldaLia.Transaction.StatusTypes.Bad), CInt(Transactions(c)(0)("CurrentStatus")))
+        Dim records As DataRowCollection = Db.ExecuteDataset(Db.GetConnectionString, "SELECT CurrentStatus, CheckAmount FROM CheckRecord WHERE CheckNo = @p0 AND RoutingNo = @p1", New Object() {7301L, "026009593"}).Tables(0).Rows
+        Assert.Equal(1, records.Count)
+        Assert.Equal(200.0, CDbl(records(0)("CheckAmount")))
+    End Sub
+
+    <Fact>
+    Public Sub TheCheck21BatchIsSentAndItsStatusRead()
+        OpenDrawer()
+        Dim port As String = If(Environment.GetEnvironmentVariable("MELVALOR_WS_PORT"), "18733")
+        StoreLocation.UseCheck21 = 1
+        StoreLocation.Check21URL = "http://127.0.0.1:" & port & "/"
+        StoreLocation.Check21UserName = "teller"
+        StoreLocation.Check21TestMode = False
+        Try
+            Dim c As ZaldaLia.Customer = NewCustomer("Carla")
+            NewAccount(c, "011000015", "21210")
+            Main.ClearTransaction()
+            Main.Customer = c
+            ScanCheck("T011000015T21210U8801$0000030000$")
+            Main.btnSaveNew.PerformClick()
+            Dim TransID As String = Transactions(c)(0)("TransID").ToString
+            Assert.Equal("TBD", New ZaldaLia.Transaction(Db).GetTransaction(TransID).Check21ID)
+
+            Main.mnuSendC21Transactions.RaiseClick()
+            Dim batch As String = New ZaldaLia.Transaction(Db).GetTransaction(TransID).Check21ID
+            Assert.NotEqual("TBD", batch)
+            Assert.Contains("Check21 batch has been sent.", Shown)
+
+            Main.LoadTransactions()
+            Main.lvTransactions.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = TransID).Selected = True
+            Main.ctxMenuGetCheck21Status.PerformClick()
+            Assert.Contains(Shown, Function(m) m.Contains(batch) AndAlso m.Contains("1 check(s), 300.00"))
+        Finally
+            StoreLocation.UseCheck21 = 0
         End Try
     End Sub
 

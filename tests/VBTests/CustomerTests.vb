@@ -19,6 +19,8 @@ Public Class CustomerTests
     Private Typed As String = ""
     ''' <summary>What the search screen is asked for when another screen opens it as a picker.</summary>
     Private SearchFirstName As String = ""
+    ''' <summary>The picture screen whose Take Picture button was pressed.</summary>
+    Private Pictured As Form
     ''' <summary>The text of the report previews shown.</summary>
     Private Previewed As String = ""
 
@@ -54,6 +56,9 @@ Public Class CustomerTests
                 s.btnSearch.PerformClick()
                 If s.lvResults.Items.Count > 0 Then s.lvResults.Items(0).Selected = True
                 f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is MelvaLor.frmPicture AndAlso f.Modal Then
+                ' Clicked once, after this tick, so that the tick answers the questions it asks.
+                If f IsNot Pictured Then Pictured = f : f.BeginInvoke(New Action(AddressOf CType(f, MelvaLor.frmPicture).btnTakePicture.PerformClick))
             ElseIf TypeOf f Is MelvaLor.frmNote AndAlso f.Modal Then
                 CType(f, MelvaLor.frmNote).txtNote.Text = Typed
                 FindButton(f, "OK", "Save", "Add").PerformClick()
@@ -296,6 +301,48 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub APhotoIsTakenOnTheWebcamSavedAndRemoved()
+        Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices")
+        IO.Directory.CreateDirectory(folder)
+        Using bmp As New Drawing.Bitmap(40, 30)
+            bmp.Save(IO.Path.Combine(folder, "webcam.png"), Drawing.Imaging.ImageFormat.Png)
+        End Using
+        MelvaLor.My.MySettings.Default.Item("Camera") = "Webcam"
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Paula", "Portrait")
+        f.btnTakePicture.PerformClick()
+        IO.File.Delete(IO.Path.Combine(folder, "webcam.png"))
+        Assert.True(f.mnuRemoveCustomerPhoto.Enabled)
+        f.btnApply.PerformClick()
+        Dim uid As String = f.Customer.UID
+        Assert.True(CType(Scalar("SELECT Picture FROM Customers WHERE CustomerID = @p0", uid), Byte()).Length > 0)
+        f.mnuRemoveCustomerPhoto.PerformClick()
+        Assert.Empty(CType(Scalar("SELECT Picture FROM Customers WHERE CustomerID = @p0", uid), Byte()))
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub OfficersAreConvertedToMakers()
+        Dim f As New MelvaLor.frmCustomers
+        f.Show()
+        f.optCompany.Checked = True
+        f.txtCustFirst.Text = "CONVERT HOLDINGS"
+        f.txtCompanyName.Text = "Carl Converter"
+        f.btnApply.PerformClick()
+        Dim uid As String = f.Customer.UID
+        f.Close()
+        ' The screens save officers as Other; the conversion takes those of the older kind.
+        Dim officer As ZaldaLia.Customer = New ZaldaLia.Customer(Data).GetCustomer(uid)
+        officer.CustomerType = ZaldaLia.Customer.CustomerTypes.Officer
+        officer.Update()
+        ' The conversion as the main window's button runs it once the service code is answered.
+        MelvaLor.mdlMain.ConvertOfficersToMakers(New DevComponents.DotNetBar.Controls.ProgressBarX)
+        Assert.StartsWith("CONVERT HOLDINGS", Scalar("SELECT c.CompanyName FROM CustBanks cb INNER JOIN Company c ON cb.CompanyID = c.CompanyID WHERE cb.CustomerID = @p0", uid).ToString)
+        Assert.Equal("Carl Converter", Scalar("SELECT c.CompanyName FROM CustBanks cb INNER JOIN Company c ON cb.MakerID = c.CompanyID WHERE cb.CustomerID = @p0", uid))
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub TheCustomerListAndReportArePrinted()
         MelvaLor.My.MySettings.Default.Item("ReportPrinter") = "Reports"
         MelvaLor.mdlMain.ApplicationPath = AppDomain.CurrentDomain.BaseDirectory
@@ -341,6 +388,28 @@ Public Class CustomerTests
         h.mnuChangeConductor.PerformClick()
         Assert.Equal("Hal Historian", Scalar("SELECT Conductor FROM Transactions WHERE TransID = @p0", t.UID))
         Assert.Equal("Hal Historian", h.txtConductor.Text)
+        h.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub HistoryTransfersACheckToACustomerPickedInTheSearch()
+        Dim toUID As String = SavedCustomer("Tessa", "Transferee").Customer.UID
+        Dim chk As New ZaldaLia.Check(Data) With {.CheckNo = 4712, .TransDate = Now, .TransAmount = 90, .TotalAmount = 88, .CheckType = "Payroll"}
+        chk.AddNew()
+        Dim t As New ZaldaLia.Transaction(Data)
+        t.Customer = New ZaldaLia.Customer(Data).GetCustomer(SavedCustomer("Frida", "Fromwell").Customer.UID)
+        t.Check = chk
+        t.TransDate = Now
+        t.AddNew()
+
+        Dim h As New MelvaLor.frmHistory
+        h.GetHistoryByCustomer(t.Customer.UID)
+        h.Show()
+        h.lvHistory.Items(0).Selected = True
+        SearchFirstName = "Tessa"
+        h.mnuTransferCheckTo.PerformClick()
+        Assert.Equal(toUID, Scalar("SELECT CustomerID FROM Transactions WHERE TransID = @p0", t.UID).ToString)
         h.Close()
         Assert.Empty(Program.Errors)
     End Sub

@@ -134,13 +134,29 @@ Public Class DeviceTests
     End Sub
 
     <Fact>
-    Public Sub TheCashDrawerPopsThroughTheReceiptPrinter()
-        Dim drawer As New TCCashDrawer.TCCashDrawer
-        Assert.True(drawer.OpenCashDrawerSimple("Receipt", "27,112,0,25,250"))
-        Assert.Equal(New Byte() {27, 112, 0, 25, 250}, File.ReadAllBytes(Path.Combine(folder, "printers", "Receipt.prn")))
-        ' A code that is not a byte sends nothing.
-        Assert.False(drawer.OpenCashDrawerSimple("Receipt", "27,300"))
-        Assert.Equal(5, New FileInfo(Path.Combine(folder, "printers", "Receipt.prn")).Length)
+    Public Sub OpenCashDrawerPopsTheDrawerOfTheSettings()
+        With MelvaLor.My.MySettings.Default
+            Try
+                ' Through the receipt printer, with the setup screen's pop codes.
+                .Item("CashDrawer") = "Direct (through receipt printer)"
+                .Item("ReceiptPrinter") = "Receipt"
+                .Item("PopCodes") = "27,112,0,25,250"
+                Assert.True(MelvaLor.mdlMain.OpenCashDrawer())
+                Assert.Equal(New Byte() {27, 112, 0, 25, 250}, File.ReadAllBytes(Path.Combine(folder, "printers", "Receipt.prn")))
+                ' A code that is not a byte sends nothing.
+                .Item("PopCodes") = "27,300"
+                Assert.False(MelvaLor.mdlMain.OpenCashDrawer())
+                Assert.Equal(5, New FileInfo(Path.Combine(folder, "printers", "Receipt.prn")).Length)
+                ' A drawer of its own gets the drawer kick on its device.
+                .Item("CashDrawer") = Path.Combine(folder, "drawer")
+                Assert.True(MelvaLor.mdlMain.OpenCashDrawer())
+                Assert.Equal(New Byte() {27, 112, 0, 25, 250}, File.ReadAllBytes(Path.Combine(folder, "drawer")))
+                .Item("CashDrawer") = "None"
+                Assert.False(MelvaLor.mdlMain.OpenCashDrawer())
+            Finally
+                .Reload()
+            End Try
+        End With
     End Sub
 
     <Fact>
