@@ -378,6 +378,8 @@ Partial Class ctlMicroPOS
         Me.Highlighter1.SetHighlightColor(Me, CType(resources.GetObject("$this.HighlightColor"), DevComponents.DotNetBar.Validator.eHighlightColor))
         Me.Highlighter1.SetHighlightOnFocus(Me, CType(resources.GetObject("$this.HighlightOnFocus"), Boolean))
         Me.Name = "ctlMicroPOS"
+        Me.xlMicroSale.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.xlMicroSale.AutoScroll = True
         Me.SuperTooltip1.SetSuperTooltip(Me, CType(resources.GetObject("$this.SuperTooltip"), DevComponents.DotNetBar.SuperTooltipInfo))
         Me.xlMicroSale.ResumeLayout(False)
         Me.xlMicroSale.PerformLayout()

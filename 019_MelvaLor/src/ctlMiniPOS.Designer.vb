@@ -502,6 +502,8 @@ Partial Class ctlMiniPOS
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.xlMiniSale)
         Me.Name = "ctlMiniPOS"
+        Me.xlMiniSale.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.xlMiniSale.AutoScroll = True
         Me.xlMiniSale.ResumeLayout(False)
         Me.xlMiniSale.PerformLayout()
         CType(Me.txtQty, System.ComponentModel.ISupportInitialize).EndInit()

@@ -12,6 +12,8 @@ Partial Class frmFastCash
 
     Private Sub mnuGold_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuGold.Click
         Try
+            ' The module's bump code gates it, however the click is raised (the start-up screen raises it too).
+            If Not CheckSystemAccess(32768) Then Exit Sub
             ShowXObject(frmGold)
             frmGold.ClearAllSales()
             frmGold.txtFirstName.Focus()

@@ -610,7 +610,20 @@ Partial Public Class frmFastCash
     End Sub
 
     ''' <summary>Every 12 hours: today's figures and the drawer balance again.</summary>
-    Private Sub tmrStatus_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrStatus.Tick, tmrUpdateStatus.Tick
+    Private Sub tmrStatus_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrStatus.Tick
+        SetUserStats(UserSecurity.UserName)
+        ' Every 12 hours (and at the start): the maker's login service is told that this store is online.
+        If InetConnected And Not WorkingOffline Then
+            Try
+                Dim service As New TCLogins.Service With {.Url = My.Settings.MelvaLor_TCLogins_Service}
+                service.UpdateOnlineStatus(New TCLogins.Location With {.UID = StoreLocation.UID, .CompanyName = StoreLocation.CompanyName, .StoreNumber = StoreLocation.StoreNumber})
+            Catch ex As Exception
+                ' The store works on without the login service.
+            End Try
+        End If
+    End Sub
+
+    Private Sub tmrUpdateStatus_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles tmrUpdateStatus.Tick
         SetUserStats(UserSecurity.UserName)
     End Sub
 #End Region

@@ -56,6 +56,22 @@ Public Class CustomerTests
                 s.btnSearch.PerformClick()
                 If s.lvResults.Items.Count > 0 Then s.lvResults.Items(0).Selected = True
                 f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is MelvaLor.frmPicture AndAlso f.Modal AndAlso Not CType(f, MelvaLor.frmPicture).btnTakePicture.Enabled Then
+                Messages.Add("Picture shown")
+                f.DialogResult = DialogResult.Cancel
+            ElseIf TypeOf f Is MelvaLor.frmOFACResults AndAlso f.Modal Then
+                Messages.AddRange(CType(f, MelvaLor.frmOFACResults).lvResults.Items.Cast(Of ListViewItem).Select(Function(i) i.Text))
+                f.DialogResult = DialogResult.Cancel
+            ElseIf TypeOf f Is MelvaLor.frmCustomerDocsManager AndAlso f.Modal Then
+                ' Add one document, then close.
+                If f IsNot Pictured Then Pictured = f : f.BeginInvoke(New Action(AddressOf CType(f, MelvaLor.frmCustomerDocsManager).btnAdd.PerformClick)) Else f.DialogResult = DialogResult.OK
+            ElseIf TypeOf f Is MelvaLor.frmAddDocument AndAlso f.Modal Then
+                Dim d As MelvaLor.frmAddDocument = CType(f, MelvaLor.frmAddDocument)
+                If d.picImage.Image Is Nothing Then
+                    d.txtDocumentName.Text = Typed
+                    d.btnScan.PerformClick()
+                End If
+                d.btnAdd.PerformClick()
             ElseIf TypeOf f Is MelvaLor.frmPicture AndAlso f.Modal Then
                 ' Clicked once, after this tick, so that the tick answers the questions it asks.
                 If f IsNot Pictured Then Pictured = f : f.BeginInvoke(New Action(AddressOf CType(f, MelvaLor.frmPicture).btnTakePicture.PerformClick))
@@ -411,6 +427,79 @@ Public Class CustomerTests
         h.mnuTransferCheckTo.PerformClick()
         Assert.Equal(toUID, Scalar("SELECT CustomerID FROM Transactions WHERE TransID = @p0", t.UID).ToString)
         h.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub AnIDScanSwipeAndFingerprintAreSavedAndRemoved()
+        Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices")
+        IO.Directory.CreateDirectory(folder)
+        Using bmp As New Drawing.Bitmap(50, 32)
+            bmp.Save(IO.Path.Combine(folder, "idcard.png"), Drawing.Imaging.ImageFormat.Png)
+        End Using
+        Using bmp As New Drawing.Bitmap(16, 16)
+            bmp.SetPixel(3, 5, Drawing.Color.FromArgb(New Random().Next))
+            bmp.Save(IO.Path.Combine(folder, "fingerprint.png"), Drawing.Imaging.ImageFormat.Png)
+        End Using
+        IO.File.WriteAllText(IO.Path.Combine(folder, "swipe.txt"), "%TXAUSTIN^SWIPEWELL$SAMUEL$Q^100 MAIN ST^?" & ";6360151234567=2104197301159?" & "%!!787011234" & Space(18) & "M600?")
+        MelvaLor.My.MySettings.Default.Item("Scanner") = "STX.STX001"
+        MelvaLor.My.MySettings.Default.Item("MSRReader") = "ImageSafe.ImageSafe001"
+        MelvaLor.My.MySettings.Default.Item("BioProvider") = "2"
+        Dim f As New MelvaLor.frmCustomers
+        f.Show()
+        Application.DoEvents()
+        f.btnScanMAG.PerformClick()
+        Assert.Equal("SAMUEL", f.txtCustFirst.Text)
+        Assert.Equal("SWIPEWELL", f.txtCustLast.Text)
+        f.btnScan.PerformClick()
+        Assert.Contains("Picture shown", Messages)
+        Assert.True(f.mnuRemoveIDCard.Enabled)
+        f.btnApply.PerformClick()
+        Dim uid As String = f.Customer.UID
+        Assert.True(CType(Scalar("SELECT AddImage1 FROM Customers WHERE CustomerID = @p0", uid), Byte()).Length > 0)
+        f.btnFingerprint.PerformClick()
+        Assert.True(CType(Scalar("SELECT AddImage2 FROM Customers WHERE CustomerID = @p0", uid), Byte()).Length > 0)
+        f.mnuRemoveIDCard.PerformClick()
+        f.mnuRemoveFingerprint.PerformClick()
+        Assert.Empty(CType(Scalar("SELECT AddImage1 FROM Customers WHERE CustomerID = @p0", uid), Byte()))
+        Assert.Empty(CType(Scalar("SELECT AddImage2 FROM Customers WHERE CustomerID = @p0", uid), Byte()))
+        f.Close()
+        IO.Directory.Delete(folder, True)
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub AWatchListMatchShowsItsEntries()
+        MelvaLor.mdlMain.InetConnected = True
+        AnswerNo.Add("OFAC Validation Failure")
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Amira", "Exampleva")
+        f.btnApply.PerformClick()
+        Assert.Contains("OFAC Match", Messages)
+        Assert.Contains("AMIRA EXAMPLEVA", Messages)
+        Assert.Equal(0, Count("SELECT COUNT(*) FROM Customers WHERE CustomerLast = 'Exampleva'"))
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub ADocumentIsScannedSavedAndViewed()
+        Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices")
+        IO.Directory.CreateDirectory(folder)
+        Using bmp As New Drawing.Bitmap(60, 80)
+            bmp.Save(IO.Path.Combine(folder, "scan.png"), Drawing.Imaging.ImageFormat.Png)
+        End Using
+        MelvaLor.My.MySettings.Default.Item("DocumentScanner") = "TWAIN Scanner"
+        Dim f As MelvaLor.frmCustomers = SavedCustomer("Doris", "Documenta")
+        Dim uid As String = f.Customer.UID
+        Typed = "LEASE"
+        f.mnuManageDocuments.PerformClick()
+        IO.Directory.Delete(folder, True)
+        Assert.Equal(1, Count("SELECT COUNT(*) FROM CustomerDocuments WHERE CustomerUID = @p0 AND DocumentName = 'LEASE'", uid))
+        Dim viewer As New MelvaLor.frmDocumentViewer
+        viewer.LoadDocuments(uid)
+        Assert.Equal(80, viewer.picImage.Image.Height)
+        viewer.Close()
+        f.Close()
         Assert.Empty(Program.Errors)
     End Sub
 End Class
