@@ -152,7 +152,7 @@ Public Class CheckGuardAPI
     ''' StoreLocation is accessed late-bound, so any object with these members works, and a missing
     ''' member fails only at run time.
     ''' </summary>
-    Private Function GetStoreInfo(ByVal StoreLocation As Object) As CheckGuard1.Location
+    Public Function GetStoreInfo(ByVal StoreLocation As Object) As CheckGuard1.Location
 
         Dim Location As New CheckGuard1.Location
 

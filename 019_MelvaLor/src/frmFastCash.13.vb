@@ -109,20 +109,10 @@ Partial Class frmFastCash
     Private Sub PrintStoreReport(ByVal ReportName As String, ByVal Preview As Boolean, ByVal PrinterName As String, ByVal SelectionFormula As String, ByVal Fields() As String, ByVal Values() As String)
         Dim pr As New TCPrint.TCPrintHelper
         Dim print As TCPrint.TCPrintHelper.PrinterInfo
-        Dim crLogin As TCPrint.TCPrintHelper.LoginInfo
         print.PrinterName = If(PrinterName = "", My.Settings.ReportPrinter, PrinterName)
-        crLogin.ServerName = Server
-        crLogin.DatabaseName = Database
-        crLogin.UserName = UserName
-        crLogin.Password = Password
-        crLogin.DatabaseType = DatabaseVersion
-        crLogin.ServerPort = DatabasePort
-        crLogin.UseTrusted = UseTrusted
-        crLogin.UseDSN = UseDSN
-        crLogin.ConnectionString = ConnectionString
         pr.Preview = Preview
         pr.ReportPath = Path.Combine(ApplicationPath, "Reports", ReportName)
-        pr.ReportLoginInfo = crLogin
+        pr.ReportLoginInfo = ReportLogin()
         pr.SelectionFormula = SelectionFormula
         pr.Printer = print
         pr.WindowProperties.Text = "MelvaLor Print"

@@ -434,24 +434,8 @@ Partial Public Class frmFastCash
         Try
             Dim ds As DataSet = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT Transactions.CustomerID FROM Transactions INNER JOIN Checks ON Transactions.CheckID = Checks.CheckID WHERE Transactions.CurrentStatus <> 99 AND Transactions.TransDate >= @p0 AND Transactions.TransDate < @p1 GROUP BY Transactions.CustomerID HAVING SUM(Checks.TotalAmount) >= @p2", New Object() {ForDate.Date, ForDate.Date.AddDays(1), CTRAmount})
             For Each row As DataRow In ds.Tables(0).Rows
-                Dim pr As New TCPrint.TCPrintHelper
-                Dim print As TCPrint.TCPrintHelper.PrinterInfo
-                Dim crLogin As TCPrint.TCPrintHelper.LoginInfo
-                print.PrinterName = My.Settings.ReportPrinter
-                crLogin.ServerName = Server
-                crLogin.DatabaseName = Database
-                crLogin.UserName = UserName
-                crLogin.Password = Password
-                crLogin.DatabaseType = DatabaseVersion
-                crLogin.ServerPort = DatabasePort
-                crLogin.UseDSN = UseDSN
-                crLogin.ConnectionString = ConnectionString
-                pr.Preview = False
-                pr.ReportPath = IO.Path.Combine(ApplicationPath, "Reports\Currency Transaction Report.rpt")
-                pr.ReportLoginInfo = crLogin
-                pr.SelectionFormula = "{Transactions.CustomerID} = '" & row(0).ToString.Replace("'", "''") & "'"
-                pr.Printer = print
-                pr.PrintReport(True, New String() {"StartDate", "EndDate", "Store", "Teller"}, New String() {ForDate.ToShortDateString, ForDate.ToShortDateString & " 11:59:59 PM", StoreLocation.UID, ""})
+                PrintStoreReport("Currency Transaction Report.rpt", False, "", "{Transactions.CustomerID} = '" & row(0).ToString.Replace("'", "''") & "'", _
+                                 New String() {"StartDate", "EndDate", "Store", "Teller"}, New String() {ForDate.ToShortDateString, ForDate.ToShortDateString & " 11:59:59 PM", StoreLocation.UID, ""})
             Next
         Catch ex As Exception
             LogError(ex)

@@ -315,25 +315,7 @@ Partial Module mdlMain
 #Region " Store, drawer and devices "
     ''' <summary>The store as the CheckGuard service takes it.</summary>
     Public Function GetStoreInfo() As CheckGuardAPI.CheckGuard1.Location
-        Dim loc As New CheckGuardAPI.CheckGuard1.Location
-        loc.UID = StoreLocation.UID
-        loc.StoreNumber = StoreLocation.StoreNumber
-        loc.CompanyName = StoreLocation.CompanyName
-        loc.Address1 = StoreLocation.Address1
-        loc.Address2 = StoreLocation.Address2
-        loc.City = StoreLocation.City
-        loc.State = StoreLocation.State
-        loc.ZipCode = StoreLocation.ZipCode
-        loc.Phone = StoreLocation.Phone
-        loc.Fax = StoreLocation.Fax
-        loc.Owner1 = StoreLocation.Owner1
-        loc.Owner2 = StoreLocation.Owner2
-        loc.DrawerCount = StoreLocation.DrawerCount
-        loc.ComputerID = StoreLocation.ComputerID
-        loc.ServiceURL = StoreLocation.ServiceURL
-        loc.ServiceUserName = StoreLocation.ServiceUserName
-        loc.ServicePassword = StoreLocation.ServicePassword
-        Return loc
+        Return New CheckGuardAPI.CheckGuardAPI().GetStoreInfo(StoreLocation)
     End Function
 
     ''' <summary>The balance of the drawer signed out at start-up (0 when there is none).</summary>
@@ -413,8 +395,8 @@ Partial Module mdlMain
         PrintReceiptReport("Sales Receipt.rpt", New String() {"InvoiceUID"}, New String() {InvoiceUID}, CInt(Val(Copies)))
     End Sub
 
-    ''' <summary>Prints a report of the Reports\Receipts folder on the receipt printer, logged on to the store database.</summary>
-    Public Sub PrintReceiptReport(ByVal ReportName As String, ByVal ParameterFields() As String, ByVal ParameterValues() As String, ByVal Copies As Integer)
+    ''' <summary>The store database's login, as the report engine takes it.</summary>
+    Public Function ReportLogin() As TCPrint.TCPrintHelper.LoginInfo
         Dim login As New TCPrint.TCPrintHelper.LoginInfo
         login.ServerName = Server
         login.DatabaseName = Database
@@ -425,11 +407,16 @@ Partial Module mdlMain
         login.UseTrusted = UseTrusted
         login.UseDSN = UseDSN
         login.ConnectionString = ConnectionString
+        Return login
+    End Function
+
+    ''' <summary>Prints a report of the Reports\Receipts folder on the receipt printer, logged on to the store database.</summary>
+    Public Sub PrintReceiptReport(ByVal ReportName As String, ByVal ParameterFields() As String, ByVal ParameterValues() As String, ByVal Copies As Integer)
         Dim printer As New TCPrint.TCPrintHelper.PrinterInfo
         printer.PrinterName = My.Settings.ReceiptPrinter
         Dim printHelper As New TCPrint.TCPrintHelper
         printHelper.Copies = Math.Max(1, Copies)
-        printHelper.ReportLoginInfo = login
+        printHelper.ReportLoginInfo = ReportLogin()
         printHelper.Printer = printer
         printHelper.ReportPath = Path.Combine(ApplicationPath, "Reports", "Receipts", ReportName)
         printHelper.PrintReport(False, ParameterFields, ParameterValues)
