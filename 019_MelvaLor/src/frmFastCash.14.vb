@@ -337,6 +337,10 @@ Partial Public Class frmFastCash
     Private Sub mnuViewNotices_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuViewNotices.Click
         Call New frmNotices().ShowDialog(Me)
     End Sub
+
+    Private Sub mnuTestMICR_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuTestMICR.Click
+        Call New frmTestMICR().ShowDialog(Me)
+    End Sub
 #End Region
 
 End Class

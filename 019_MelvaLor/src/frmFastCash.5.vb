@@ -297,6 +297,8 @@ Partial Public Class frmFastCash
             tmrStatus.Enabled = True
             tmrStatus_Tick(sender, e)
             dtStart = DebugPrint("frmMelvaLor.debug", "tmrStatus_Tick", dtStart, Now.Ticks)
+            tmrUpdateCheck.Interval = CInt(GetMillisecondsFromMinutes(60))
+            tmrUpdateCheck.Enabled = My.Settings.CheckForUpdates = "True"
 
             txtFirstName.Focus()
             P1.StartColor = Color.Blue

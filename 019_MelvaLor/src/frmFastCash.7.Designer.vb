@@ -1,5 +1,7 @@
 Partial Class frmFastCash
     Inherits DevComponents.DotNetBar.Office2007RibbonForm
+    ''' <summary>Opens the MICR and card test screen (frmTestMICR), which nothing else opens.</summary>
+    Friend WithEvents mnuTestMICR As DevComponents.DotNetBar.ButtonItem
 
     Public Sub New()
         MyBase.New()
@@ -29,6 +31,7 @@ Partial Class frmFastCash
         Me.mnuDoNotCashList = New DevComponents.DotNetBar.ButtonItem()
         Me.RibbonBar8 = New DevComponents.DotNetBar.RibbonBar()
         Me.mnuViewNotices = New DevComponents.DotNetBar.ButtonItem()
+        Me.mnuTestMICR = New DevComponents.DotNetBar.ButtonItem()
         Me.rbVirtualDrawers = New DevComponents.DotNetBar.RibbonBar()
         Me.ItemContainer7 = New DevComponents.DotNetBar.ItemContainer()
         Me.mnuDrawerBalance = New DevComponents.DotNetBar.ButtonItem()
@@ -484,7 +487,7 @@ Partial Class frmFastCash
         Me.Bars(Me.RibbonPanel1, Me.RibbonBar1, Me.RibbonBar2, Me.RibbonBar4, Me.RibbonBar3, Me.rbVirtualDrawers, Me.RibbonBar5, Me.RibbonBarSpacer)
         'Tools
         Me.RibbonBar6.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnSetup, Me.tbSetup, Me.tbManageSecurity})
-        Me.RibbonBar8.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuViewNotices, Me.mnuSendC21Transactions, Me.mnuCustomAction})
+        Me.RibbonBar8.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.mnuViewNotices, Me.mnuSendC21Transactions, Me.mnuCustomAction, Me.mnuTestMICR})
         Me.Bars(Me.RibbonPanel2, Me.RibbonBar6, Me.RibbonBar8, Me.RibbonBarSpacer2)
         'Reports
         Me.RibbonBar9.Items.AddRange(New DevComponents.DotNetBar.BaseItem() {Me.btnPrintReports, Me.tbPrintReports})

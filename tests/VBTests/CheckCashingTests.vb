@@ -87,11 +87,17 @@ Public Class CheckCashingTests
                 Dim message As Reflection.FieldInfo = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
                 If message IsNot Nothing Then Shown.Add(CStr(message.GetValue(f)))
                 f.DialogResult = If(Accept, DialogResult.Yes, DialogResult.No)
-            ElseIf f.Modal AndAlso Fill IsNot Nothing AndAlso f.Visible Then
+            ElseIf f.Modal AndAlso Fill IsNot Nothing Then
+                ' Once the screen runs, and outside this tick, so that the teller can answer the
+                ' message boxes that the work brings up.
+                If Not f.Visible Then Continue For
                 Dim work As Action(Of Form) = Fill
                 Fill = Nothing
-                work(f)
-                If f.Visible Then f.DialogResult = DialogResult.Cancel
+                Dim screen As Form = f
+                f.BeginInvoke(New MethodInvoker(Sub()
+                                                    work(screen)
+                                                    If screen.Visible AndAlso screen.DialogResult = DialogResult.None Then screen.DialogResult = DialogResult.Cancel
+                                                End Sub))
             ElseIf f.Modal Then
                 f.DialogResult = DialogResult.Cancel
             End If
@@ -201,6 +207,37 @@ Public Class CheckCashingTests
         Assert.Equal(1, charges.Length)
         Assert.Equal(2, charges(0).Quantity)
         Assert.Equal(25.0, charges(0).PriceEach)
+    End Sub
+
+    <Fact>
+    Public Sub ChangePutOnStoreCreditIsKeptFromThePayoutAndAddedToTheCustomersCredit()
+        OpenDrawer()
+        Dim c As ZaldaLia.Customer = NewCustomer("Celia")
+        EnterCheck(c, "88", "200")
+        ' The teller leaves the amount box, which works out the amount due.
+        GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Main.txtCheckAmount, New Object() {EventArgs.Empty})
+        Dim access As Long = NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access
+        Try
+            ' A store that bought the store credit module.
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access Or 16384
+            Main.SetScreenSecurity()
+            Fill = Sub(f)
+                       CType(f, MelvaLor.frmAddCredit).txtCredit.Text = 40.0.ToString("C2")
+                       CType(f, MelvaLor.frmAddCredit).btnAdd.PerformClick()
+                   End Sub
+            Main.btnCredit.PerformClick()
+            Main.btnSaveNew.PerformClick()
+        Finally
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access
+            Main.SetScreenSecurity()
+        End Try
+
+        Dim rows As DataRowCollection = Transactions(c)
+        Assert.Equal(1, rows.Count)
+        Dim net As Double = DrawerEntries(rows(0)("TransID").ToString).Cast(Of DataRow).Sum(Function(r) CDbl(r("EntryAmount")))
+        Assert.Equal(-(200 - 2 - 40), net)
+        Assert.Equal("STORE CREDIT", New ZaldaLia.OtherCharges(Db).GetOtherCharges(rows(0)("TransID").ToString).Single.ItemName)
+        Assert.Equal(40.0, New ZaldaLia.Customer(Db).GetCustomer(c.UID).Credit)
     End Sub
 
     <Fact>

@@ -41,6 +41,8 @@ Public Class SetupAndAdminTests
         Private WithEvents Answerer As New Timer With {.Interval = 100}
         Private ReadOnly Replies As Dictionary(Of String, DialogResult)
         Public ReadOnly Captions As New List(Of String)
+        ''' <summary>What the user does in the next screen that opens, before it is closed.</summary>
+        Public Fill As Action(Of Form)
 
         Public Sub New(ByVal program As StartedProgram, ByVal replies As Dictionary(Of String, DialogResult))
             Watchdog = CType(GetType(StartedProgram).GetField("_Watchdog", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(program), Timer)
@@ -53,6 +55,9 @@ Public Class SetupAndAdminTests
             For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
                 If Not f.Modal Then Continue For
                 Captions.Add(f.Text)
+                Dim work As Action(Of Form) = Fill
+                Fill = Nothing
+                If work IsNot Nothing Then work(f)
                 f.DialogResult = If(Replies.ContainsKey(f.Text), Replies(f.Text), DialogResult.Cancel)
             Next
         End Sub
@@ -176,6 +181,24 @@ Public Class SetupAndAdminTests
             Assert.DoesNotContain(a.Captions, Function(c) c.Contains("Error"))
         End Using
         Assert.True(File.Exists(Path.Combine(folder, "ReleaseNotes.txt")))
+    End Sub
+
+    <Fact>
+    Public Sub TheMICRTestScreenFromTheToolsTabParsesAMICRLine()
+        Dim results As String = ""
+        Using a As New Answers(Program, New Dictionary(Of String, DialogResult))
+            a.Fill = Sub(f)
+                         Dim screen As MelvaLor.frmTestMICR = CType(f, MelvaLor.frmTestMICR)
+                         screen.txtProcess.Text = "U004321U T011000015T 12345678U $0000012500$"
+                         screen.btnProcess.PerformClick()
+                         results = screen.txtResults.Text
+                     End Sub
+            Click("mnuTestMICR")
+        End Using
+        Assert.Contains("Routing Number: 011000015", results)
+        Assert.Contains("Account Number: 12345678", results)
+        Assert.Contains("Check Number: 004321", results)
+        Assert.Contains("Amount: 125", results)
     End Sub
 
     <Fact>
