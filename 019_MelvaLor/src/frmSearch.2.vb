@@ -135,7 +135,7 @@ Partial Public Class frmSearch
     SetupHeaderStyle(HeaderStyle.hdrLoans)
     btnSearch.Visible = True
     Me.Show()
-    txtVIN.Focus()
+    txtLoanNumber.Focus()
   End Sub
 
   Private Sub frmSearch_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles Me.FormClosed

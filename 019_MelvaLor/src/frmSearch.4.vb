@@ -377,14 +377,13 @@ Partial Public Class frmSearch
 
                     SetupHeaderStyle(HeaderStyle.hdrVehicle)
 
-                    ' Vehicle searches reuse the customer boxes: First is VIN, Last is Year,
-                    ' Address1 is Make, City is Model, State is Body and Zip is ExteriorColor.
-                    objVehicle.VIN = txtCustomerFirst.Text
-                    objVehicle.Year = txtCustomerLast.Text
-                    objVehicle.Make = txtCustomerAddress1.Text
-                    objVehicle.Model = txtCustomerCity.Text
-                    objVehicle.Body = txtCustomerState.Text
-                    objVehicle.ExteriorColor = txtCustomerZip.Text
+                    ' Vehicle searches read the vehicle panel's boxes.
+                    objVehicle.VIN = txtVIN.Text
+                    objVehicle.Year = txtYear.Text
+                    objVehicle.Make = txtMake.Text
+                    objVehicle.Model = txtModel.Text
+                    objVehicle.Body = txtBody.Text
+                    objVehicle.ExteriorColor = txtColor.Text
 
                     objVehicles = objVehicle.Find(SystemOptions.MaxSearch)
                     For lngCtr = 0 To objVehicles.Length - 1
@@ -401,18 +400,14 @@ Partial Public Class frmSearch
                     Dim objLoans() As Loan
                     Dim lngCtr As Integer
 
-                    SetupHeaderStyle(HeaderStyle.hdrVehicle)
+                    SetupHeaderStyle(HeaderStyle.hdrLoans)
 
-                    ' Loan searches reuse the customer boxes: First is the loan number, Last and
-                    ' Address1 are the dates, City is the type and State is the status.
-                    objLoan.LoanNumber = txtCustomerFirst.Text
-                    ' CDate and CInt throw on blank or unparsable text. The Catch below then logs
-                    ' the error and the list stays empty, so every one of these boxes must hold a
-                    ' value.
-                    objLoan.LoanDate = CDate(txtCustomerLast.Text)
-                    objLoan.EndDate = CDate(txtCustomerAddress1.Text)
-                    objLoan.LoanType = CInt(txtCustomerCity.Text)
-                    objLoan.Status = CInt(txtCustomerState.Text)
+                    ' Loan searches read the loan panel's boxes; a blank one leaves its criterion
+                    ' unset. CDate and CInt throw on unparsable text, which the Catch below logs.
+                    objLoan.LoanNumber = txtLoanNumber.Text
+                    If txtLoanDate.Text <> "" Then objLoan.LoanDate = CDate(txtLoanDate.Text)
+                    If txtEndDate.Text <> "" Then objLoan.EndDate = CDate(txtEndDate.Text)
+                    If txtStatus.Text <> "" Then objLoan.Status = CInt(txtStatus.Text)
 
                     objLoans = objLoan.Find(SystemOptions.MaxSearch)
                     For lngCtr = 0 To objLoans.Length - 1
@@ -420,6 +415,7 @@ Partial Public Class frmSearch
                         objItem.Tag = objLoans(lngCtr).UID
                         objItem.SubItems.Add(objLoans(lngCtr).LoanDate)
                         objItem.SubItems.Add(objLoans(lngCtr).EndDate)
+                        objItem.SubItems.Add(objLoans(lngCtr).LoanAmount.ToString("C2"))
                         objItem.SubItems.Add(objLoans(lngCtr).LoanType)
                         objItem.SubItems.Add(objLoans(lngCtr).Status)
                     Next lngCtr

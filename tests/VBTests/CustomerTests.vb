@@ -248,7 +248,7 @@ Public Class CustomerTests
         Application.DoEvents()
         w.txtCustFirst.Text = "Wilma"
         w.txtCustLast.Text = "Wizardly"
-        w.txtBankRoutingNo.Text = "999888760"
+        w.txtBankRoutingNo.Text = "999888761"
         w.txtBankName.Text = "SECOND EXAMPLE SAVINGS"
         w.txtCompanyAccountNo.Text = "777"
         w.txtCompanyName.Text = "WIZARD WORKS"
@@ -500,6 +500,116 @@ Public Class CustomerTests
         Assert.Equal(80, viewer.picImage.Image.Height)
         viewer.Close()
         f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+    ''' <summary>Raises a control's event as the clerk's click on it or leaving it does (e.g. OnLeave).</summary>
+    Private Shared Sub Raise(ByVal c As Control, ByVal method As String, ByVal e As EventArgs)
+        c.GetType.GetMethod(method, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(c, New Object() {e})
+    End Sub
+
+    <Fact>
+    Public Sub TheSearchFindsEveryOtherKindOfRecord()
+        Dim company As New ZaldaLia.Company(Data) With {.CompanyName = "SEEKWELL PAYROLL"}
+        company.AddNew()
+        Dim officer As New ZaldaLia.Company(Data) With {.CompanyName = "SEEKWELL OFFICER", .CompanyType = ZaldaLia.Company.CompanyTypes.Officer}
+        officer.AddNew()
+        Dim bank As New ZaldaLia.Bank(Data) With {.BankName = "SEEKWELL SAVINGS", .RoutingNo = "999888711"}
+        bank.AddNew()
+        Dim customer As New ZaldaLia.Customer(Data) With {.FirstName = "Simon", .LastName = "Seekwell"}
+        customer.AddNew()
+        Dim chk As New ZaldaLia.Check(Data) With {.CheckNo = 8123, .TransDate = Now, .TransAmount = 40, .TotalAmount = 39, .CheckType = "Payroll"}
+        chk.AddNew()
+        Dim t As New ZaldaLia.Transaction(Data) With {.Customer = customer, .Check = chk, .TransDate = Now}
+        t.AddNew()
+        chk.TransID = t.UID
+        chk.Update()
+        Dim coApplicant As New ZaldaLia.CoApplicant(Data) With {.FirstName = "Sela", .LastName = "Seekwell"}
+        coApplicant.AddNew()
+        Dim employer As New ZaldaLia.Employer(Data) With {.CompanyName = "SEEKWELL FOUNDRY"}
+        employer.AddNew()
+        Dim reference As New ZaldaLia.LoanReference(Data) With {.FirstName = "Rhea", .LastName = "Seekwell"}
+        reference.AddNew()
+        Dim vehicle As New ZaldaLia.Vehicle(Data) With {.VIN = "1SEEK000000000001", .Make = "FORD"}
+        vehicle.AddNew()
+        Call New ZaldaLia.Vehicle(Data) With {.VIN = "2OTHER00000000002"}.AddNew()
+        Dim loan As New ZaldaLia.Loan(Data) With {.LoanNumber = "SEEK-1", .LoanAmount = 300}
+        loan.AddNew()
+
+        ' Opened as the main window's Search opens it, each kind chosen from its first panel.
+        Dim s As New MelvaLor.frmSearch
+        s.SearchAll()
+        s.Show()
+        Dim kinds() As Tuple(Of LinkLabel, TextBox, String, String) = {
+            Tuple.Create(s.lnkCompanies, s.txtCompanyName, "SEEKWELL P", company.UID),
+            Tuple.Create(s.lnkOfficers, s.txtCompanyName, "SEEKWELL O", officer.UID),
+            Tuple.Create(s.lnkBanks, s.txtBankName, "SEEKWELL", bank.UID),
+            Tuple.Create(s.lnkChecks, s.txtCheckNo, "8123", customer.UID),
+            Tuple.Create(s.lnkCoApplicants, s.txtCustomerFirst, "Sela", coApplicant.UID),
+            Tuple.Create(s.lnkEmployers, s.txtCompanyName, "SEEKWELL", employer.UID),
+            Tuple.Create(s.lnkReferences, s.txtCustomerFirst, "Rhea", reference.UID),
+            Tuple.Create(s.lnkVehicles, s.txtVIN, "1SEEK", vehicle.UID),
+            Tuple.Create(s.lnkLoans, s.txtLoanNumber, "SEEK", loan.UID)}
+        For Each kind In kinds
+            Raise(kind.Item1, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(kind.Item1.Links(0)))
+            kind.Item2.Text = kind.Item3
+            s.btnSearch.PerformClick()
+            Assert.Equal(kind.Item1.Text & " " & kind.Item4, kind.Item1.Text & " " & String.Join(",", s.lvResults.Items.Cast(Of ListViewItem).Select(Function(i) i.Tag.ToString)))
+            kind.Item2.Text = ""
+        Next
+        ' Makers, as the customer screen's picker asks for them.
+        s.SearchMakers()
+        s.txtCompanyName.Text = "SEEKWELL P"
+        s.btnSearch.PerformClick()
+        Assert.Equal(company.UID, s.lvResults.Items(0).Tag.ToString)
+        s.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+    <Fact>
+    Public Sub AnOrphanedCompanyIsDeletedFromTheSearchsMenu()
+        Dim orphan As New ZaldaLia.Company(Data) With {.CompanyName = "ORPHAN WIDGETS"}
+        orphan.AddNew()
+        Dim used As MelvaLor.frmCustomers = NewCustomerScreen("Ursula", "Usedco")
+        used.txtCompanyName.Text = "USED WIDGETS"
+        used.btnApply.PerformClick()
+        used.Close()
+
+        Dim s As New MelvaLor.frmSearch
+        s.SearchCompanies()
+        s.chkOrphaned.Checked = True
+        s.btnSearch.PerformClick()
+        Dim names As List(Of String) = s.lvResults.Items.Cast(Of ListViewItem).Select(Function(i) i.Text).ToList
+        Assert.Contains("ORPHAN WIDGETS", names)
+        Assert.DoesNotContain("USED WIDGETS", names)
+        Assert.Same(s.ctxMnuDeleteCompany, s.lvResults.ContextMenuStrip)
+        s.lvResults.Items(names.IndexOf("ORPHAN WIDGETS")).Selected = True
+        s.DeleteCompanyToolStripMenuItem.PerformClick()
+        Assert.Contains("Confirm Delete", Messages)
+        Assert.False(CBool(Scalar("SELECT Active FROM Company WHERE CompanyID = @p0", orphan.UID)))
+        s.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+    <Fact>
+    Public Sub LeavingTheRoutingNumberFillsTheBankFromTheABAList()
+        ' The bank list shipped with the program, imported from the main window's menu.
+        Dim main As MelvaLor.frmFastCash = MelvaLor.My.MyProject.Forms.frmFastCash
+        If Not main.Visible Then main.Show()
+        CType(GetType(MelvaLor.frmFastCash).GetProperty("mnuImportABABanks", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(main), DevComponents.DotNetBar.ButtonItem).RaiseClick()
+        Dim until As Date = Now.AddSeconds(30)
+        Do While Count("SELECT COUNT(*) FROM Banks WHERE RoutingNo = '999888760'") = 0 And Now < until
+            Application.DoEvents()
+        Loop
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Abel", "Abalist")
+        f.txtBankRoutingNo.Text = "999888760"
+        Raise(f.txtBankRoutingNo, "OnLeave", EventArgs.Empty)
+        Assert.Equal("SECOND EXAMPLE SAVINGS", f.txtBankName.Text)
+        Assert.Equal("200 Oak Ave", f.txtBankAdd1.Text)
+        f.Close()
+        Dim w As New MelvaLor.frmCustomerWizard
+        w.Show()
+        w.txtBankRoutingNo.Text = "999888760"
+        Raise(w.txtBankRoutingNo, "OnLeave", EventArgs.Empty)
+        Assert.Equal("Springfield", w.txtBankCity.Text)
+        w.Close()
         Assert.Empty(Program.Errors)
     End Sub
 End Class

@@ -165,7 +165,7 @@ Public Class SetupAndAdminTests
             Application.DoEvents()
             Threading.Thread.Sleep(50)
         Loop
-        If shipped IsNot Nothing Then File.WriteAllText(aba, shipped)
+        If shipped IsNot Nothing Then File.WriteAllText(aba, shipped) Else File.Delete(aba)
         Dim banks = New ZaldaLia.Bank(MelvaLor.mdlMain.DataObject).Find
         Assert.Contains(banks, Function(b) b.RoutingNo = "021000021" And b.BankName = "HARBOR TRUST")
         Assert.Equal(2, banks.Length)
