@@ -3,7 +3,7 @@
 # a process of its own, since the program's start-up and its module state belong to one process, as when it runs.
 cd "$(dirname "$0")/.."
 rc=0
-program="ProgramTests CheckCashingTests CustomerTests DrawerAndReportTests GoldAndSalesTests LoanTests SetupAndAdminTests"
+program="ProgramTests CheckCashingTests CustomerTests DeviceSetupTests DrawerAndReportTests GoldAndSalesTests LoanTests SetupAndAdminTests"
 xvfb-run -a dotnet test tests/CSharpTests --no-build || rc=1
 others=""
 for c in $program; do others="$others&FullyQualifiedName!~VBTests.$c."; done

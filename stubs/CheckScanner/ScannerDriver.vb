@@ -29,7 +29,7 @@ Public Class ScannerDriver
     ''' <summary>The devices the driver offers, as its setup lists them.</summary>
     Public Shared Function ListDevices() As String()
         If Not Directory.Exists(Folder) Then Return New String() {}
-        Return New String() {"STX_USB", "STX_ETHER", "EXCELLA_USB", "EXCELLA_ETHER", "EXCELLA MDX.MDX001", "IMAGESAFE.IMAGESAFE001"}
+        Return New String() {"STX_USB", "STX_ETHER", "EXCELLA_USB", "EXCELLA_ETHER", "EXCELLA MDX.MDX001", "ImageSafe.ImageSafe001"}
     End Function
 
     Public ReadOnly Property LastError() As Integer

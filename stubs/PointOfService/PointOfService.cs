@@ -1,8 +1,12 @@
 // Stand-in for Microsoft POS for .NET (Microsoft.PointOfService). POS for .NET finds the service
-// objects of the point-of-sale devices installed on Windows; where it runs without them (Mono on
-// Linux) there are none, so the device list is empty.
+// objects of the point-of-sale devices installed on Windows; none can be installed here. Its devices
+// are those listed in posdevices.txt in the device folder, named by the appSettings key "DeviceFolder"
+// (else "devices" beside the program): one device a line, "Type,ServiceObjectName,Description"
+// (such as "LineDisplay,PoleDisplay1,Pole display on COM3"). Without the file the list is empty.
 using System;
 using System.Collections;
+using System.Configuration;
+using System.IO;
 
 namespace Microsoft.PointOfService
 {
@@ -27,15 +31,32 @@ namespace Microsoft.PointOfService
         public DeviceInfo this[int index] { get { return (DeviceInfo)InnerList[index]; } }
 
         public void CopyTo(DeviceInfo[] array, int index) { InnerList.CopyTo(array, index); }
+
+        internal void Add(DeviceInfo device) { InnerList.Add(device); }
     }
 
     /// <summary>Finds the point-of-sale devices of the machine.</summary>
     public class PosExplorer
     {
-        /// <summary>All devices. No service objects are installed where POS for .NET is absent.</summary>
-        public DeviceCollection GetDevices() { return new DeviceCollection(); }
+        /// <summary>All devices.</summary>
+        public DeviceCollection GetDevices() { return GetDevices(null); }
 
         /// <summary>The devices of one type (such as "CashDrawer" or "LineDisplay").</summary>
-        public DeviceCollection GetDevices(string type) { return new DeviceCollection(); }
+        public DeviceCollection GetDevices(string type)
+        {
+            DeviceCollection devices = new DeviceCollection();
+            string folder = ConfigurationManager.AppSettings["DeviceFolder"];
+            if (string.IsNullOrEmpty(folder)) folder = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices");
+            string list = Path.Combine(folder, "posdevices.txt");
+            if (!File.Exists(list)) return devices;
+            foreach (string line in File.ReadAllLines(list))
+            {
+                string[] fields = line.Split(new[] { ',' }, 3);
+                if (fields.Length < 3) continue;
+                if (type == null || string.Equals(fields[0].Trim(), type, StringComparison.OrdinalIgnoreCase))
+                    devices.Add(new DeviceInfo(fields[0].Trim(), fields[1].Trim(), fields[2].Trim()));
+            }
+            return devices;
+        }
     }
 }
