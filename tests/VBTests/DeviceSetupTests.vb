@@ -1,6 +1,7 @@
 Imports System.Drawing
 Imports System.Drawing.Imaging
 Imports System.IO
+Imports System.Runtime.InteropServices
 Imports System.Windows.Forms
 Imports Xunit
 
@@ -199,11 +200,54 @@ Public Class DeviceSetupTests
         File.Delete(MelvaLor.mdlMain.BioPluginINIServerPath)
     End Sub
 
+    <DllImport("libc")> Private Shared Function posix_openpt(ByVal flags As Integer) As Integer
+    End Function
+    <DllImport("libc")> Private Shared Function grantpt(ByVal fd As Integer) As Integer
+    End Function
+    <DllImport("libc")> Private Shared Function unlockpt(ByVal fd As Integer) As Integer
+    End Function
+    <DllImport("libc")> Private Shared Function ptsname(ByVal fd As Integer) As IntPtr
+    End Function
+    <DllImport("libc")> Private Shared Function symlink(ByVal target As String, ByVal link As String) As Integer
+    End Function
+    <DllImport("libc")> Private Shared Function read(ByVal fd As Integer, ByVal buffer() As Byte, ByVal count As IntPtr) As IntPtr
+    End Function
+    <DllImport("libc")> Private Shared Function close(ByVal fd As Integer) As Integer
+    End Function
+
+    <Fact>
+    Public Sub ThePoleDisplayTestedInSetupShowsTheTotalDue()
+        ' The pole display: a pseudo-terminal that the port COM5 links to (stubs/serial lets Mono open it).
+        Dim terminal As Integer = posix_openpt(&H102)   ' O_RDWR | O_NOCTTY
+        Assert.True(terminal >= 0 AndAlso grantpt(terminal) = 0 AndAlso unlockpt(terminal) = 0)
+        File.Delete("COM5")
+        Assert.Equal(0, symlink(Marshal.PtrToStringAnsi(ptsname(terminal)), "COM5"))
+        Try
+            Using setup = OpenSetup()
+                setup.TabControl1.SelectedTab = setup.tbPrinters
+                setup.cboPOSDisplayPort.Items.Add("COM: 5 []")
+                setup.cboPOSDisplayPort.SelectedItem = "COM: 5 []"
+                Assert.Equal({"Success"}, Press(setup.btnTestPOSDisplay, New Dictionary(Of String, DialogResult)))
+                setup.btnOK.PerformClick()
+                Assert.Equal(DialogResult.OK, setup.DialogResult)
+            End Using
+            MelvaLor.mdlMain.SendDataToPOSDisplay("Total Due:", HorizontalAlignment.Left, 5.0.ToString("C2"), HorizontalAlignment.Right)
+            Dim shown(4095) As Byte
+            Dim count As Integer = read(terminal, shown, New IntPtr(shown.Length)).ToInt32
+            Assert.Contains("Total Due:", System.Text.Encoding.ASCII.GetString(shown, 0, count))
+            Assert.Empty(Program.Errors)
+        Finally
+            MelvaLor.mdlMain.POSDisplayRS232.Close()
+            File.Delete("COM5")
+            close(terminal)
+        End Try
+    End Sub
+
     <Fact>
     Public Sub ASerialDeviceThatCannotBeOpenedReportsItsPort()
         Using setup = OpenSetup()
             setup.TabControl1.SelectedTab = setup.tbPrinters
-            ' Mono's serial port can't open a pseudo-terminal, so no serial device answers here.
+            ' No device is on COM7.
             setup.cboPOSDisplayPort.Items.Add("COM: 7 []")
             setup.cboPOSDisplayPort.SelectedItem = "COM: 7 []"
             Press(setup.btnTestPOSDisplay, New Dictionary(Of String, DialogResult))
