@@ -469,6 +469,23 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub ADriversLicenceBarcodeReadIntoTheCustomerScreenFillsIt()
+        MelvaLor.My.MySettings.Default.Item("MSRReader") = "Barcode Reader"
+        Dim f As New MelvaLor.frmCustomers
+        f.Show()
+        Application.DoEvents()
+        f.btnScanMAG.PerformClick()
+        ' The reader types the licence's barcode into the box that Scan MAG has focused.
+        f.txtCustMI.Text = "@" & vbLf & ChrW(30) & vbCr & "ANSI 636015030002DL00410278ZT03190008DLDAQ12345678" & vbCrLf &
+                           "DCSQUINTERO" & vbCrLf & "DACMARIA" & vbCrLf & "DBA03312027" & vbCrLf & "DBB03071980" & vbCrLf &
+                           "DAIAUSTIN" & vbCrLf & "DAJTX" & vbCrLf & vbCrLf & vbCrLf
+        Assert.Equal("MARIA", f.txtCustFirst.Text)
+        Assert.Equal("QUINTERO", f.txtCustLast.Text)
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub AWatchListMatchShowsItsEntries()
         MelvaLor.mdlMain.InetConnected = True
         AnswerNo.Add("OFAC Validation Failure")
