@@ -247,6 +247,8 @@ Public Class NorveRia
 
                 ElseIf strRecv = "" Then
                     DraleVioAPI.pDraleVio_Error = DraleVioAPI.eDraleVio_Error.DraleVioERROR_IDENTIFICATION_FAIL
+                Else
+                    DraleVioAPI.pDraleVio_Error = CType(CInt(strRecv), DraleVioAPI.eDraleVio_Error)
                 End If
 
                 Return CStr(CInt(DraleVioAPI.pDraleVio_Error))

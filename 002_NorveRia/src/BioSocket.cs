@@ -147,9 +147,9 @@ namespace NorveRia
 				SocketPacket theSockId = (SocketPacket)asyn.AsyncState ;
 				try
 				{
-					theSockId.m_currentSocket.EndReceive (asyn);
+					int iRx = theSockId.m_currentSocket.EndReceive (asyn);
 					string szData=null;
-					for (int i=0; i<theSockId.dataBuffer.Length-1; i++)
+					for (int i=0; i<iRx; i++)
 						szData += Convert.ToChar(theSockId.dataBuffer[i]);
 
 					SendMsgToClient(ParseData(szData),theSockId.m_clientNumber);	
@@ -196,8 +196,6 @@ namespace NorveRia
 							regAcc.Write("SOFTWARE\\DraleVio\\", "LoginPath", strBuffer[1]);
 							return " ";
 						case "EnrollFIR":
-							//if the value not clean, so some stupid string is still in it. the statment can not run correctly
-							strBuffer[5]	= strBuffer[5].Substring(0,strBuffer[5].IndexOf("\0",0));
 							int _buff = Math.Abs( Convert.ToInt32(strBuffer[5]) );
 							string strFIR = strBuffer[1].ToString();
 							int FkNumeric = Convert.ToInt32(strBuffer[2]);
@@ -244,7 +242,7 @@ namespace NorveRia
 							}
 						case "Role":
 							if(BioServer.pFIR != "")
-								return BioServer.pRole.ToString();
+								return ((int)BioServer.pRole).ToString();
 							else
 							{
 								return "DRALEVIO_NO_DATA";

@@ -1,15 +1,15 @@
-using System;
 using System.Data;
 using System.Data.Common;
-using System.Data.OleDb;
-using System.Data.SqlClient;
+using System.Data.Odbc;
 
 namespace NorveRia
 {
 	/// <summary>
-	/// Runs SQL over a connection string: ExecuteDataset over OLE DB, ExecuteSQLDataset over
-	/// SqlClient, ExecuteNonQuery over whichever of the two the string names. A user and
-	/// password, when given, are added to the string.
+	/// Runs the server's SQL. The server gives SQL Server connection strings: the OLE DB ("sqloledb")
+	/// one for ExecuteDataset and ExecuteNonQuery, the SqlClient one for ExecuteSQLDataset. Here
+	/// SQL Server's stand-in is reached through ODBC, as the rest of the program reaches it, by one
+	/// rule: every string opens the ODBC data source that its "Data Source" (or "server") names, with
+	/// its "User ID" and "Password" (a user and password given here take their place).
 	/// </summary>
 	public class DataHelper
 	{
@@ -17,55 +17,51 @@ namespace NorveRia
 
 		public DataHelper(string conn, string uid, string pwd)
 		{
-			m_Conn = conn;
-			if (uid != null && uid != "")
-			{
-				DbConnectionStringBuilder builder = new DbConnectionStringBuilder();
-				builder.ConnectionString = conn;
-				builder["User ID"] = uid;
-				builder["Password"] = pwd;
-				m_Conn = builder.ConnectionString;
-			}
+			DbConnectionStringBuilder given = new DbConnectionStringBuilder();
+			given.ConnectionString = conn;
+			OdbcConnectionStringBuilder odbc = new OdbcConnectionStringBuilder();
+			odbc.Dsn = Value(given, "Data Source", "server");
+			odbc["UID"] = uid != null && uid != "" ? uid : Value(given, "User ID");
+			odbc["PWD"] = uid != null && uid != "" ? pwd : Value(given, "Password");
+			m_Conn = odbc.ConnectionString;
 		}
 
 		public object ExecuteDataset(string sql)
 		{
-			return Fill(new OleDbConnection(m_Conn), sql);
+			return ExecuteSQLDataset(sql);
 		}
 
 		public object ExecuteSQLDataset(string sql)
 		{
-			return Fill(new SqlConnection(m_Conn), sql);
+			using (OdbcDataAdapter adapter = new OdbcDataAdapter(sql, m_Conn))
+			{
+				DataSet ds = new DataSet();
+				adapter.Fill(ds);
+				return ds;
+			}
 		}
 
 		public int ExecuteNonQuery(string sql)
 		{
-			using (DbConnection cn = IsOleDb() ? (DbConnection)new OleDbConnection(m_Conn) : new SqlConnection(m_Conn))
+			using (OdbcConnection cn = new OdbcConnection(m_Conn))
 			{
-				DbCommand cmd = cn.CreateCommand();
-				cmd.CommandText = sql;
+				OdbcCommand cmd = new OdbcCommand(sql, cn);
 				cn.Open();
 				return cmd.ExecuteNonQuery();
 			}
 		}
 
-		private bool IsOleDb()
+		private static string Value(DbConnectionStringBuilder builder, params string[] keys)
 		{
-			return m_Conn.IndexOf("Provider=", StringComparison.OrdinalIgnoreCase) >= 0;
-		}
-
-		private static DataSet Fill(DbConnection cn, string sql)
-		{
-			using (cn)
+			object value;
+			foreach (string key in keys)
 			{
-				DbCommand cmd = cn.CreateCommand();
-				cmd.CommandText = sql;
-				DataSet ds = new DataSet();
-				DbDataAdapter adapter = cn is OleDbConnection ? (DbDataAdapter)new OleDbDataAdapter() : new SqlDataAdapter();
-				adapter.SelectCommand = cmd;
-				adapter.Fill(ds);
-				return ds;
+				if (builder.TryGetValue(key, out value))
+				{
+					return value.ToString().Trim();
+				}
 			}
+			return "";
 		}
 	}
 }

@@ -33,7 +33,7 @@ public class NorveRiaTests
         }
         using (var key = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DraleVio", true))
         {
-            Assert.StartsWith("/srv/login\0", (string)key.GetValue("LoginPath"));
+            Assert.Equal("/srv/login", (string)key.GetValue("LoginPath"));
             key.DeleteValue("LoginPath");
         }
     }

@@ -228,4 +228,48 @@ Public Class FingerprintTests
         End Using
         Directory.Delete(folder, True)
     End Sub
+
+    <Fact>
+    Public Sub AFingerprintEnrolledThroughTheClientIsIdentifiedByTheServerAndRemoved()
+        ' The server's table in the tests' data source, and a server configuration that names it.
+        Dim login As New System.Data.Odbc.OdbcConnectionStringBuilder(If(Environment.GetEnvironmentVariable("MELVALOR_TEST_DSN"), "DSN=MelvaLor;UID=melvalor;PWD=melvalor"))
+        Using cn As New System.Data.Odbc.OdbcConnection(login.ConnectionString)
+            cn.Open()
+            Call New System.Data.Odbc.OdbcCommand(File.ReadAllText(Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "FirTable.sql")), cn).ExecuteNonQuery()
+        End Using
+        Dim config As String = Path.Combine(Path.GetTempPath(), "dralevio-test.config")
+        File.WriteAllText(config, "dbtype=2" & vbLf & "dbname=" & login.Dsn & vbLf & "provider=" & login.Dsn & vbLf & "username=" & CStr(login("UID")) & vbLf & "password=" & CStr(login("PWD")) & vbLf)
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim port As Integer = CType(free.LocalEndpoint, Net.IPEndPoint).Port
+        free.Stop()
+        Using key = Microsoft.Win32.Registry.LocalMachine.CreateSubKey("SOFTWARE\DraleVio")
+            key.SetValue("DBPath", config)
+            Call New NorveRia.BioSocket().Listen(port)
+            key.DeleteValue("DBPath")
+        End Using
+        ' The print on the reader stand-in gives the template, sent as the FIR's text.
+        Using bmp As New Bitmap(16, 16)
+            bmp.SetPixel(3, 5, Color.FromArgb(New Random().Next))
+            bmp.Save(Path.Combine(folder, "fingerprint.png"), ImageFormat.Png)
+        End Using
+        Dim template() As Byte = Nothing, picture As Image = Nothing
+        Assert.True(New FingerprintReader.FingerReader().Capture(template, picture))
+        Dim fir As String = Convert.ToBase64String(template)
+
+        DraleVio.DraleVioAPI.pRemoteHost = "127.0.0.1"
+        DraleVio.DraleVioAPI.pRemotePort = port
+        Dim client As New DraleVio.NorveRia
+        client.Connect()
+        Assert.Equal(0, client.EnrollFIR(fir, 42, "customer-42", DraleVio.DraleVioAPI.eRole.ROLE_ADMIN, True))
+        Assert.Equal(10701, client.EnrollFIR(fir, 43, "customer-43", DraleVio.DraleVioAPI.eRole.ROLE_USER, True))
+        Assert.Equal(0, client.IdentifyFIR(fir))
+        Assert.Equal("customer-42", DraleVio.DraleVioAPI.pAlpha)
+        Assert.Equal(42, DraleVio.DraleVioAPI.pNumeric)
+        Assert.Equal(DraleVio.DraleVioAPI.eRole.ROLE_ADMIN, DraleVio.DraleVioAPI.pRole)
+        Assert.Equal(0, client.svrRemoveFIR(fir))
+        Assert.Equal(10202, client.IdentifyFIR(fir))
+        client.Disconnect()
+        Directory.Delete(folder, True)
+    End Sub
 End Class
