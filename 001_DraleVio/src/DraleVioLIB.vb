@@ -213,7 +213,7 @@ Public Class NorveRia
                 bytesToSend = ConvertStringToByteArray(strValue)
                 tcpS.Send(bytesToSend, bytesToSend.Length, SocketFlags.None)
 
-                tcpS.Receive(bytesRec, 0, tcpS.Available, SocketFlags.None)
+                i = tcpS.Receive(bytesRec, 0, tcpS.Available, SocketFlags.None)
 
 
                 While tcpS.Poll(100, SelectMode.SelectRead)
