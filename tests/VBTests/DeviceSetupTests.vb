@@ -53,30 +53,14 @@ Public Class DeviceSetupTests
     End Function
 
     ''' <summary>
-    ''' Raises a button, answering each box it opens by its caption (any other is cancelled, the error screen
-    ''' is recorded as the fixture does) while the fixture's watchdog rests; returns the captions seen.
+    ''' Raises a button, answering the boxes it opens by their caption (Answers); onBox acts on the first box
+    ''' first. Returns the captions seen.
     ''' </summary>
     Private Function Press(ByVal button As Button, ByVal replies As Dictionary(Of String, DialogResult), Optional ByVal onBox As Action(Of Form) = Nothing) As List(Of String)
-        Dim seen As New List(Of String)
-        Dim answerer As New Timer With {.Interval = 100}
-        AddHandler answerer.Tick, Sub()
-                                      For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                                          If Not f.Modal OrElse f.DialogResult <> DialogResult.None Then Continue For
-                                          seen.Add(f.Text)
-                                          If onBox IsNot Nothing Then onBox(f)
-                                          If TypeOf f Is MelvaLor.frmNewError Then Program.Errors.Add(CType(f, MelvaLor.frmNewError).lblError.Text) : replies(f.Text) = DialogResult.OK
-                                          f.DialogResult = If(replies.ContainsKey(f.Text), replies(f.Text), DialogResult.Cancel)
-                                      Next
-                                  End Sub
-        Program.Watchdog.Stop()
-        answerer.Start()
-        Try
+        Using answers As New Answers(Program, replies) With {.Fill = onBox}
             button.PerformClick()
-        Finally
-            answerer.Dispose()
-            Program.Watchdog.Start()
-        End Try
-        Return seen
+            Return answers.Captions
+        End Using
     End Function
 
     Private Shared Function ShownImage(ByVal parent As Control) As Bitmap

@@ -77,6 +77,48 @@ Public Class StartedProgram
     End Sub
 End Class
 
+''' <summary>
+''' Answers the modal boxes by their caption while it lives, in place of the fixture's watchdog, which rests
+''' meanwhile: any other box is cancelled, and the error screen is recorded in the program's errors.
+''' </summary>
+Friend Class Answers
+    Implements IDisposable
+    Private ReadOnly Program As StartedProgram
+    Private WithEvents Answerer As New Timer With {.Interval = 100}
+    Private ReadOnly Replies As Dictionary(Of String, DialogResult)
+    Public ReadOnly Captions As New List(Of String)
+    ''' <summary>What the user does in the next screen that opens, before it is answered.</summary>
+    Public Fill As Action(Of Form)
+
+    Public Sub New(ByVal program As StartedProgram, ByVal replies As Dictionary(Of String, DialogResult))
+        Me.Program = program
+        Me.Replies = replies
+        program.Watchdog.Stop()
+        Answerer.Start()
+    End Sub
+
+    Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
+            If Not f.Modal OrElse f.DialogResult <> DialogResult.None Then Continue For
+            Captions.Add(f.Text)
+            Dim work As Action(Of Form) = Fill
+            Fill = Nothing
+            If work IsNot Nothing Then work(f)
+            If TypeOf f Is MelvaLor.frmNewError Then
+                Program.Errors.Add(CType(f, MelvaLor.frmNewError).lblError.Text)
+                f.DialogResult = DialogResult.OK
+            Else
+                f.DialogResult = If(Replies.ContainsKey(f.Text), Replies(f.Text), DialogResult.Cancel)
+            End If
+        Next
+    End Sub
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Answerer.Stop()
+        Program.Watchdog.Start()
+    End Sub
+End Class
+
 Public Class ProgramTests
     Implements IClassFixture(Of StartedProgram)
     Private ReadOnly Program As StartedProgram

@@ -31,43 +31,6 @@ Public Class SetupAndAdminTests
         CType(item, DevComponents.DotNetBar.ButtonItem).RaiseClick()
     End Sub
 
-    ''' <summary>
-    ''' Answers the message boxes by their caption while it lives (the fixture's watchdog, which
-    ''' cancels every box, rests meanwhile); any other modal box is cancelled.
-    ''' </summary>
-    Private Class Answers
-        Implements IDisposable
-        Private ReadOnly Watchdog As Timer
-        Private WithEvents Answerer As New Timer With {.Interval = 100}
-        Private ReadOnly Replies As Dictionary(Of String, DialogResult)
-        Public ReadOnly Captions As New List(Of String)
-        ''' <summary>What the user does in the next screen that opens, before it is closed.</summary>
-        Public Fill As Action(Of Form)
-
-        Public Sub New(ByVal program As StartedProgram, ByVal replies As Dictionary(Of String, DialogResult))
-            Watchdog = CType(GetType(StartedProgram).GetField("_Watchdog", BindingFlags.Instance Or BindingFlags.NonPublic).GetValue(program), Timer)
-            Watchdog.Stop()
-            Me.Replies = replies
-            Answerer.Start()
-        End Sub
-
-        Private Sub Answerer_Tick(ByVal sender As Object, ByVal e As EventArgs) Handles Answerer.Tick
-            For Each f As Form In Application.OpenForms.Cast(Of Form).ToArray
-                If Not f.Modal Then Continue For
-                Captions.Add(f.Text)
-                Dim work As Action(Of Form) = Fill
-                Fill = Nothing
-                If work IsNot Nothing Then work(f)
-                f.DialogResult = If(Replies.ContainsKey(f.Text), Replies(f.Text), DialogResult.Cancel)
-            Next
-        End Sub
-
-        Public Sub Dispose() Implements IDisposable.Dispose
-            Answerer.Stop()
-            Watchdog.Start()
-        End Sub
-    End Class
-
     <Fact>
     Public Sub StoreAndSystemOptionsAreSavedAndReadBack()
         Program.Errors.Clear()
