@@ -21,11 +21,13 @@ Public Class StartedProgram
         options.Update()
 
         Dim crypt As New NortaVia.NortaViaHelper
+        Dim source As New Data.Odbc.OdbcConnection(db.Data.LoginInfo.ConnectionString)
+        source.Open()
         With MelvaLor.My.MySettings.Default
             .Item("FCVal4") = ""
             .Item("FCVal5") = "0"
-            .Item("Server") = "MelvaLor"
-            .Item("Database") = "MelvaLor"
+            .Item("Server") = New Data.Odbc.OdbcConnectionStringBuilder(source.ConnectionString).Dsn
+            .Item("Database") = source.Database
             .Item("UserName") = crypt.Encrypt3DES("melvalor")
             .Item("Password") = crypt.Encrypt3DES("melvalor")
             .Item("DatabaseVersion") = "5"
@@ -33,6 +35,7 @@ Public Class StartedProgram
             .Item("ConnectionString") = db.Data.LoginInfo.ConnectionString
             .Item("ShowTips") = "False"
         End With
+        source.Close()
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
         Watchdog.Start()
         Started = MelvaLor.mdlMain.StartUp()
