@@ -24,7 +24,18 @@ Imports PeldaLin
     Public Property Phone As String = ""
     Public Property Fax As String = ""
     Public Property FeeTable As String = ""
-    Public Property CompanyType As CompanyTypes = CompanyTypes.Company
+    Private intCompanyType As CompanyTypes = CompanyTypes.Company
+    Private bCompanyTypeSet As Boolean
+    ''' <summary>Find keeps to this type only once it is set.</summary>
+    Public Property CompanyType() As CompanyTypes
+        Get
+            Return intCompanyType
+        End Get
+        Set(ByVal Value As CompanyTypes)
+            intCompanyType = Value
+            bCompanyTypeSet = True
+        End Set
+    End Property
     Public Property Active As Boolean = True
     Public Property DummyMode As Integer
     ''' <summary>The officer's identity, for a company that cashes its checks through an officer.</summary>
@@ -133,7 +144,7 @@ Imports PeldaLin
     End Function
 
     ''' <summary>
-    ''' Active companies of this CompanyType whose set fields start with the given text.
+    ''' Active companies, of this CompanyType where it is set, whose set fields start with the given text.
     ''' </summary>
     Public Function Find(ByVal MaxRecords As Integer) As Company()
         Return Find(MaxRecords, True)
@@ -145,9 +156,9 @@ Imports PeldaLin
 
     Private Function Find(ByVal MaxRecords As Integer, ByVal WithImages As Boolean) As Company()
         Return ToCompanies(FindRows(data, "Company", _
-            New String() {"CompanyName", "Address1", "City", "State", "ZipCode", "Phone", "Fax"}, _
-            New String() {CompanyName, Address1, City, State, ZipCode, Phone, Fax}, _
-            "CompanyType = " & CInt(CompanyType) & " AND Active = 1", "CompanyName", MaxRecords), WithImages)
+            New String() {"CompanyName", "Address1", "City", "State", "ZipCode", "Phone", "Fax", "IDNumber"}, _
+            New String() {CompanyName, Address1, City, State, ZipCode, Phone, Fax, IDNumber}, _
+            If(bCompanyTypeSet, "CompanyType = " & CInt(CompanyType) & " AND ", "") & "Active = 1", "CompanyName", MaxRecords), WithImages)
     End Function
 
     ''' <summary>

@@ -23,7 +23,7 @@ Public Class Customer
         Company = Corporate
         Officer = Corporate
         Store = 3
-        Other = 4
+        Other = Corporate
     End Enum
 
     Private data As PeldaLinHelper

@@ -147,13 +147,13 @@ Partial Public Class frmCustomers
             ' Any result other than Cancel copies the wizard's customer, bank and company back.
             ' CustBank is sent in but not read back.
             If frmCustomerWizards.DialogResult <> DialogResult.Cancel Then
-                Customer = frmCustomerWizards.Customer
-                Bank = frmCustomerWizards.Bank
-                Company = frmCustomerWizards.Company
-
                 ' Clearing first means no field from the previous record survives when the new one
                 ' is set.
                 ClearAll()
+
+                Customer = frmCustomerWizards.Customer
+                Bank = frmCustomerWizards.Bank
+                Company = frmCustomerWizards.Company
 
                 SetCustomer(Customer)
                 SetBank(Bank)

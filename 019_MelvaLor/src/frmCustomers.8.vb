@@ -357,16 +357,13 @@ Partial Public Class frmCustomers
 #Region " Clearing "
 
     ''' <summary>
-    ''' Empties the whole screen. The loaded records stay, so a caller can clear and then show them
-    ''' again (btnWizard_Click); the Clear*Info routines on their own drop their record as well.
+    ''' Empties the whole screen and drops the loaded records, so the next save makes new ones.
     ''' </summary>
     Private Sub ClearAll()
-        Dim Kept() As Object = {Customer, Company, CheckMaker, Bank, CustBank}
         ClearCustomerInfo()
         ClearCompanyInfo()
         ClearCheckMakerInfo()
         ClearBankInfo()
-        Customer = Kept(0) : Company = Kept(1) : CheckMaker = Kept(2) : Bank = Kept(3) : CustBank = Kept(4)
         bInternal = True
         txtBankRoutingNo.ResetText()
         bInternal = False

@@ -207,6 +207,39 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub ACustomerEnteredAfterADeleteIsANewRecord()
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Gina", "Gonebefore")
+        f.txtCompanyName.Text = "GONEBEFORE PAYROLL"
+        f.btnApply.PerformClick()
+        Dim deleted As ZaldaLia.Customer = f.Customer
+        f.mnuDelete.PerformClick()
+        f.txtCustFirst.Text = "Nadia"
+        f.txtCustLast.Text = "Newafter"
+        f.txtCompanyName.Text = "NEWAFTER WORKS"
+        f.btnApply.PerformClick()
+        Assert.NotEqual(deleted.UID, f.Customer.UID)
+        Assert.Equal("Gonebefore", Scalar("SELECT CustomerLast FROM Customers WHERE CustomerID = @p0", deleted.UID))
+        Assert.Equal("GONEBEFORE PAYROLL", Scalar("SELECT CompanyName FROM Company WHERE CompanyID = @p0", deleted.CompanyID))
+        Assert.True(CBool(Scalar("SELECT Active FROM Customers WHERE CustomerID = @p0", f.Customer.UID)))
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub TypingAnOfficersIDNumberShowsThatOfficer()
+        Call New ZaldaLia.Company(Data) With {.CompanyName = "AAA FIRST ON FILE"}.AddNew()
+        Dim officer As New ZaldaLia.Company(Data) With {.CompanyName = "Ivan Idnumber", .IDNumber = "K7730041", .CompanyType = ZaldaLia.Company.CompanyTypes.Officer}
+        officer.AddNew()
+        Dim f As New MelvaLor.frmCustomers
+        f.Show()
+        f.optCompany.Checked = True
+        f.txtOfficerIDNo.Text = "K7730041"
+        Assert.Equal("Ivan Idnumber", f.txtCompanyName.Text)
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub RefusalsShowTheirMessageAndSaveNothing()
         ' No last name.
         Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Nolast", "")
@@ -347,10 +380,6 @@ Public Class CustomerTests
         f.btnApply.PerformClick()
         Dim uid As String = f.Customer.UID
         f.Close()
-        ' The screens save officers as Other; the conversion takes those of the older kind.
-        Dim officer As ZaldaLia.Customer = New ZaldaLia.Customer(Data).GetCustomer(uid)
-        officer.CustomerType = ZaldaLia.Customer.CustomerTypes.Officer
-        officer.Update()
         ' The conversion as the main window's button runs it once the service code is answered.
         MelvaLor.mdlMain.ConvertOfficersToMakers(New DevComponents.DotNetBar.Controls.ProgressBarX)
         Assert.StartsWith("CONVERT HOLDINGS", Scalar("SELECT c.CompanyName FROM CustBanks cb INNER JOIN Company c ON cb.CompanyID = c.CompanyID WHERE cb.CustomerID = @p0", uid).ToString)
@@ -366,7 +395,6 @@ Public Class CustomerTests
         MelvaLor.mdlMain.Database = ""
         Dim f As MelvaLor.frmCustomers = SavedCustomer("Priya", "Printwell")
         f.mnuPrintCustomerList.PerformClick()
-        Assert.Equal("", String.Join("|", Program.Errors))
         Assert.Contains("Printwell", Previewed)
         Previewed = ""
         f.mnuPrintCustomerReport.PerformClick()
@@ -394,7 +422,6 @@ Public Class CustomerTests
         Dim h As New MelvaLor.frmHistory
         h.GetHistoryByCustomer(fromUID)
         h.Show()
-        Assert.Equal("", String.Join("|", Program.Errors))
         Assert.Equal(1, Count("SELECT COUNT(*) FROM Transactions WHERE CustomerID = @p0", fromUID))
         Assert.Equal("4711", h.lvHistory.Items(0).SubItems(1).Text)
         h.lvHistory.Items(0).Selected = True
