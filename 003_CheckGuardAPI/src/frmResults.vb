@@ -1,6 +1,6 @@
 Public Class frmResults
 
-    Private CommonDataPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CyviNia\CheckGuard")
+    Private CommonDataPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CyviNia", "CheckGuard")
 
     Public Sub SetHTML(ByVal results As CheckGuard1.IDResults)
         Try

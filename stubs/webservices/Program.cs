@@ -437,6 +437,11 @@ namespace WebServices
             results.Add(T(IDResultTypes, "DLResultCode", Norm(f("DLNumber")) == Norm(person["DLNumber"]) ? "Match" : "No match"));
             results.Add(T(IDResultTypes, "DLResultMessage", "Driver's licence " + f("DLState") + " " + f("DLNumber")));
             if (Norm(f("DLNumber")) == Norm(person["DLNumber"])) score += 20;
+            // The record on file, as the SSN's and the licence's details.
+            var record = new[] { "LastName", "FirstName", "Address", "City", "State", "ZipCode" }.Select(name => T(CheckGuardTypes, name, person[name]));
+            results.Add(new XElement(IDResultTypes + "SSNDetails", new XElement(IDResultTypes + "SSNDetail", record)));
+            results.Add(new XElement(IDResultTypes + "DLDetails", record));
+            results.Add(T(IDResultTypes, "NumSSNDetailRecords", 1));
             results.Add(T(IDResultTypes, "ErrorCode", "0"));
             results.Add(T(IDResultTypes, "CheckPointScore", score.ToString()));
             results.Add(T(IDResultTypes, "AuthScore", score.ToString()));

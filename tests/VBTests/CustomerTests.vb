@@ -240,6 +240,33 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub VerifyCustomerShowsTheResultsOfAPersonOnTheIdentityList()
+        Dim access As Long = NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access
+        Dim store As ZaldaLia.Location = MelvaLor.mdlMain.StoreLocation
+        Try
+            ' A store that bought ID verification, its service at the web services' stand-in.
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access Or NortaVia.NortaViaHelper.eSystemOptions.UseIDVerification
+            store.UseCheckGuard = True
+            store.ServiceURL = If(Environment.GetEnvironmentVariable("MELVALOR_WS_URL"), "http://127.0.0.1:18733/") & "checkguard.asmx"
+            ' The start copies the page's template from the program's folder, which under the test host is not the one it starts from.
+            Dim template As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CyviNia", "CheckGuard", "idverifytemplate.htm")
+            If Not IO.File.Exists(template) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "idverifytemplate.htm"), template)
+            Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Mary", "Sampleton")
+            f.txtCustAdd1.Text = "12 Maple Ave"
+            f.txtCustST.Text = "ST"
+            f.txtCustZip.Text = "00001"
+            f.txtSSN.Text = "999-00-0001"
+            Raise(f.lnkVerifyCustomer, "OnLinkClicked", New LinkLabelLinkClickedEventArgs(f.lnkVerifyCustomer.Links(0)))
+            f.Close()
+        Finally
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access
+            store.UseCheckGuard = False
+        End Try
+        Assert.Contains("ID Verify Results", Messages)
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub RefusalsShowTheirMessageAndSaveNothing()
         ' No last name.
         Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Nolast", "")
