@@ -422,6 +422,7 @@ Public Class CustomerTests
         MelvaLor.mdlMain.Database = ""
         Dim f As MelvaLor.frmCustomers = SavedCustomer("Priya", "Printwell")
         f.mnuPrintCustomerList.PerformClick()
+        Assert.Equal("", String.Join("|", Program.Errors))
         Assert.Contains("Printwell", Previewed)
         Previewed = ""
         f.mnuPrintCustomerReport.PerformClick()
@@ -449,6 +450,7 @@ Public Class CustomerTests
         Dim h As New MelvaLor.frmHistory
         h.GetHistoryByCustomer(fromUID)
         h.Show()
+        Assert.Equal("", String.Join("|", Program.Errors))
         Assert.Equal(1, Count("SELECT COUNT(*) FROM Transactions WHERE CustomerID = @p0", fromUID))
         Assert.Equal("4711", h.lvHistory.Items(0).SubItems(1).Text)
         h.lvHistory.Items(0).Selected = True
