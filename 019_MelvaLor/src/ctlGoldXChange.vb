@@ -513,6 +513,7 @@ Public Class ctlGoldXChange
             payout.lblTransNo.Text = Customer.First & " " & Customer.Last
             payout.txtAmountDue.Text = purchase.Total.ToString("C2")
             payout.ShowDialog(Me)
+            payout.Dispose()
             If payout.DialogResult <> DialogResult.OK Then Exit Sub
 
             purchase.CustomerID = Customer.UID

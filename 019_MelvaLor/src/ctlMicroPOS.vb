@@ -383,6 +383,7 @@ Public Class ctlMicroPOS
             change.lblTransNo.Text = dTransNo
             change.lblCaption.Text = "Total Amount Due:"
             change.ShowDialog(Me)
+            change.Dispose()
             If change.DialogResult = Windows.Forms.DialogResult.OK Then
                 invoice.InvoiceNo = dTransNo
                 invoice.LocationID = StoreLocation.UID

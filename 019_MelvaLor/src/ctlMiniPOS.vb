@@ -576,6 +576,7 @@ Public Class ctlMiniPOS
                 frmChange.txtAmountDue.Text = changeDue.ToString("C2")
                 frmChange.lblTransNo.Text = InvoiceNumber
                 frmChange.ShowDialog(Me)
+                frmChange.Dispose()
                 SendDataToPOSDisplay(Now)
                 ' Nothing is saved unless both the payment and the change dialogs return OK.
                 ' Cancelling either one leaves the lines in place and shows the total due again.
@@ -626,6 +627,7 @@ Public Class ctlMiniPOS
             Else
                 SendDataToPOSDisplay("Total Due:", HorizontalAlignment.Left, total.ToString("C2"), HorizontalAlignment.Right)
             End If
+            frmPayment.Dispose()
             ' Runs whether or not the sale was completed.
             frmMelvaLor.SetUserStats(UserSecurity.UserName)
         Catch ex As Exception

@@ -93,7 +93,6 @@ Partial Class frmCashDrawer
         'btnOpen
         '
         resources.ApplyResources(Me.btnOpen, "btnOpen")
-        Me.btnOpen.DialogResult = System.Windows.Forms.DialogResult.OK
         Me.btnOpen.Name = "btnOpen"
         '
         'btnCancel

@@ -162,9 +162,6 @@ Public Class frmCashDrawer
               Case ZaldaLia.Drawer.eDrawerStatus.Closed
                 MessageBox.Show("This drawer has already been closed for today by " & UserSecurity.GetUser(drawers(i).UserID).UserName, "Drawer Closed", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End Select
-            ' Setting DialogResult back to None keeps the dialog open. Without it, the button's
-            ' designer DialogResult of OK would close the form.
-            DialogResult = Windows.Forms.DialogResult.None
             Exit Sub
           End If
         Next

@@ -8,7 +8,8 @@ Public Class frmChangeDue
     Private Sub btnOK_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnOK.Click
         If Unformat(txtAmountDue.Text) < 0 Then
             MessageBox.Show(Me, TranslateText("The amount tendered is less than the total due."), TranslateText("Change Due"), MessageBoxButtons.OK, MessageBoxIcon.Error)
-            Me.DialogResult = Windows.Forms.DialogResult.None
+        Else
+            Me.DialogResult = Windows.Forms.DialogResult.OK
         End If
     End Sub
 End Class

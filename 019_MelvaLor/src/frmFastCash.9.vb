@@ -102,6 +102,7 @@ Partial Class frmFastCash
             payout.lblTransNo.Text = Customer.FirstName & " " & Customer.LastName
             payout.txtAmountDue.Text = txtAmountDue.Text
             payout.ShowDialog(Me)
+            payout.Dispose()
             If payout.DialogResult <> DialogResult.OK Then Exit Sub
 
             Dim Saved As New List(Of ZaldaLia.Transaction)

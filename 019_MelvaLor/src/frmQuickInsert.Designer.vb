@@ -124,7 +124,6 @@ Partial Class frmQuickInsert
         '
         resources.ApplyResources(Me.btnAdd, "btnAdd")
         Me.btnAdd.BackColor = System.Drawing.Color.Transparent
-        Me.btnAdd.DialogResult = System.Windows.Forms.DialogResult.Cancel
         Me.btnAdd.Name = "btnAdd"
         Me.btnAdd.UseVisualStyleBackColor = False
         '

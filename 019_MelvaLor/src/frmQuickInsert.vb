@@ -165,10 +165,6 @@ Public Class frmQuickInsert
             LogError(ex)
             MessageBox.Show(ex.Message, "MelvaLor Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
-
-        ' btnAdd has DialogResult Cancel in the designer; resetting to None keeps the form open
-        ' for the next entry.
-        Me.DialogResult = Windows.Forms.DialogResult.None
     End Sub
 
     Private Sub frmQuickInsert_Activated(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Activated

@@ -52,7 +52,9 @@ Partial Module mdlMain
 
         If Not LogOn() Then Return False
         If StoreLocation.DrawerCount > 0 And CheckSystemAccess(2) Then
-            If New frmCashDrawer().ShowDialog() <> DialogResult.OK Then Return False
+            Using frm As New frmCashDrawer
+                If frm.ShowDialog() <> DialogResult.OK Then Return False
+            End Using
         End If
         Return True
     End Function

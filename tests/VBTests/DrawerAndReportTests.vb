@@ -89,6 +89,45 @@ Public Class DrawerAndReportTests
     End Sub
 
     <Fact>
+    Public Sub TheStartsDrawerScreenStaysOpenAfterItsMessageThenOpensTheCountedDrawer()
+        Assert.True(Program.Started)
+        MelvaLor.mdlMain.StoreLocation.DrawerCount = 2
+        MelvaLor.mdlMain.StoreLocation.Update()
+        Dim messages As New List(Of String), stayedOpen As Boolean, stepNo As Integer
+        Dim user As New Timer With {.Interval = 100}
+        ' One step a tick, the clicks posted, as the user answers each screen in turn.
+        AddHandler user.Tick, Sub()
+                                  Dim drawer As MelvaLor.frmCashDrawer = Application.OpenForms.OfType(Of MelvaLor.frmCashDrawer).FirstOrDefault
+                                  Dim box As Form = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal And f IsNot drawer)
+                                  If box IsNot Nothing Then
+                                      messages.Add(box.Text)
+                                      box.DialogResult = DialogResult.OK
+                                  ElseIf drawer IsNot Nothing AndAlso stepNo = 0 Then
+                                      stepNo = 1
+                                      drawer.BeginInvoke(New Action(AddressOf drawer.btnOpen.PerformClick))
+                                  ElseIf drawer IsNot Nothing AndAlso stepNo = 1 AndAlso messages.Count > 0 Then
+                                      stepNo = 2
+                                      stayedOpen = drawer.Visible
+                                      drawer.cboDrawer.SelectedIndex = 0
+                                      drawer.txt20.Text = "5"
+                                      drawer.BeginInvoke(New Action(AddressOf drawer.btnOpen.PerformClick))
+                                  End If
+                              End Sub
+        Program.Watchdog.Stop()
+        user.Start()
+        Dim started As Boolean = MelvaLor.mdlMain.StartUp()
+        user.Stop()
+        Program.Watchdog.Start()
+        Assert.Equal({"Invalid Drawer"}, messages)
+        Assert.True(stayedOpen)
+        Assert.True(started)
+        Dim drawn As ZaldaLia.Drawer = New ZaldaLia.Drawer(MelvaLor.mdlMain.DataObject).GetDrawer(MelvaLor.mdlMain.DrawerID)
+        Assert.Equal(1, drawn.DrawerNumber)
+        Assert.Equal(100.0, drawn.GetDrawerOpeningBalance)
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub TheCTRReportHoldsTheCustomersOverTheThresholdOnly()
         Assert.True(Program.Started)
         Dim day As Date = Today.AddDays(-3)
