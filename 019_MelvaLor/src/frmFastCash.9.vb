@@ -319,6 +319,7 @@ Partial Class frmFastCash
         Else
             tmrCheckForDocument.Enabled = False
             frm.ShowDialog(Me)
+            frm.Dispose()
             tmrCheckForDocument.Enabled = SystemOptions.AutoFeedDocument
         End If
     End Sub
