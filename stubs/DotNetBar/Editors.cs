@@ -15,10 +15,18 @@ namespace DevComponents.DotNetBar.Controls
         public ElementStyle Border { get; } = new ElementStyle();
     }
 
-    /// <summary>A combo box.</summary>
+    /// <summary>A combo box; owner-drawn, it draws each item's text before the screen's own DrawItem code runs.</summary>
     public class ComboBoxEx : ComboBox
     {
         public eDotNetBarStyle Style { get; set; }
+
+        protected override void OnDrawItem(DrawItemEventArgs e)
+        {
+            e.DrawBackground();
+            if (e.Index >= 0) TextRenderer.DrawText(e.Graphics, GetItemText(Items[e.Index]), e.Font, e.Bounds, e.ForeColor, TextFormatFlags.VerticalCenter);
+            e.DrawFocusRectangle();
+            base.OnDrawItem(e);
+        }
     }
 
     /// <summary>A check box; in the RadioButton style it acts as one of a group of options.</summary>
@@ -102,6 +110,8 @@ namespace DevComponents.DotNetBar.Controls
             {
                 DropDownControl.Visible = true;
                 DropDownControl.Width = Width;
+                ListBox list = DropDownControl as ListBox;
+                if (list != null) list.Height = list.ItemHeight * Math.Max(list.Items.Count, 1) + SystemInformation.BorderSize.Height * 4;
                 popup = new ToolStripDropDown { Padding = Padding.Empty };
                 popup.Items.Add(new ToolStripControlHost(DropDownControl) { Margin = Padding.Empty, Padding = Padding.Empty, AutoSize = false, Size = DropDownControl.Size });
             }
@@ -194,6 +204,18 @@ namespace DevComponents.Editors.DateTimeAdv
                 empty = value < MinDate || value > MaxDate;
                 if (!empty) base.Value = value;
                 ShowValue();
+            }
+        }
+
+        /// <summary>The date as the box shows it, "" when empty; a text in the box's format or as a date reads in.</summary>
+        public override string Text
+        {
+            get { return empty ? "" : base.Text; }
+            set
+            {
+                DateTime d;
+                if (string.IsNullOrEmpty(value)) Value = DateTime.MinValue;
+                else if (DateTime.TryParse(value, out d) || DateTime.TryParseExact(value, custom ? format : "d", null, System.Globalization.DateTimeStyles.None, out d)) Value = d;
             }
         }
 
