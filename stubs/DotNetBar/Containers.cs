@@ -288,9 +288,9 @@ namespace DevComponents.DotNetBar
     {
         readonly Panel header = new Panel { Dock = DockStyle.Top, Height = 60 };
         readonly Panel content = new Panel { Dock = DockStyle.Fill };
-        readonly FlowLayoutPanel footer = new FlowLayoutPanel { Dock = DockStyle.Bottom, Height = 40, FlowDirection = FlowDirection.RightToLeft, WrapContents = false, Padding = new Padding(6) };
-        readonly Button back = new Button { Text = "< Back" }, next = new Button { Text = "Next >" };
-        readonly Button finish = new Button { Text = "Finish" }, cancel = new Button { Text = "Cancel" }, help = new Button { Text = "Help" };
+        readonly FlowLayoutPanel footer = new FlowLayoutPanel { Dock = DockStyle.Bottom, AutoSize = true, FlowDirection = FlowDirection.RightToLeft, WrapContents = false, Padding = new Padding(6) };
+        readonly Button back = new Button { Text = "< Back", AutoSize = true }, next = new Button { Text = "Next >", AutoSize = true };
+        readonly Button finish = new Button { Text = "Finish", AutoSize = true }, cancel = new Button { Text = "Cancel", AutoSize = true }, help = new Button { Text = "Help", AutoSize = true };
         WizardPage selected;
 
         public Wizard()

@@ -110,6 +110,7 @@ namespace DevComponents.DotNetBar.Controls
             {
                 DropDownControl.Visible = true;
                 DropDownControl.Width = Width;
+                DropDownControl.Location = Point.Empty;
                 ListBox list = DropDownControl as ListBox;
                 if (list != null) list.Height = list.ItemHeight * Math.Max(list.Items.Count, 1) + SystemInformation.BorderSize.Height * 4;
                 popup = new ToolStripDropDown { Padding = Padding.Empty };
