@@ -243,7 +243,7 @@ namespace DevComponents.DotNetBar
             {
                 TabItem tab = Tabs[i];
                 bool on = i == selectedIndex;
-                ToolStripButton b = new ToolStripButton(tab.Text) { Checked = on };
+                ToolStripButton b = new ToolStripButton(tab.Text) { Checked = on, AutoToolTip = false };
                 if (on && SelectedTabFont != null) b.Font = SelectedTabFont;
                 int index = i;
                 b.Click += (s, e) => SelectedTabIndex = index;

@@ -93,6 +93,7 @@ namespace DevComponents.DotNetBar
             v.Text = Text;
             v.Available = Visible;
             v.Enabled = Enabled;
+            v.AutoToolTip = false;
             v.ToolTipText = Tooltip;
         }
     }

@@ -414,6 +414,32 @@ Public Class CheckCashingTests
     End Sub
 
     <Fact>
+    Public Sub TheFeeTablePickedInAddCheckSetsTheAddedChecksFee()
+        Dim name As String = "W" & Guid.NewGuid.ToString("N").Substring(0, 8)
+        Dim fee As New ZaldaLia.Fee(Db) With {.TableName = name, .StartAmount = 0, .EndAmount = 10000, .FeeAmount = "2%"}
+        fee.AddNew()
+        Dim c As ZaldaLia.Customer = NewCustomer("Wendy")
+        NewAccount(c, "011000028", "7799")
+        EnterCheck(c, "71", "100")
+        Fill = Sub(f)
+                   Dim m As MelvaLor.frmMultiCheck = CType(f, MelvaLor.frmMultiCheck)
+                   ' The box is where the teller clicks: no other control of the list lies over it.
+                   Dim at As Drawing.Point = m.XPanderList1.PointToClient(m.cboTable.PointToScreen(New Drawing.Point(m.cboTable.Width \ 2, m.cboTable.Height \ 2)))
+                   Assert.Same(m.cboTable.Parent, m.XPanderList1.GetChildAtPoint(at))
+                   m.cboTable.SelectedItem = name
+                   m.txtRoutingNo.Text = "011000028"
+                   m.txtAcctNo.Text = "7799"
+                   m.txtCheckNo.Text = "72"
+                   m.txtCheckAmount.Text = "100"
+                   m.btnAdd.PerformClick()
+                   m.btnOK.PerformClick()
+               End Sub
+        Main.btnAddCheck.PerformClick()
+        Assert.Equal(2.0.ToString("C2"), Main.MultiCheckList.Items(0).SubItems(3).Text)
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub ACheckMarkedBadGetsItsStatusAndACheckRecord()
         OpenDrawer()
         Dim c As ZaldaLia.Customer = NewCustomer("Betty")
