@@ -238,6 +238,7 @@ namespace DevComponents.DotNetBar
 
         internal void RefreshTabs()
         {
+            strip.OverflowButton.HideDropDown();
             strip.Items.Clear();
             for (int i = 0; i < Tabs.Count; i++)
             {
