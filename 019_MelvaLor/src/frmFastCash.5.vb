@@ -219,9 +219,8 @@ Partial Public Class frmFastCash
 
                 If mdlMain.BioProvider = BioProvider.M2SYS Then
                 ElseIf mdlMain.BioProvider = BioProvider.DigitalPersona Then
-                    ' Only the exact text "Freestyle" passes here, unlike the lower-cased checks
-                    ' elsewhere; any other value shows the message and closes the program.
-                    If My.Settings.FormStyle = "Freestyle" Then
+                    ' Any style but Freestyle is switched to it, and the program closes to be started again.
+                    If My.Settings.FormStyle.ToLower = "freestyle" Then
                         Me.TCFingerprint = New Global.TCFingerprint.TCFingerprint(DataObject, Me)
                         If Not My.Settings.FormStyle.ToLower = "fixed" Then
                             If BioUse = UseBioAs.Identification Then
@@ -230,6 +229,8 @@ Partial Public Class frmFastCash
                         End If
                     Else
                         MessageBox.Show(TranslateText("Fingerprinting is not supported with MelvaLor in Fixed mode.") & vbNewLine & TranslateText("MelvaLor will now auto-switch to Freestyle mode and then must be restarted."), TranslateText("Invalid Configuration"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                        My.Settings.FormStyle = "Freestyle"
+                        My.Settings.Save()
                         ' Exit Sub is needed as well, because Application.Exit returns and the
                         ' rest of the load would otherwise go on running.
                         Application.Exit()

@@ -8,7 +8,7 @@ Public Class frmNote
         DismissWindow
         ShowWindow
     End Enum
-    Dim WindowType As WindowTypes = WindowTypes.UpdateWindow
+    Dim WindowType As WindowTypes = WindowTypes.AddWindow
     Public Sub ShowNote(ByVal Customer As ZaldaLia.Customer, ByVal PopupType As WindowTypes)
         Try
             ' m_Customer must be set before delegating, since Add and Update throw when it is
@@ -98,12 +98,13 @@ Public Class frmNote
                     Note.Note = txtNote.Text
                     Note.AddNew()
                     Me.ShowAllNotes(m_Customer.UID)
-                    txtNote.ResetText()
                     ' In ShowWindow mode the dialog stays open after an add, so several notes can
-                    ' be added in turn.
+                    ' be added in turn; an Add window closes with its text for its caller.
                     If WindowType = WindowTypes.AddWindow Then
                         Me.DialogResult = Windows.Forms.DialogResult.OK
                         Me.Close()
+                    Else
+                        txtNote.ResetText()
                     End If
                 Else
                     ' This exception goes to the Catch below and LogError. It does not leave the
@@ -148,7 +149,7 @@ Public Class frmNote
     End Sub
 
     Private Sub frmNote_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        SetTheme(Me, CharacterCasing.Upper, MyTheme, True)
+        SetTheme(Me, CharacterCasing.Upper, MyTheme, False)
     End Sub
 
     Private mIntSelectedCol As Integer

@@ -453,7 +453,7 @@ Partial Module mdlMain
         For i As Integer = 0 To States.GetUpperBound(0)
             If States(i, 0) = Abbreviation.Trim.ToUpper Then Return States(i, 1)
         Next
-        Return Abbreviation
+        Return ""
     End Function
 
     Public Function GetStateAbbreviationFromName(ByVal Name As String) As String

@@ -19,6 +19,8 @@ Public Class CustomerTests
     Private Typed As String = ""
     ''' <summary>What the search screen is asked for when another screen opens it as a picker.</summary>
     Private SearchFirstName As String = ""
+    ''' <summary>The size the notes screen opened at when nothing was to be typed into it.</summary>
+    Private NoteSize As Drawing.Size
     ''' <summary>The picture screen whose Take Picture button was pressed.</summary>
     Private Pictured As Form
     ''' <summary>The text of the report previews shown.</summary>
@@ -75,6 +77,9 @@ Public Class CustomerTests
             ElseIf TypeOf f Is MelvaLor.frmPicture AndAlso f.Modal Then
                 ' Clicked once, after this tick, so that the tick answers the questions it asks.
                 If f IsNot Pictured Then Pictured = f : f.BeginInvoke(New Action(AddressOf CType(f, MelvaLor.frmPicture).btnTakePicture.PerformClick))
+            ElseIf TypeOf f Is MelvaLor.frmNote AndAlso f.Modal AndAlso Typed = "" Then
+                NoteSize = f.Size
+                f.DialogResult = DialogResult.Cancel
             ElseIf TypeOf f Is MelvaLor.frmNote AndAlso f.Modal Then
                 CType(f, MelvaLor.frmNote).txtNote.Text = Typed
                 FindButton(f, "OK", "Save", "Add").PerformClick()
@@ -266,6 +271,10 @@ Public Class CustomerTests
         Typed = "Asks for large bills"
         f.mnuAddNote.PerformClick()
         Assert.Equal("Asks for large bills", Scalar("SELECT Note FROM CustomerNotes WHERE CustomerUID = @p0", uid))
+        ' Viewed after the small Add window, the notes open at their own size.
+        Typed = ""
+        f.mnuViewCustomerNotes.PerformClick()
+        Assert.Equal(New Drawing.Size(505, 404), NoteSize)
         f.Close()
 
         Dim again As New MelvaLor.frmCustomers
@@ -279,6 +288,15 @@ Public Class CustomerTests
         Assert.Contains("Asks for large bills", popup.Controls(0).Text)
         again.Close()
         Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
+    Public Sub TheStateTypedNamesTheIDsIssuer()
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Ivy", "Statesman")
+        f.txtCustST.Text = "I"
+        f.txtCustST.Text = "IL"
+        Assert.Equal("State of Illinois", f.cboIssuedBy.Text)
+        f.Close()
     End Sub
 
     <Fact>
@@ -404,6 +422,11 @@ Public Class CustomerTests
         h.mnuChangeConductor.PerformClick()
         Assert.Equal("Hal Historian", Scalar("SELECT Conductor FROM Transactions WHERE TransID = @p0", t.UID))
         Assert.Equal("Hal Historian", h.txtConductor.Text)
+
+        ' A note added from History reaches the transaction.
+        Typed = "Paid in twenties"
+        h.btnAdd.PerformClick()
+        Assert.Contains("PAID IN TWENTIES", Scalar("SELECT Note FROM Transactions WHERE TransID = @p0", t.UID).ToString.ToUpper)
         h.Close()
         Assert.Empty(Program.Errors)
     End Sub

@@ -184,6 +184,27 @@ Public Class DeviceSetupTests
         File.Delete(MelvaLor.mdlMain.BioPluginINIServerPath)
     End Sub
 
+    <Fact>
+    Public Sub TheProgramStartsAfterTheDigitalPersonaReaderIsChosenInSetup()
+        Using setup = OpenSetup()
+            setup.cboBioProvider.SelectedIndex = 2
+            setup.btnOK.PerformClick()
+        End Using
+        ' The setting's own style starts; a fixed style is switched at one start, and the next start runs.
+        For Each style As String In {"freestyle", "fixed", ""}
+            If style <> "" Then MelvaLor.My.MySettings.Default.FormStyle = style
+            Assert.True(MelvaLor.mdlMain.StartUp())
+            Dim main As MelvaLor.frmFastCash = MelvaLor.My.MyProject.Forms.frmFastCash
+            MelvaLor.mdlMain.frmMelvaLor = main
+            main.Show()
+            Application.DoEvents()
+            Assert.Equal(style <> "fixed", main.Visible)
+            MelvaLor.mdlMain.DisableShutdownPrompts = True
+            main.Close()
+        Next
+        Assert.Empty(Program.Errors)
+    End Sub
+
     <DllImport("libc")> Private Shared Function posix_openpt(ByVal flags As Integer) As Integer
     End Function
     <DllImport("libc")> Private Shared Function grantpt(ByVal fd As Integer) As Integer
