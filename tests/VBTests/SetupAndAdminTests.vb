@@ -76,6 +76,36 @@ Public Class SetupAndAdminTests
     End Sub
 
     <Fact>
+    Public Sub AStoreLocationIsAddedAndThenUpdatedFromSetupsButtons()
+        Dim access As Long = NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access
+        Dim before As Integer = New ZaldaLia.Location(MelvaLor.mdlMain.DataObject).GetLocations.Length
+        Program.Errors.Clear()
+        Try
+            ' A store that bought the multiple locations module.
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access Or 64
+            Using setup As New MelvaLor.frmSetup
+                setup.Show()
+                setup.TabControl1.SelectedTab = setup.tbCompany
+                Application.DoEvents()
+                setup.btnAddLocation.PerformClick()
+                setup.txtCompanyName.Text = "Lakeside Branch"
+                setup.txtCity.Text = "Peoria"
+                setup.btnAddLocation.PerformClick()
+                Assert.Equal("Lakeside Branch", setup.txtCompanyName.Text)
+                setup.txtCity.Text = "Riverton"
+                setup.btnUpdateLocation.PerformClick()
+                setup.Close()
+            End Using
+        Finally
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access
+        End Try
+        Assert.Empty(Program.Errors)
+        Dim locations = New ZaldaLia.Location(MelvaLor.mdlMain.DataObject).GetLocations
+        Assert.Equal(before + 1, locations.Length)
+        Assert.Equal("Riverton", locations.Single(Function(l) l.CompanyName = "Lakeside Branch").City)
+    End Sub
+
+    <Fact>
     Public Sub AUserIsAddedChangedAndDeletedOnTheSecurityScreen()
         Dim data = MelvaLor.mdlMain.DataObject
         Using screen As New MelvaLor.frmSecurity
