@@ -213,10 +213,11 @@ Partial Class frmOthers
         Me.btnDelete.BackColor = System.Drawing.Color.White
         Me.btnDelete.Image = CType(resources.GetObject("btnDelete.Image"), System.Drawing.Image)
         Me.btnDelete.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.btnDelete.Location = New System.Drawing.Point(477, 104)
+        Me.btnDelete.Location = New System.Drawing.Point(437, 104)
         Me.btnDelete.Name = "btnDelete"
-        Me.btnDelete.Size = New System.Drawing.Size(24, 23)
+        Me.btnDelete.Size = New System.Drawing.Size(64, 23)
         Me.btnDelete.TabIndex = 6
+        Me.btnDelete.Text = "Delete"
         Me.btnDelete.UseVisualStyleBackColor = False
         '
         'btnUpdate
@@ -227,10 +228,11 @@ Partial Class frmOthers
         Me.btnUpdate.ForeColor = System.Drawing.Color.Orange
         Me.btnUpdate.Image = CType(resources.GetObject("btnUpdate.Image"), System.Drawing.Image)
         Me.btnUpdate.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.btnUpdate.Location = New System.Drawing.Point(445, 104)
+        Me.btnUpdate.Location = New System.Drawing.Point(367, 104)
         Me.btnUpdate.Name = "btnUpdate"
-        Me.btnUpdate.Size = New System.Drawing.Size(24, 23)
+        Me.btnUpdate.Size = New System.Drawing.Size(64, 23)
         Me.btnUpdate.TabIndex = 5
+        Me.btnUpdate.Text = "Update"
         Me.btnUpdate.UseVisualStyleBackColor = False
         '
         'btnAdd
@@ -239,10 +241,11 @@ Partial Class frmOthers
         Me.btnAdd.BackColor = System.Drawing.Color.White
         Me.btnAdd.Image = My.Resources.ImageResource16.plus
         Me.btnAdd.ImeMode = System.Windows.Forms.ImeMode.NoControl
-        Me.btnAdd.Location = New System.Drawing.Point(413, 104)
+        Me.btnAdd.Location = New System.Drawing.Point(297, 104)
         Me.btnAdd.Name = "btnAdd"
-        Me.btnAdd.Size = New System.Drawing.Size(24, 23)
+        Me.btnAdd.Size = New System.Drawing.Size(64, 23)
         Me.btnAdd.TabIndex = 4
+        Me.btnAdd.Text = "Add"
         Me.btnAdd.UseVisualStyleBackColor = False
         '
         'txtItemName
