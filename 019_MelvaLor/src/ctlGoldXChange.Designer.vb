@@ -970,6 +970,8 @@ Partial Class ctlGoldXChange
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.Controls.Add(Me.xlMicroSale)
         Me.Name = "ctlGoldXChange"
+        Me.xlMicroSale.Dock = System.Windows.Forms.DockStyle.Fill
+        Me.xlMicroSale.AutoScroll = True
         Me.xlMicroSale.ResumeLayout(False)
         Me.xlMicroSale.PerformLayout()
         CType(Me.dtDate, System.ComponentModel.ISupportInitialize).EndInit()
