@@ -6,7 +6,7 @@ rc=0
 # The serial ports' stand-in (stubs/serial), so that a port linked to a pseudo-terminal opens under Mono.
 gcc -shared -fPIC -o stubs/serial/modemlines.so stubs/serial/modemlines.c -ldl
 export LD_PRELOAD="$PWD/stubs/serial/modemlines.so"
-program="ProgramTests CheckCashingTests CustomerTests DeviceSetupTests DrawerAndReportTests GoldAndSalesTests LoanTests SetupAndAdminTests"
+program="ProgramTests DatabaseSetupTests CheckCashingTests CustomerTests DeviceSetupTests DrawerAndReportTests GoldAndSalesTests LoanTests SetupAndAdminTests"
 xvfb-run -a dotnet test tests/CSharpTests --no-build || rc=1
 others=""
 for c in $program; do others="$others&FullyQualifiedName!~VBTests.$c."; done

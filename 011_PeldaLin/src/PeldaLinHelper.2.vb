@@ -32,9 +32,16 @@ Partial Public Class PeldaLinHelper
     ''' </summary>
     Public Function ExecuteNonQuery(ByVal connstr As String, ByVal sql As String, ByVal Parameters() As Object) As Boolean
         Try
-            Using cn As DbConnection = NewConnection(connstr), cmd As DbCommand = NewCommand(sql, cn, Parameters)
+            Using cn As DbConnection = NewConnection(connstr)
                 cn.Open()
-                cmd.ExecuteNonQuery()
+                ' On the ODBC route each statement runs by itself: an engine may create or drop a database only
+                ' outside a transaction, which a batch of statements opens.
+                For Each statement As String In If(TypeOf cn Is OdbcConnection, Regex.Split(OdbcSql(sql), ";(?=(?:[^']*'[^']*')*[^']*$)"), New String() {sql})
+                    If statement.Trim = "" Then Continue For
+                    Using cmd As DbCommand = NewCommand(statement, cn, Parameters)
+                        cmd.ExecuteNonQuery()
+                    End Using
+                Next
             End Using
             Return True
         Catch ex As Exception
@@ -98,9 +105,14 @@ Partial Public Class PeldaLinHelper
     ''' <summary>
     ''' What the ODBC engines need of the program's T-SQL, outside its string literals:
     ''' "SELECT TOP n ..." becomes "SELECT ... LIMIT n", [name] becomes name and db..table becomes
-    ''' db.table.
+    ''' db.table. SQL Server's commands become the engine's procedures of the same names (SQL Server's
+    ''' stand-in, stubs/sqlserver/compat.sql): EXEC name args is CALL name(args), DBCC ... is CALL dbcc('...'),
+    ''' RECONFIGURE is CALL reconfigure(), and IF EXISTS(...) DROP DATABASE [x] CREATE DATABASE [x] drops and
+    ''' creates the database by its name as two statements.
     ''' </summary>
     Public Shared Function OdbcSql(ByVal sql As String) As String
+        sql = Regex.Replace(sql, "('(?:[^']|'')*')|\bEXEC(?:UTE)?\s+(\w+)\s*((?:'(?:[^']|'')*'|[^;'])*)|\bDBCC\s+([^;]*)|(?<!CALL\s+)\bRECONFIGURE\b|" & _
+            "IF\s+EXISTS\s*\((?:'(?:[^']|'')*'|[^)'])*\)\s*DROP\s+DATABASE\s+\[([^\]]*)\]\s*CREATE\s+DATABASE\s+\[([^\]]*)\]", AddressOf EngineCommand, RegexOptions.IgnoreCase)
         Dim parts() As String = Regex.Split(sql, "('(?:[^']|'')*')")
         Dim top As String = ""
         For i As Integer = 0 To parts.Length - 1 Step 2
@@ -117,6 +129,14 @@ Partial Public Class PeldaLinHelper
         sql = String.Join("", parts)
         If top <> "" Then sql = sql.TrimEnd() & " LIMIT " & top
         Return sql
+    End Function
+
+    Private Shared Function EngineCommand(ByVal m As Match) As String
+        If m.Groups(2).Success Then Return "CALL " & m.Groups(2).Value & "(" & Regex.Replace(m.Groups(3).Value.TrimEnd, "('(?:[^']|'')*')|@(\w+)\s*=", Function(a) If(a.Groups(1).Success, a.Value, a.Groups(2).Value & " =>")) & ")"
+        If m.Groups(4).Success Then Return "CALL dbcc('" & m.Groups(4).Value.Trim.Replace("'", "''") & "')"
+        If m.Groups(5).Success Then Return "DROP DATABASE IF EXISTS """ & m.Groups(5).Value & """;CREATE DATABASE """ & m.Groups(6).Value & """"
+        If m.Groups(1).Success Then Return m.Value
+        Return "CALL reconfigure()"
     End Function
 
 End Class

@@ -143,8 +143,7 @@ Partial Public Class frmSetup
     End Function
 
     ''' <summary>
-    ''' Enables what the chosen database type uses: SQL Server types take a trusted login and the
-    ''' create/attach tools; ODBC types (Oracle, MySQL, SQLite) take a data source or connection
+    ''' Enables what the chosen database type uses: SQL Server types take a trusted login; ODBC types (Oracle, MySQL, SQLite) take a data source or connection
     ''' string, and a SQLite file can be located. A SQLite file has no port.
     ''' </summary>
     Private Sub SetDBOptions()
@@ -154,7 +153,6 @@ Partial Public Class frmSetup
         btnDBLocate.Enabled = optDBSQLite.Checked
         lblDBPort.Enabled = Not optDBSQLite.Checked
         txtDBPort.Enabled = Not optDBSQLite.Checked
-        grpSQLTools.Enabled = Not bDSN
         If bDSN Then chkUseTrusted.Checked = False
         chkUseTrusted.Enabled = Not bDSN
     End Sub

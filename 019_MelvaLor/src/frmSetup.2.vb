@@ -249,7 +249,7 @@ Partial Public Class frmSetup
                 'connection works so lets pull back the licensed system BumpCode and compare it against what is on the database
                 dbLogin.Database = txtDBName.Text
                 oData.LoginInfo = dbLogin
-                If oData.TestConnection Then
+                If oData.TestConnection AndAlso oData.GetUserTables.Length > 0 Then
                     Dim oLoc As DataSet = oData.ExecuteDataset(oData.GetConnectionString, "SELECT BumpCode FROM Location WHERE Corporate = 1")
                     Dim lngBumpcode As Long = 0
                     ' Only the first corporate row is read. With no corporate row the bump code
@@ -273,9 +273,9 @@ Partial Public Class frmSetup
                     mTempSystemAccess = lngBumpcode
                     Return True
                 End If
-                ' When the server answers but the named database does not, this still returns True
-                ' and marks the connection as checked, with no licence check and no bump code
-                ' stored.
+                ' When the server answers but the named database does not, or holds no tables yet, this
+                ' still returns True and marks the connection as checked, with no licence check and no
+                ' bump code stored.
                 bCheckConnection = False
                 Return True
             Else
@@ -289,8 +289,8 @@ Partial Public Class frmSetup
     End Function
 
     ''' <summary>
-    ''' This is a plain connection test against the named database. It does no licence check and
-    ''' leaves bCheckConnection untouched.
+    ''' This is a plain connection test against the named database, which must hold tables. It
+    ''' does no licence check and leaves bCheckConnection untouched.
     ''' </summary>
     Private Function TestConnection() As Boolean
         Try
@@ -331,7 +331,7 @@ Partial Public Class frmSetup
 
             oData.LoginInfo = dbLogin
             oData.LoginInfo = dbLogin
-            If oData.TestConnection Then
+            If oData.TestConnection AndAlso oData.GetUserTables.Length > 0 Then
                 Return True
             Else
                 Return False

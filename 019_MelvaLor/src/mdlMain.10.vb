@@ -58,8 +58,8 @@ Partial Module mdlMain
     End Function
 
     ''' <summary>
-    ''' Connects with the login of the settings; while there is none, or it fails, the database
-    ''' setup (frmSetup with only its Database page) asks for one.
+    ''' Connects with the login of the settings; while there is none, it fails, or its database has no
+    ''' tables yet, the database setup (frmSetup with only its Database page) asks for one.
     ''' </summary>
     Private Function ConnectToDatabase() As Boolean
         Do
@@ -68,7 +68,7 @@ Partial Module mdlMain
             DataObject = New PeldaLin.PeldaLinHelper
             DataObject.LoginInfo = GetDataLogin()
             DataObject.DataBaseType = DatabaseVersion
-            If (Server <> "" Or ConnectionString <> "") AndAlso DataObject.TestConnection() Then Return True
+            If (Server <> "" Or ConnectionString <> "") AndAlso DataObject.TestConnection() AndAlso DataObject.GetUserTables().Length > 0 Then Return True
 
             Dim setup As New frmSetup
             For Each page As TabPage In setup.TabControl1.TabPages.Cast(Of TabPage).ToArray

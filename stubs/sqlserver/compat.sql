@@ -36,3 +36,37 @@ CREATE OR REPLACE VIEW tables AS
   SELECT name AS table_name, current_database()::citext AS table_schema FROM sysobjects;
 GRANT USAGE ON SCHEMA master TO PUBLIC;
 GRANT SELECT ON sysobjects, master.sysdatabases, tables TO PUBLIC;
+
+-- SQL Server's maintenance commands, as the program's ODBC route hands them on (PeldaLin's OdbcSql turns
+-- EXEC name args into CALL name(args), DBCC ... into CALL dbcc('...') and RECONFIGURE into CALL reconfigure()).
+-- DBCC DBREINDEX (table) rebuilds the table's indexes; DBCC CHECKDB checks every user table (amcheck).
+CREATE EXTENSION IF NOT EXISTS amcheck;
+CREATE OR REPLACE PROCEDURE dbcc(command text) LANGUAGE plpgsql SECURITY DEFINER SET search_path = public AS $$
+DECLARE t regclass;
+BEGIN
+  IF command ~* '^DBREINDEX' THEN
+    EXECUTE format('REINDEX TABLE %I', substring(command from '[("'' ]+([^"'')]+)'));
+  ELSIF command ~* '^CHECKDB' THEN
+    FOR t IN SELECT c.oid FROM pg_class c JOIN pg_namespace n ON n.oid = c.relnamespace WHERE c.relkind = 'r' AND n.nspname = 'public' LOOP
+      IF EXISTS (SELECT 1 FROM verify_heapam(t)) THEN RAISE EXCEPTION 'DBCC CHECKDB: table % is damaged', t; END IF;
+      RAISE LOG 'DBCC CHECKDB: table % checked', t;
+    END LOOP;
+  ELSE
+    RAISE EXCEPTION 'DBCC %: not carried out by SQL Server''s stand-in', command;
+  END IF;
+END$$;
+-- sp_msForEachTable runs its (DBCC) command for each user table, ? standing for the table's name.
+CREATE OR REPLACE PROCEDURE sp_msforeachtable(command1 text) LANGUAGE plpgsql AS $$
+DECLARE t text;
+BEGIN
+  FOR t IN SELECT name FROM sysobjects LOOP
+    CALL dbcc(regexp_replace(replace(command1, '?', t), '^\s*DBCC\s+', '', 'i'));
+  END LOOP;
+END$$;
+-- sp_configure keeps an option's value on the server for every database and login, as the setting
+-- sqlserver.<option> (e.g. SHOW sqlserver.max_server_memory_mb); RECONFIGURE reloads the server's configuration.
+CREATE OR REPLACE PROCEDURE sp_configure(configname text, configvalue integer) LANGUAGE plpgsql SECURITY DEFINER SET search_path = pg_catalog AS $$
+BEGIN
+  EXECUTE format('ALTER ROLE ALL SET sqlserver.%I = %L', trim(both '_' from regexp_replace(lower(configname), '\W+', '_', 'g')), configvalue);
+END$$;
+CREATE OR REPLACE PROCEDURE reconfigure() LANGUAGE sql SECURITY DEFINER AS 'SELECT pg_reload_conf()';

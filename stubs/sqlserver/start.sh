@@ -34,8 +34,10 @@ fi
 
 psql_su() { as_pg "$bin/psql" -h "$dir" -p "$port" -U postgres -v ON_ERROR_STOP=1 -q "$@"; }
 psql_su -d postgres -c "DO \$\$BEGIN IF NOT EXISTS (SELECT 1 FROM pg_roles WHERE rolname = '$user') THEN CREATE ROLE $user LOGIN; END IF; END\$\$;"
-psql_su -d postgres -c "ALTER ROLE $user PASSWORD '$pass'"
-for d in "$db" master; do
+psql_su -d postgres -c "ALTER ROLE $user PASSWORD '$pass' CREATEDB"
+psql_su -d postgres -c "ALTER ROLE $user SET DateStyle = 'ISO, MDY'"
+# template1 gets compat.sql too, so that every database made later (the program's Create Database) has it.
+for d in template1 "$db" master; do
   if [ -z "$(psql_su -d postgres -tAc "SELECT 1 FROM pg_database WHERE datname = '$d'")" ]; then
     psql_su -d postgres -c "CREATE DATABASE \"$d\" OWNER $user"
   fi

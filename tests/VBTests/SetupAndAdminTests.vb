@@ -189,6 +189,24 @@ Public Class SetupAndAdminTests
     End Sub
 
     <Fact>
+    Public Sub TheUtilitiesReIndexCheckAndSetTheServersMemoryOnSQLServersStandIn()
+        Dim data = MelvaLor.mdlMain.DataObject
+        Dim index As String = "SELECT relfilenode FROM pg_class WHERE relname = @p0"
+        Dim before As Object = data.ExecuteScalar(data.GetConnectionString, index, New Object() {"location_pkey"})
+        Program.Errors.Clear()
+        Using a As New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Database Re-Index", DialogResult.OK}, {"Database Repair Tool", DialogResult.OK}, {"Set Max Memory", DialogResult.OK}})
+            Click("mnuReIndexDatabase")
+            Click("mnuDatabaseRepairTool")
+            a.Fill = Sub(f) f.Controls.OfType(Of TextBox).Single.Text = "1536"
+            Click("mnuSetMaxMemory")
+            Assert.Equal({"Database Re-Index", "Database Repair Tool", "Set Max Memory", "Set Max Memory"}, a.Captions)
+        End Using
+        Assert.Empty(Program.Errors)
+        Assert.NotEqual(before, data.ExecuteScalar(data.GetConnectionString, index, New Object() {"location_pkey"}))
+        Assert.Equal("1536", data.ExecuteScalar(data.GetConnectionString, "SHOW sqlserver.max_server_memory_mb"))
+    End Sub
+
+    <Fact>
     Public Sub ARegistrationSerialIsRefusedAndTheDemoStays()
         Dim code As String = MelvaLor.mdlMain.StoreLocation.RegistrationCode
         Using reg As New MelvaLor.frmRegister
@@ -203,4 +221,65 @@ Public Class SetupAndAdminTests
         Assert.True(MelvaLor.mdlMain.IsDEMO)
     End Sub
 
+End Class
+
+''' <summary>
+''' The database setup on a database without tables, through the program's own start: a process of its own, as the
+''' start then goes on to another database (MelvaLorEmpty on the stand-in's server, made here).
+''' </summary>
+Public Class DatabaseSetupTests
+    Implements IClassFixture(Of StartedProgram)
+    Private ReadOnly Program As StartedProgram
+
+    Public Sub New(ByVal program As StartedProgram)
+        Me.Program = program
+    End Sub
+
+    <Fact>
+    Public Sub AStartOnAnEmptyDatabaseOpensTheSetupWhoseCreateDatabaseMakesTheTablesAndTheStartGoesOnToTheLogOn()
+        Dim messages As New List(Of String), captions As List(Of String)
+        Using master As New Data.Odbc.OdbcConnection("DSN=" & CStr(MelvaLor.My.MySettings.Default("Server")) & ";Database=master;UID=melvalor;PWD=melvalor")
+            master.Open()
+            Call New Data.Odbc.OdbcCommand("DROP DATABASE IF EXISTS ""MelvaLorEmpty""", master).ExecuteNonQuery()
+            Call New Data.Odbc.OdbcCommand("CREATE DATABASE ""MelvaLorEmpty""", master).ExecuteNonQuery()
+            MelvaLor.My.MySettings.Default("Database") = "MelvaLorEmpty"
+            MelvaLor.My.MySettings.Default("ConnectionString") = ""
+            ' A new install's first database, as the fixture starts: its demo days are still to come.
+            MelvaLor.My.MySettings.Default("FCVal4") = ""
+            MelvaLor.My.MySettings.Default("FCVal5") = "0"
+            Program.Errors.Clear()
+            ' The setup stays open (None) while its buttons are pressed from its own message loop, so that the boxes
+            ' they open are answered; each box's text is kept.
+            Using a As New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Setup", DialogResult.None}, {"Confirm Create", DialogResult.Yes}})
+                Dim pressed As Boolean, watch As Action(Of Form) = Nothing
+                watch = Sub(f)
+                            a.Fill = watch
+                            Dim text = f.GetType.GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+                            If text IsNot Nothing Then messages.Add(CStr(text.GetValue(f)))
+                            ' Once the setup shows the login of the settings (its Load has run).
+                            If pressed OrElse TypeOf f IsNot MelvaLor.frmSetup OrElse CType(f, MelvaLor.frmSetup).txtDBName.Text <> "MelvaLorEmpty" Then Exit Sub
+                            pressed = True
+                            f.BeginInvoke(New Action(Sub()
+                                                         Dim setup As MelvaLor.frmSetup = CType(f, MelvaLor.frmSetup)
+                                                         setup.btnTestConnection.PerformClick()
+                                                         ' Replacing a database that exists is behind the service code: the empty one goes first.
+                                                         Call New Data.Odbc.OdbcCommand("DROP DATABASE ""MelvaLorEmpty""", master).ExecuteNonQuery()
+                                                         MelvaLor.mdlMain.ApplicationPath = AppDomain.CurrentDomain.BaseDirectory
+                                                         setup.btnCreateDatabase.PerformClick()
+                                                         setup.DialogResult = DialogResult.OK
+                                                     End Sub))
+                        End Sub
+                a.Fill = watch
+                Assert.False(MelvaLor.mdlMain.StartUp())
+                captions = a.Captions
+            End Using
+        End Using
+        Assert.Equal("Database Does Not Exist or Access Is Denied" & vbCrLf & "Please create a new database or check your security settings", messages(0))
+        Assert.Contains("Database created sucessfully", messages)
+        Assert.Equal("Log On", captions.Last)
+        Assert.Equal("MelvaLorEmpty", MelvaLor.mdlMain.Database)
+        Assert.Contains("location", MelvaLor.mdlMain.DataObject.GetUserTables.Select(Function(t) t.ToLower))
+        ' The program's own restart (Application.Restart) can't start a test's process again.
+        Assert.All(Program.Errors, Sub(e) Assert.Contains("Restart", e))
+    End Sub
 End Class
