@@ -143,8 +143,9 @@ Partial Public Class frmSetup
     End Function
 
     ''' <summary>
-    ''' Enables what the chosen database type uses: SQL Server types take a trusted login; ODBC types (Oracle, MySQL, SQLite) take a data source or connection
-    ''' string, and a SQLite file can be located. A SQLite file has no port.
+    ''' Enables what the chosen database type uses: SQL Server types take a trusted login; ODBC types
+    ''' (Oracle, MySQL, SQLite) take a data source or connection string, and a SQLite file can be
+    ''' located. A SQLite file has no port.
     ''' </summary>
     Private Sub SetDBOptions()
         Dim bDSN As Boolean = optDBOracle.Checked Or optDBMySQL.Checked Or optDBSQLite.Checked
