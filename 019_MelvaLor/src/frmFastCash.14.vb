@@ -108,8 +108,10 @@ Partial Public Class frmFastCash
         End Try
     End Sub
 
-    ''' <summary>The file the user's settings are kept in.</summary>
+    ''' <summary>The file the user's settings are kept in (under Mono its settings provider's, which OpenExeConfiguration doesn't name).</summary>
     Private Function ConfigFile() As String
+        Dim mono As Type = GetType(Configuration.LocalFileSettingsProvider).Assembly.GetType("System.Configuration.CustomizableFileSettingsProvider")
+        If mono IsNot Nothing Then Return CStr(mono.GetProperty("UserLocalFullPath", Reflection.BindingFlags.Static Or Reflection.BindingFlags.NonPublic).GetValue(Nothing, Nothing))
         Return Configuration.ConfigurationManager.OpenExeConfiguration(Configuration.ConfigurationUserLevel.PerUserRoamingAndLocal).FilePath
     End Function
 

@@ -215,6 +215,8 @@ Partial Class frmFastCash
         End If
         If MessageBox.Show(owner, TranslateText("Are you sure you want to VOID this transaction?"), TranslateText("Void Transaction?"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2) <> DialogResult.Yes Then Return False
         t.CurrentStatus = ZaldaLia.Transaction.StatusTypes.Void
+        ' A voided check is not deposited: it leaves the Check21 batches still to be sent ("TBD").
+        If t.Check21ID = "TBD" Then t.Check21ID = ""
         t.Update()
 
         Dim net As Object = DataObject.ExecuteScalar(DataObject.GetConnectionString, "SELECT SUM(EntryAmount) FROM DrawerEntries WHERE TransactionID = @p0 AND EntryType = @p1", New Object() {t.UID, CInt(ZaldaLia.Drawer.eEntryType.NewTransaction)})

@@ -133,7 +133,7 @@ Public Class frmProgress
 
                             ' AllDialogs shows the Windows copy dialogs. Cancelling there throws,
                             ' which skips the cleanup and leaves LastBackup unchanged.
-                            My.Computer.FileSystem.CopyFile(Path.Combine(zip.DestinationPath, zip.ArchiveName),
+                            FileIO.FileSystem.CopyFile(Path.Combine(zip.DestinationPath, zip.ArchiveName),
                                                             Path.Combine(DesintationPath, zip.ArchiveName),
                                                             FileIO.UIOption.AllDialogs,
                                                             FileIO.UICancelOption.ThrowException)
@@ -260,7 +260,7 @@ Public Class frmProgress
                             For i = 0 To databasePath.GetUpperBound(0)
                                 ' Each file keeps its own name inside the dated folder. Cancelling
                                 ' the copy dialog throws and leads to the reattach below.
-                                My.Computer.FileSystem.CopyFile(databasePath(i), Path.Combine(BakPath, Path.GetFileName(databasePath(i))), FileIO.UIOption.AllDialogs, FileIO.UICancelOption.ThrowException)
+                                FileIO.FileSystem.CopyFile(databasePath(i), Path.Combine(BakPath, Path.GetFileName(databasePath(i))), FileIO.UIOption.AllDialogs, FileIO.UICancelOption.ThrowException)
                             Next
                         Catch ex As Exception
 

@@ -69,6 +69,8 @@ Partial Module mdlMain
             DataObject.LoginInfo = GetDataLogin()
             DataObject.DataBaseType = DatabaseVersion
             If (Server <> "" Or ConnectionString <> "") AndAlso DataObject.TestConnection() Then Return True
+            ' No login yet: a new install, marked as its first use as an installer leaves it (the ABA import is offered once).
+            If Server = "" And ConnectionString = "" Then SaveDefaults("IsFirstUse", "True")
 
             Dim setup As New frmSetup
             For Each page As TabPage In setup.TabControl1.TabPages.Cast(Of TabPage).ToArray

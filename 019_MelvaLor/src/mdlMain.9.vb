@@ -119,7 +119,7 @@ Partial Module mdlMain
                 frm.btnContinue.Text = TranslateText("Continue")
                 frm.btnDetails.Text = TranslateText("Show Details")
                 If frm.ShowDialog(owner) = DialogResult.Cancel Then bSystemShutDownOnError = True
-                If frm.chkSendError.Visible And frm.chkSendError.Checked Then SendError = True
+                If frm.chkSendError.Checked Then SendError = True
             End If
             If SendError And Not IsNothing(StoreLocation) Then
                 helper.SendErrorToHost(Configuration.ConfigurationManager.AppSettings("ErrServiceURL"), StoreLocation.UID, StoreLocation.AccountNumber, _
@@ -303,12 +303,14 @@ Partial Module mdlMain
     Public Function ServiceCodeVerified(ByVal owner As Form, ByVal Prompt As String) As ServiceCodeResult
         Dim crypt As New NortaVia.NortaViaHelper
         Dim code As Integer = crypt.GetServiceCode()
-        Dim answer As String = InputBox(TranslateText("Service Code") & ": " & code & vbNewLine & vbNewLine & TranslateText(Prompt) & vbNewLine & _
-                                        TranslateText("Enter the answer your representative gives you."), TranslateText("Service Code"))
-        If answer.Trim = "" Then Return ServiceCodeResult.Cancelled
-        If answer.Trim.ToUpper = crypt.CryptServiceCode(code) Then Return ServiceCodeResult.Succeeded
-        MessageBox.Show(owner, TranslateText("The answer is not correct."), TranslateText("Service Code"), MessageBoxButtons.OK, MessageBoxIcon.Error)
-        Return ServiceCodeResult.Failed
+        ' A wrong answer asks again: only the right answer or a cancel ends it.
+        Do
+            Dim answer As String = InputBox(TranslateText("Service Code") & ": " & code & vbNewLine & vbNewLine & TranslateText(Prompt) & vbNewLine & _
+                                            TranslateText("Enter the answer your representative gives you."), TranslateText("Service Code"))
+            If answer.Trim = "" Then Return ServiceCodeResult.Cancelled
+            If answer.Trim.ToUpper = crypt.CryptServiceCode(code) Then Return ServiceCodeResult.Succeeded
+            MessageBox.Show(owner, TranslateText("The answer is not correct."), TranslateText("Service Code"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+        Loop
     End Function
 #End Region
 
