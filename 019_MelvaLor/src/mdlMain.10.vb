@@ -64,13 +64,13 @@ Partial Module mdlMain
     Private Function ConnectToDatabase() As Boolean
         Do
             GetConfigSettings()
+            ' No login yet: a new install, marked as its first use as an installer leaves it (the ABA import is offered once).
+            If Server = "" And ConnectionString = "" Then SaveDefaults("IsFirstUse", "True")
             SetDatabaseTypeVariables()
             DataObject = New PeldaLin.PeldaLinHelper
             DataObject.LoginInfo = GetDataLogin()
             DataObject.DataBaseType = DatabaseVersion
             If (Server <> "" Or ConnectionString <> "") AndAlso DataObject.TestConnection() Then Return True
-            ' No login yet: a new install, marked as its first use as an installer leaves it (the ABA import is offered once).
-            If Server = "" And ConnectionString = "" Then SaveDefaults("IsFirstUse", "True")
 
             Dim setup As New frmSetup
             For Each page As TabPage In setup.TabControl1.TabPages.Cast(Of TabPage).ToArray

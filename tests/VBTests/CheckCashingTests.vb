@@ -472,6 +472,32 @@ Public Class CheckCashingTests
         End Try
     End Sub
 
+    <Fact>
+    Public Sub AVoidedCheckIsLeftOutOfTheCheck21Batch()
+        OpenDrawer()
+        StoreLocation.UseCheck21 = 1
+        StoreLocation.Check21URL = "http://127.0.0.1:" & If(Environment.GetEnvironmentVariable("MELVALOR_WS_PORT"), "18733") & "/"
+        StoreLocation.Check21UserName = "teller"
+        StoreLocation.Check21TestMode = False
+        Try
+            Dim c As ZaldaLia.Customer = NewCustomer("Vera")
+            NewAccount(c, "011000015", "21299")
+            Main.ClearTransaction()
+            Main.Customer = c
+            ScanCheck("T011000015T21299U8802$0000008800$")
+            Main.btnSaveNew.PerformClick()
+            Dim TransID As String = Transactions(c)(0)("TransID").ToString
+            Main.LoadTransactions()
+            Main.lvTransactions.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = TransID).Selected = True
+            Main.ctxMenuVoidTransaction.PerformClick()
+
+            Main.mnuSendC21Transactions.RaiseClick()
+            Assert.Equal("", New ZaldaLia.Transaction(Db).GetTransaction(TransID).Check21ID)
+        Finally
+            StoreLocation.UseCheck21 = 0
+        End Try
+    End Sub
+
     ''' <summary>The fee of the chosen table: a flat fee with its additional charge, and a percentage rounded up or down.</summary>
     <Theory>
     <InlineData("$10", ZaldaLia.Fee.eRound.None, 1.5, 11.5)>

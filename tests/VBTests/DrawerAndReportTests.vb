@@ -119,6 +119,23 @@ Public Class DrawerAndReportTests
     End Sub
 
     <Fact>
+    Public Sub ABackupLandsInTheBackupFolder()
+        Assert.True(Program.Started)
+        Dim folder As String = Path.Combine(Path.GetTempPath, "backup-" & Guid.NewGuid.ToString)
+        Directory.CreateDirectory(folder)
+        MelvaLor.My.MySettings.Default.BackupPath = folder
+        MelvaLor.My.MySettings.Default.BackupType = "0"
+        ' The progress window runs the backup and closes itself.
+        Using New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Progress", DialogResult.None}, {"MelvaLor Backup Progress" & Space(255), DialogResult.None}})
+            Main.mnuBackup.RaiseClick()
+        End Using
+        Dim day As String = MelvaLor.mdlMain.GetToday().ToString("MMddyyyy")
+        Assert.True(File.Exists(Path.Combine(folder, day, day & ".tcb")))
+        Assert.Empty(Program.Errors)
+        Directory.Delete(folder, True)
+    End Sub
+
+    <Fact>
     Public Sub TheExportPanelWritesTheChosenTablesAndTheTransactionsOfTheDates()
         Assert.True(Program.Started)
         Dim day As Date = Today.AddDays(-40)

@@ -177,6 +177,57 @@ Public Class SetupAndAdminTests
     End Sub
 
     <Fact>
+    Public Sub ATickedSendErrorReachesTheErrorService()
+        Main()
+        ' The program's setting names the error service: here a free port that the test answers on.
+        Dim free As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        free.Start()
+        Dim url As String = "http://127.0.0.1:" & CType(free.LocalEndpoint, Net.IPEndPoint).Port & "/"
+        free.Stop()
+        Dim settings = Configuration.ConfigurationManager.AppSettings
+        GetType(Specialized.NameObjectCollectionBase).GetProperty("IsReadOnly", BindingFlags.Instance Or BindingFlags.NonPublic).SetValue(settings, False)
+        settings("ErrServiceURL") = url & "ErrService.asmx"
+        Using service As New Net.HttpListener
+            service.Prefixes.Add(url)
+            service.Start()
+            Dim received = service.GetContextAsync()
+            Using a As New Answers(Program, New Dictionary(Of String, DialogResult))
+                a.Fill = Sub(f) CType(f, MelvaLor.frmNewError).chkSendError.Checked = True
+                Click("mnuGenerateError")
+            End Using
+            Program.Errors.Clear()
+            Assert.True(received.Wait(10000))
+            Assert.Contains("This is a test error.", New StreamReader(received.Result.Request.InputStream).ReadToEnd)
+            received.Result.Response.Close()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub AWrongServiceCodeIsAskedAgainAndClearsNoData()
+        Dim data = MelvaLor.mdlMain.DataObject
+        Call New ZaldaLia.Customer(data) With {.FirstName = "Kept", .LastName = "Customer"}.AddNew()
+        Dim count As Object = data.ExecuteScalar(data.GetConnectionString, "SELECT COUNT(*) FROM Customers", New Object() {})
+        Using setup As New MelvaLor.frmSetup
+            setup.Show()
+            setup.TabControl1.SelectedTab = setup.tbDatabase
+            Application.DoEvents()
+            setup.btnTestConnection.PerformClick()
+            setup.grpSQLTools.Enabled = True   ' the SQL tools, which the setup offers on SQL Server's route
+            Using a As New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Confirm Data Delete", DialogResult.Yes}, {"Confirm Delete", DialogResult.Yes}, {"Service Code", DialogResult.OK}})
+                ' The first service code box gets a wrong answer, the one after it none (a cancel).
+                Dim wrong As Action(Of Form) = Nothing
+                wrong = Sub(f) If f.Text = "Service Code" Then f.Controls.OfType(Of TextBox).First.Text = "WRONG" Else a.Fill = wrong
+                a.Fill = wrong
+                setup.btnClearDatabase.PerformClick()
+                Assert.Equal(3, a.Captions.Where(Function(c) c = "Service Code").Count)
+                Assert.Equal("Delete Data", a.Captions.Last)
+            End Using
+            setup.Close()
+        End Using
+        Assert.Equal(CInt(count), CInt(data.ExecuteScalar(data.GetConnectionString, "SELECT COUNT(*) FROM Customers", New Object() {})))
+    End Sub
+
+    <Fact>
     Public Sub WorkingOfflineTakesTheProgramOffTheInternet()
         Main()
         MelvaLor.mdlMain.WorkingOffline = False
