@@ -41,6 +41,8 @@ Partial Module mdlMain
         BioServer = My.Settings.BioServer
         BioPort = CInt(Val(My.Settings.BioPort))
 
+        ' A new install is marked as its first use, as an installer leaves it (the ABA import is offered once).
+        If GetDefaults("IsFirstUse") = "" Then SaveDefaults("IsFirstUse", "True")
         If Not ConnectToDatabase() Then Return False
         If Not LoadStore() Then Return False
         If Not CheckLicence() Then Return False
@@ -64,8 +66,6 @@ Partial Module mdlMain
     Private Function ConnectToDatabase() As Boolean
         Do
             GetConfigSettings()
-            ' No login yet: a new install, marked as its first use as an installer leaves it (the ABA import is offered once).
-            If Server = "" And ConnectionString = "" Then SaveDefaults("IsFirstUse", "True")
             SetDatabaseTypeVariables()
             DataObject = New PeldaLin.PeldaLinHelper
             DataObject.LoginInfo = GetDataLogin()

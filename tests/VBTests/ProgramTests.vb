@@ -36,6 +36,8 @@ Public Class StartedProgram
             .Item("ShowTips") = "False"
         End With
         source.Close()
+        ' The bank import that a new install offers at its first use has been answered (the registry outlives the run).
+        MelvaLor.mdlMain.SaveDefaults("IsFirstUse", "False")
         Application.SetUnhandledExceptionMode(UnhandledExceptionMode.ThrowException)
         Watchdog.Start()
         Started = MelvaLor.mdlMain.StartUp()
