@@ -45,6 +45,8 @@ Partial Module mdlMain
         BioServer = My.Settings.BioServer
         BioPort = CInt(Val(My.Settings.BioPort))
 
+        ' A new install is marked as its first use, as an installer leaves it (the ABA import is offered once).
+        If GetDefaults("IsFirstUse") = "" Then SaveDefaults("IsFirstUse", "True")
         If Not ConnectToDatabase() Then Return False
         If Not LoadStore() Then Return False
         If Not CheckLicence() Then Return False
