@@ -4,6 +4,7 @@
 using System;
 using System.ComponentModel;
 using System.Drawing;
+using System.Reflection;
 using System.Windows.Forms;
 using DevComponents.DotNetBar;
 
@@ -220,6 +221,7 @@ namespace DevComponents.Editors.DateTimeAdv
             }
         }
 
+        // The base picker always shows a custom format: a change of its Format makes a new window, which loses the focus.
         void ShowEmpty()
         {
             base.Format = DateTimePickerFormat.Custom;
@@ -229,8 +231,7 @@ namespace DevComponents.Editors.DateTimeAdv
         void ShowValue()
         {
             if (empty) { ShowEmpty(); return; }
-            base.Format = custom ? DateTimePickerFormat.Custom : DateTimePickerFormat.Short;
-            base.CustomFormat = format;
+            base.CustomFormat = custom ? format : System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
         }
 
         void Fill()
@@ -243,6 +244,26 @@ namespace DevComponents.Editors.DateTimeAdv
         protected override void OnValueChanged(EventArgs e) { Fill(); base.OnValueChanged(e); }
         protected override void OnCloseUp(EventArgs e) { Fill(); base.OnCloseUp(e); }
         protected override void OnKeyDown(KeyEventArgs e) { if (e.KeyCode != Keys.Tab) Fill(); base.OnKeyDown(e); }
+
+        // Mono's picker types only into a field picked by the mouse or arrow keys, and stays on a full one. As in the real
+        // control, a digit with no field picked goes into the first, and a full field, or "/" after part of one, moves on.
+        static readonly BindingFlags hidden = BindingFlags.Instance | BindingFlags.NonPublic;
+        static readonly MethodInfo selectedPart = typeof(DateTimePicker).GetMethod("GetSelectedPartIndex", hidden);
+        static readonly MethodInfo selectNextPart = typeof(DateTimePicker).GetMethod("SelectNextPart", hidden);
+        static readonly MethodInfo selectPreviousPart = typeof(DateTimePicker).GetMethod("SelectPreviousPart", hidden);
+        static readonly FieldInfo editingPart = typeof(DateTimePicker).GetField("editing_part_index", hidden);
+
+        protected override void OnKeyPress(KeyPressEventArgs e)
+        {
+            bool digit = char.IsDigit(e.KeyChar);
+            if (digit && (int)selectedPart.Invoke(this, null) < 0) selectNextPart.Invoke(this, null);
+            int part = (int)selectedPart.Invoke(this, null);
+            base.OnKeyPress(e);
+            bool pending = (int)editingPart.GetValue(this) >= 0;
+            if (digit ? pending : e.KeyChar != '/' || !pending) return;
+            selectNextPart.Invoke(this, null);
+            if ((int)selectedPart.Invoke(this, null) < part) selectPreviousPart.Invoke(this, null);
+        }
 
         public void BeginInit() { }
         public void EndInit() { }
