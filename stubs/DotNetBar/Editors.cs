@@ -221,7 +221,8 @@ namespace DevComponents.Editors.DateTimeAdv
             }
         }
 
-        // The base picker always shows a custom format: a change of its Format makes a new window, which loses the focus.
+        // The base picker always shows a custom format (a change of its Format makes a new window, which loses the focus),
+        // and is drawn again, as a change of its custom format doesn't.
         void ShowEmpty()
         {
             base.Format = DateTimePickerFormat.Custom;
@@ -230,8 +231,9 @@ namespace DevComponents.Editors.DateTimeAdv
 
         void ShowValue()
         {
-            if (empty) { ShowEmpty(); return; }
-            base.CustomFormat = custom ? format : System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
+            if (empty) ShowEmpty();
+            else base.CustomFormat = custom ? format : System.Globalization.CultureInfo.CurrentCulture.DateTimeFormat.ShortDatePattern;
+            Invalidate();
         }
 
         void Fill()

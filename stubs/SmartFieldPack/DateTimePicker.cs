@@ -80,12 +80,14 @@ namespace VisualHint.SmartFieldPackEditor.DateTimePack
             }
         }
 
-        // The base picker always shows a custom format: a change of its Format makes a new window, which loses the focus.
+        // The base picker always shows a custom format (a change of its Format makes a new window, which loses the focus),
+        // and is drawn again, as a change of its custom format doesn't.
         void Show()
         {
             DateTimeFormatInfo info = CultureInfo.CurrentCulture.DateTimeFormat;
             base.Format = DateTimePickerFormat.Custom;
             base.CustomFormat = empty ? " " : format == DateTimePickerFormat.Custom ? customFormat : format == DateTimePickerFormat.Short ? info.ShortDatePattern : info.LongDatePattern;
+            Invalidate();
         }
 
         void Fill()
