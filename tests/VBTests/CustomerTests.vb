@@ -184,6 +184,20 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub ADateOfBirthTypedIntoTheBoxIsSavedAsTyped()
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Dora", "Typedate")
+        f.dtDOB.Focus()
+        For Each digit As Char In "03151980"
+            Raise(f.dtDOB, "OnKeyDown", New KeyEventArgs(Keys.D0 + CInt(Char.GetNumericValue(digit))))
+            Raise(f.dtDOB, "OnKeyPress", New KeyPressEventArgs(digit))
+        Next
+        f.btnApply.PerformClick()
+        Assert.Equal(New Date(1980, 3, 15), CDate(Scalar("SELECT DOB FROM Customers WHERE CustomerID = @p0", f.Customer.UID)))
+        f.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub ACustomerIsDeletedAndUndeleted()
         Dim f As MelvaLor.frmCustomers = SavedCustomer("Delia", "Gonewell")
         Dim uid As String = f.Customer.UID
