@@ -164,8 +164,6 @@ Public Class CheckCashingTests
     <Fact>
     Public Sub SaveAndPrintCashesTheCheckIntoTheDrawerAndPrintsTheReceipt()
         OpenDrawer()
-        Dim folder As String = If(Configuration.ConfigurationManager.AppSettings("ReportOutputFolder"), "")
-        If folder = "" Then folder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         Dim before As Date = Now.AddSeconds(-1)
         Dim c As ZaldaLia.Customer = NewCustomer("Paula")
         EnterCheck(c, "5150", "200")
@@ -181,9 +179,8 @@ Public Class CheckCashingTests
         Assert.Equal(-198.0, CDbl(entries(0)("EntryAmount")))
         Assert.Contains(rows(0)("TransID").ToString, Main.lvTransactions.Items.Cast(Of ListViewItem).Select(Function(i) CStr(i.Tag)))
         Assert.Null(Main.Customer)
-        Dim receipt As FileInfo = New DirectoryInfo(folder).GetFiles("Check Cashing Receipt*.pdf").Where(Function(f) f.LastWriteTime >= before).OrderBy(Function(f) f.LastWriteTime).LastOrDefault
-        Assert.NotNull(receipt)
-        Dim text As String = File.ReadAllText(receipt.FullName)
+        Dim text As String = PrintedSince(before)
+        Assert.Contains("Check Cashing Receipt", text)
         Assert.Contains("TransID: " & rows(0)("TransID").ToString, text)
         Assert.Empty(Program.Errors)
     End Sub
@@ -288,8 +285,6 @@ Public Class CheckCashingTests
     <Fact>
     Public Sub AReceiptIsPrintedAgainFromTodaysList()
         OpenDrawer()
-        Dim folder As String = If(Configuration.ConfigurationManager.AppSettings("ReportOutputFolder"), "")
-        If folder = "" Then folder = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
         Dim c As ZaldaLia.Customer = NewCustomer("Rita")
         EnterCheck(c, "31", "80")
         Main.btnSaveNew.PerformClick()
@@ -297,9 +292,7 @@ Public Class CheckCashingTests
         Dim before As Date = Now.AddSeconds(-1)
         Main.lvTransactions.Items.Cast(Of ListViewItem).First(Function(i) CStr(i.Tag) = TransID).Selected = True
         Main.ctxMenuPrintReceipt.PerformClick()
-        Dim receipt As FileInfo = New DirectoryInfo(folder).GetFiles("Check Cashing Receipt*.pdf").Where(Function(f) f.LastWriteTime >= before).OrderBy(Function(f) f.LastWriteTime).LastOrDefault
-        Assert.NotNull(receipt)
-        Assert.Contains("TransID: " & TransID, File.ReadAllText(receipt.FullName))
+        Assert.Contains("TransID: " & TransID, PrintedSince(before))
     End Sub
 
     <Fact>

@@ -153,14 +153,18 @@ Public Class DeviceSetupTests
             setup.cboCashDrawer.SelectedItem = "Direct (through receipt printer)"
             Assert.True(setup.txtPopCodes.Visible)
             setup.txtPopCodes.Text = "27,112,0,25,250"
-            ' No printer is installed here: the one the spooler's stand-in prints to is offered.
-            setup.cboReceiptPrinter.Items.Add("Receipt")
-            setup.cboReceiptPrinter.SelectedItem = "Receipt"
+            ' The machine's printer (stubs/printer).
+            setup.cboReceiptPrinter.SelectedItem = "PDF"
             setup.btnOK.PerformClick()
             Assert.Equal(DialogResult.OK, setup.DialogResult)
         End Using
+        Assert.Equal("PDF", MelvaLor.My.MySettings.Default.ReceiptPrinter)
+        Using again = OpenSetup()
+            Assert.Equal("PDF", again.cboReceiptPrinter.Text)
+            again.Close()
+        End Using
         MelvaLor.My.MyProject.Forms.frmFastCash.mnuOpenCashDrawer.RaiseClick()
-        Assert.Equal(New Byte() {27, 112, 0, 25, 250}, File.ReadAllBytes(Path.Combine(folder, "printers", "Receipt.prn")))
+        Assert.Equal(New Byte() {27, 112, 0, 25, 250}, File.ReadAllBytes(Path.Combine(folder, "printers", "PDF.prn")))
         Assert.Empty(Program.Errors)
     End Sub
 

@@ -199,8 +199,7 @@ Public Class PrintTests
     Public Sub AReportIsPrintedWithItsParametersAndSelection()
         Dim folder = Path.Combine(Path.GetTempPath, "reports-" & Guid.NewGuid.ToString("N"))
         Directory.CreateDirectory(folder)
-        Dim output = Environment.GetFolderPath(Environment.SpecialFolder.MyDocuments)
-        Dim before = If(Directory.Exists(output), Directory.GetFiles(output, "Drawer Report *.pdf"), New String() {})
+        Dim before As Date = Now.AddSeconds(-1)
         Try
             File.WriteAllText(Path.Combine(folder, "Drawer Report.rpt"), "Title=Drawer Report" & vbLf & "Parameters=StartDate,Teller,PrintDetails")
             Dim helper As New TCPrint.TCPrintHelper
@@ -210,12 +209,10 @@ Public Class PrintTests
             helper.PrintDetails = False
             helper.PrintReport(True, {"StartDate", "Teller"}, {"3/7/2024", "maria"})
 
-            Dim printed = Directory.GetFiles(output, "Drawer Report *.pdf").Except(before).Single
-            Dim pdf = Text.Encoding.GetEncoding(28591).GetString(File.ReadAllBytes(printed))
-            File.Delete(printed)
-            Assert.Contains("(Teller: maria)", pdf)
-            Assert.Contains("(PrintDetails: False)", pdf)
-            Assert.Contains("(Selection: {Drawer.UID} = '7')", pdf)
+            Dim printed = PrintedSince(before)
+            Assert.Contains("Teller: maria", printed)
+            Assert.Contains("PrintDetails: False", printed)
+            Assert.Contains("Selection: {Drawer.UID} = '7'", printed)
         Finally
             Directory.Delete(folder, True)
         End Try

@@ -122,6 +122,32 @@ Friend Class Answers
     End Sub
 End Class
 
+''' <summary>
+''' What the machine's printer (stubs/printer, CUPS' PDF printer) printed: it writes each job as a PDF to ~/PDF, read
+''' here with Ghostscript once CUPS holds no job.
+''' </summary>
+Friend Module PrinterOutput
+    ''' <summary>The text of the last job printed since the time given; "" when none was.</summary>
+    Friend Function PrintedSince(ByVal before As Date) As String
+        For i As Integer = 1 To 150
+            If Run("lpstat", "-o") = "" Then Exit For
+            Threading.Thread.Sleep(200)
+        Next
+        Dim folder As New IO.DirectoryInfo(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"))
+        Dim printed As IO.FileInfo = If(folder.Exists, folder.GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= before).OrderBy(Function(f) f.LastWriteTime).LastOrDefault, Nothing)
+        If printed Is Nothing Then Return ""
+        Return Run("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & printed.FullName & """")
+    End Function
+
+    Private Function Run(ByVal program As String, ByVal arguments As String) As String
+        Using p As Process = Process.Start(New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+            Dim output As String = p.StandardOutput.ReadToEnd
+            p.WaitForExit()
+            Return output
+        End Using
+    End Function
+End Module
+
 Public Class ProgramTests
     Implements IClassFixture(Of StartedProgram)
     Private ReadOnly Program As StartedProgram
