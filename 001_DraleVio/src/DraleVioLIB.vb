@@ -212,7 +212,8 @@ Public Class NorveRia
 
                 bytesToSend = ConvertStringToByteArray(strValue)
                 tcpS.Send(bytesToSend, bytesToSend.Length, SocketFlags.None)
-
+                ' The reply is awaited: with nothing received yet the reads below would take an empty reply.
+                tcpS.Poll(-1, SelectMode.SelectRead)
                 i = tcpS.Receive(bytesRec, 0, tcpS.Available, SocketFlags.None)
 
 
@@ -278,6 +279,7 @@ Public Class NorveRia
 
                 bytesToSend = ConvertStringToByteArray(strToSend)
                 tcpS.Send(bytesToSend, 0, bytesToSend.Length, SocketFlags.None)
+                tcpS.Poll(-1, SelectMode.SelectRead)
                 i = tcpS.Receive(bytesRerc, 0, tcpS.Available, SocketFlags.None)
 
                 While tcpS.Poll(100, SelectMode.SelectRead)
