@@ -4,7 +4,6 @@
 using System;
 using System.ComponentModel;
 using System.Drawing;
-using System.Reflection;
 using System.Windows.Forms;
 using DevComponents.DotNetBar;
 
@@ -247,25 +246,7 @@ namespace DevComponents.Editors.DateTimeAdv
         protected override void OnCloseUp(EventArgs e) { Fill(); base.OnCloseUp(e); }
         protected override void OnKeyDown(KeyEventArgs e) { if (e.KeyCode != Keys.Tab) Fill(); base.OnKeyDown(e); }
 
-        // Mono's picker types only into a field picked by the mouse or arrow keys, and stays on a full one. As in the real
-        // control, a digit with no field picked goes into the first, and a full field, or "/" after part of one, moves on.
-        static readonly BindingFlags hidden = BindingFlags.Instance | BindingFlags.NonPublic;
-        static readonly MethodInfo selectedPart = typeof(DateTimePicker).GetMethod("GetSelectedPartIndex", hidden);
-        static readonly MethodInfo selectNextPart = typeof(DateTimePicker).GetMethod("SelectNextPart", hidden);
-        static readonly MethodInfo selectPreviousPart = typeof(DateTimePicker).GetMethod("SelectPreviousPart", hidden);
-        static readonly FieldInfo editingPart = typeof(DateTimePicker).GetField("editing_part_index", hidden);
-
-        protected override void OnKeyPress(KeyPressEventArgs e)
-        {
-            bool digit = char.IsDigit(e.KeyChar);
-            if (digit && (int)selectedPart.Invoke(this, null) < 0) selectNextPart.Invoke(this, null);
-            int part = (int)selectedPart.Invoke(this, null);
-            base.OnKeyPress(e);
-            bool pending = (int)editingPart.GetValue(this) >= 0;
-            if (digit ? pending : e.KeyChar != '/' || !pending) return;
-            selectNextPart.Invoke(this, null);
-            if ((int)selectedPart.Invoke(this, null) < part) selectPreviousPart.Invoke(this, null);
-        }
+        protected override void OnKeyPress(KeyPressEventArgs e) { DateTyping.KeyPress(this, e, k => base.OnKeyPress(k)); }
 
         public void BeginInit() { }
         public void EndInit() { }
