@@ -242,7 +242,6 @@ Public Class SetupAndAdminTests
             setup.TabControl1.SelectedTab = setup.tbDatabase
             Application.DoEvents()
             setup.btnTestConnection.PerformClick()
-            setup.grpSQLTools.Enabled = True   ' the SQL tools, which the setup offers on SQL Server's route
             Using a As New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Confirm Data Delete", DialogResult.Yes}, {"Confirm Delete", DialogResult.Yes}, {"Service Code", DialogResult.OK}})
                 ' The first service code box gets a wrong answer, the one after it none (a cancel).
                 Dim wrong As Action(Of Form) = Nothing
