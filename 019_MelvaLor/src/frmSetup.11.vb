@@ -221,7 +221,8 @@ Partial Public Class frmSetup
 
     ''' <summary>
     ''' Writes the Company tab to the shown location (Update) or to a new one; "My Location" makes
-    ''' it this computer's location. Returns False when the store name is missing or the save failed.
+    ''' it this computer's location, and the running store keeps the bump code the Bump Codes tab
+    ''' gave it. Returns False when the store name is missing or the save failed.
     ''' </summary>
     Private Function SaveLocation(ByVal Update As Boolean) As Boolean
         Try
@@ -269,6 +270,7 @@ Partial Public Class frmSetup
                 .Check21URL = txtCheck21URL.Text
                 .Check21UserName = txtCheck21UserID.Text
                 .Check21Password = txtCheck21Password.Text
+                If Not IsNothing(StoreLocation) AndAlso StoreLocation.UID = .UID Then .BumpCode = StoreLocation.BumpCode
                 If Update Then .Update() Else .AddNew()
             End With
             CurrentLocation = loc

@@ -257,6 +257,46 @@ Public Class SetupAndAdminTests
     End Sub
 
     <Fact>
+    Public Sub ModulesAddedByBumpCodeStayThroughSetupsOKAndApplyAndCombine()
+        Dim access As Long = NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access
+        Dim store As ZaldaLia.Location = MelvaLor.mdlMain.StoreLocation, bump As Long = store.BumpCode
+        Dim saved = Function() New ZaldaLia.Location(MelvaLor.mdlMain.DataObject).GetLocation(store.UID).BumpCode
+        ' The representative's answer to the number the service code box shows.
+        Dim answer As Action(Of Form) = Sub(f) f.Controls.OfType(Of TextBox).First.Text = New NortaVia.NortaViaHelper().CryptServiceCode(CInt(Text.RegularExpressions.Regex.Match(f.Controls.OfType(Of Label).First.Text, "\d+").Value))
+        Program.Errors.Clear()
+        Try
+            Using a As New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Service Code", DialogResult.OK}, {"Install Modules", DialogResult.Yes}, {"Restart Required", DialogResult.OK}})
+                ' Multiple Store Locations, then OK; Gold, then Apply.
+                For Each code As Long In {64, 32768}
+                    Using setup As New MelvaLor.frmSetup
+                        setup.Show()
+                        setup.TabControl1.SelectedTab = setup.tbBumpCodes
+                        Application.DoEvents()
+                        ' A new store's required details, which OK and Apply check first.
+                        setup.txtCompanyName.Text = "Harbor Check Cashing"
+                        setup.txtCity.Text = "Springfield"
+                        setup.txtST.Text = "IL"
+                        setup.txtZip.Text = "62701"
+                        setup.txtOwner1.Text = "Ann Owner"
+                        a.Fill = answer
+                        setup.txtBumpCode.Text = code.ToString
+                        setup.btnAddBumpCode.PerformClick()
+                        If code = 64 Then setup.btnOK.PerformClick() : Assert.Equal(access + 64, saved()) Else setup.btnApply.PerformClick()
+                        setup.Close()
+                    End Using
+                Next
+                Assert.Equal({"Service Code", "Install Modules", "Restart Required", "Service Code", "Install Modules", "Restart Required"}, a.Captions)
+            End Using
+            Assert.Empty(Program.Errors)
+            Assert.Equal(access + 64 + 32768, saved())
+        Finally
+            NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access
+            MelvaLor.mdlMain.StoreLocation.BumpCode = bump
+            MelvaLor.mdlMain.StoreLocation.Update()
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub WorkingOfflineTakesTheProgramOffTheInternet()
         Main()
         MelvaLor.mdlMain.WorkingOffline = False
