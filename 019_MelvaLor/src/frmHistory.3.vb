@@ -131,6 +131,25 @@ Partial Public Class frmHistory
         End Try
     End Sub
 
+    ''' <summary>Flags the selected transaction Pending, Good or Bad, then shows the history again. A void one stays void.</summary>
+    Private Sub mnuFlag_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFlagPending.Click, mnuFlagGood.Click, mnuFlagBad.Click
+        Try
+            If lvHistory.SelectedItems.Count = 0 OrElse IsNothing(lvHistory.SelectedItems(0).Tag) Then Exit Sub
+            If lvHistory.SelectedItems(0).Tag.ToString.Contains("[CheckRecord]") Then Exit Sub
+            Dim t As ZaldaLia.Transaction = New ZaldaLia.Transaction(DataObject).GetTransaction(lvHistory.SelectedItems(0).Tag.ToString)
+            If IsNothing(t) Then Exit Sub
+            If t.CurrentStatus = ZaldaLia.Transaction.StatusTypes.Void Then
+                MessageBox.Show(Me, TranslateText("This transaction has already been voided."), TranslateText("Invalid Procedure"), MessageBoxButtons.OK, MessageBoxIcon.Error)
+                Exit Sub
+            End If
+            t.CurrentStatus = If(sender Is mnuFlagBad, ZaldaLia.Transaction.StatusTypes.Bad, If(sender Is mnuFlagGood, ZaldaLia.Transaction.StatusTypes.Good, ZaldaLia.Transaction.StatusTypes.Pending))
+            t.Update()
+            GetHistoryByCustomer(UID)
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+    End Sub
+
     Private Sub mnuGetCheck21Status_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuGetCheck21Status.Click
         Try
             If lvHistory.SelectedItems.Count = 0 OrElse IsNothing(lvHistory.SelectedItems(0).Tag) Then Exit Sub

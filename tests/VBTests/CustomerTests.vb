@@ -524,6 +524,43 @@ Public Class CustomerTests
     End Sub
 
     <Fact>
+    Public Sub HistoryFlagsTheSelectedCheckGoodBadAndPendingButNotAVoidedOne()
+        Dim customer As ZaldaLia.Customer = New ZaldaLia.Customer(Data).GetCustomer(SavedCustomer("Flora", "Flagg").Customer.UID)
+        Dim trans As New List(Of ZaldaLia.Transaction)
+        For Each no As Integer In New Integer() {4713, 4714}
+            Dim chk As New ZaldaLia.Check(Data) With {.CheckNo = no, .TransDate = Now, .TransAmount = 80, .TotalAmount = 78, .CheckType = "Payroll"}
+            chk.AddNew()
+            Dim t As New ZaldaLia.Transaction(Data) With {.Customer = customer, .Check = chk, .TransDate = Now.AddMinutes(no - 4714)}
+            t.AddNew()
+            trans.Add(t)
+        Next
+
+        Dim h As New MelvaLor.frmHistory
+        h.GetHistoryByCustomer(customer.UID)
+        h.Show()
+        ' The newest, 4714, is listed first; each flag shows the history again.
+        Dim flags() As ToolStripMenuItem = {h.mnuFlagGood, h.mnuFlagBad, h.mnuFlagPending}
+        Dim shown() As String = {"Good", "Bad", "Pending"}
+        Dim statuses() As Integer = {50, 5, 0}
+        For i As Integer = 0 To 2
+            h.lvHistory.Items(1).Selected = True
+            flags(i).PerformClick()
+            Assert.Equal(statuses(i), CInt(Scalar("SELECT CurrentStatus FROM Transactions WHERE TransID = @p0", trans(0).UID)))
+            Assert.Equal(shown(i), h.lvHistory.Items(1).SubItems(5).Text)
+        Next
+
+        ' A voided check keeps its status.
+        h.lvHistory.Items(0).Selected = True
+        h.mnuVoidTransaction.PerformClick()
+        h.lvHistory.Items(0).Selected = True
+        h.mnuFlagGood.PerformClick()
+        Assert.Equal(99, CInt(Scalar("SELECT CurrentStatus FROM Transactions WHERE TransID = @p0", trans(1).UID)))
+        Assert.Contains("Invalid Procedure", Messages)
+        h.Close()
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub AnIDScanSwipeAndFingerprintAreSavedAndRemoved()
         Dim folder As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices")
         IO.Directory.CreateDirectory(folder)
