@@ -98,7 +98,7 @@ Partial Class frmCheckViewer
         Me.MinimizeBox = False
         Me.Name = "frmCheckViewer"
         Me.ShowInTaskbar = False
-        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterParent
+        Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "Check Image"
         CType(Me.picCheckS1, System.ComponentModel.ISupportInitialize).EndInit()
         CType(Me.picCheckS2, System.ComponentModel.ISupportInitialize).EndInit()
