@@ -95,7 +95,7 @@ Partial Public Class frmLoanCustomers
         Customer.DOB = txtCustDOB.Text
         Customer.SSN = txtCustSSN.Text
         Customer.Sex = CType(Math.Max(txtCustSex.SelectedIndex, 0), Customer.Sexes)
-        If IsValidDate(txtCustIDExpirationDate.Value) Then Customer.DLExpireDate = txtCustIDExpirationDate.Value
+        If IsValidDate(txtCustIDExpirationDate.Value) Then Customer.DLExpireDate = txtCustIDExpirationDate.Value.ToString("MM/yyyy")
         Customer.IssuedBy = txtCustIDIssuedBy.Text
         Customer.IDType = txtCustIDType.Text
         Customer.HomeOwnership = If(optCustOwn.Checked, Customer.HomeOwnerships.Own, Customer.HomeOwnerships.Rent)

@@ -255,7 +255,7 @@ Partial Class frmLoanCustomers
         Me.txtCustIDExpirationDate.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.txtCustIDExpirationDate.ButtonDropDown.Shortcut = DevComponents.DotNetBar.eShortcut.AltDown
         Me.txtCustIDExpirationDate.ButtonDropDown.Visible = True
-        Me.txtCustIDExpirationDate.CustomFormat = "dd/yyyy"
+        Me.txtCustIDExpirationDate.CustomFormat = "MM/yyyy"
         Me.txtCustIDExpirationDate.Format = DevComponents.Editors.eDateTimePickerFormat.Custom
         Me.txtCustIDExpirationDate.IsPopupCalendarOpen = False
         Me.txtCustIDExpirationDate.Location = New System.Drawing.Point(541, 296)

@@ -102,7 +102,7 @@ Partial Class frmLoanCustomers
         Me.txtCoIDExpirationDate.BackgroundStyle.CornerType = DevComponents.DotNetBar.eCornerType.Square
         Me.txtCoIDExpirationDate.ButtonDropDown.Shortcut = DevComponents.DotNetBar.eShortcut.AltDown
         Me.txtCoIDExpirationDate.ButtonDropDown.Visible = True
-        Me.txtCoIDExpirationDate.CustomFormat = "dd/yyyy"
+        Me.txtCoIDExpirationDate.CustomFormat = "MM/yyyy"
         Me.txtCoIDExpirationDate.Format = DevComponents.Editors.eDateTimePickerFormat.Custom
         Me.txtCoIDExpirationDate.IsPopupCalendarOpen = False
         Me.txtCoIDExpirationDate.Location = New System.Drawing.Point(541, 296)
