@@ -15,6 +15,7 @@ Public Class ctlLoan
         dtDate.Value = Today()
 
         cboLoanNumber.Items.Clear()
+        CurrentLoan = Nothing
 
         txtLoanPayment.Text = "$0.00"
         txtLatePayment.Text = "$0.00"
