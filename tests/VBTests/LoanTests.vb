@@ -83,6 +83,16 @@ Public Class LoanTests
         Return w
     End Function
 
+    ''' <summary>Types the keys into a date box as a clerk does.</summary>
+    Private Shared Sub TypeInto(ByVal box As Control, ByVal typed As String)
+        Dim hidden As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic
+        box.Focus()
+        For Each key As Char In typed
+            box.GetType.GetMethod("OnKeyDown", hidden).Invoke(box, New Object() {New KeyEventArgs(If(key = "/"c, Keys.Divide, Keys.D0 + CInt(Char.GetNumericValue(key))))})
+            box.GetType.GetMethod("OnKeyPress", hidden).Invoke(box, New Object() {New KeyPressEventArgs(key)})
+        Next
+    End Sub
+
     Private Shared Function FinishButton(ByVal parent As Control) As Button
         For Each c As Control In parent.Controls
             If TypeOf c Is Button AndAlso c.Text = "Finish" Then Return CType(c, Button)
@@ -122,6 +132,35 @@ Public Class LoanTests
         Assert.Same(w.wpLoanDetails, w.Wizard1.SelectedPage)
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Customers WHERE CustomerLast IN ('Listedman', 'Nonumber')")))
         Assert.Equal(0, CInt(Scalar("SELECT COUNT(*) FROM Loan WHERE LoanNumber = 'L-2001'")))
+    End Sub
+
+    <Fact>
+    Public Sub ATypedIDExpiryIsSavedAsItsMonthAndYearAndShownAgain()
+        Dim w As MelvaLor.frmLoanWizard = FilledWizard("Ida", "Expiring", "L-4001")
+        w.Wizard1.SelectedPage = w.wpCustomer
+        TypeInto(w.txtCustIDExpirationDate, "09/2029")
+        w.Wizard1.SelectedPage = w.wpSummary
+        FinishButton(w.Wizard1).PerformClick()
+        Application.DoEvents()
+        Dim uid As String = CStr(Scalar("SELECT CustomerID FROM Customers WHERE CustomerLast = 'Expiring'"))
+        Dim saved As Date = CDate(New ZaldaLia.Customer(Data).GetCustomer(uid).DLExpireDate)
+        Assert.Equal(New Integer() {9, 2029}, New Integer() {saved.Month, saved.Year})
+
+        ' Loan Customer Management shows it, and keeps another typed into its box as month and year.
+        Dim f As New MelvaLor.frmLoanCustomers
+        f.Show()
+        f.SetCustomer(uid)
+        Assert.Equal("09/2029", f.txtCustIDExpirationDate.Text)
+        TypeInto(f.txtCustIDExpirationDate, "06/2031")
+        f.btnApply.PerformClick()
+        f.Dispose()
+        Assert.Equal("06/2031", New ZaldaLia.Customer(Data).GetCustomer(uid).DLExpireDate)
+        f = New MelvaLor.frmLoanCustomers
+        f.Show()
+        f.SetCustomer(uid)
+        Assert.Equal("06/2031", f.txtCustIDExpirationDate.Text)
+        f.Dispose()
+        Assert.Empty(Program.Errors)
     End Sub
 
     <Fact>
@@ -212,6 +251,13 @@ Public Class LoanTests
             Assert.Equal("", panel.txtFirstName.Text)
             Assert.Equal(105.0.ToString("C2"), Main.TextBox14.Text)
             Assert.Equal("Collected Today:", Main.Label56.Text)
+
+            ' The cleared panel has no loan: a payment typed into it is refused and writes no invoice.
+            panel.txtLoanPayment.Text = "5"
+            panel.cboPaymentType.SelectedIndex = 0
+            panel.btnSaveNew.PerformClick()
+            Assert.Contains("No Loan Selected", Messages)
+            Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Invoices WHERE Description = 'LOAN PAYMENT -- LOAN NO: L-3001'")))
         Finally
             NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access
             Main.SetScreenSecurity()
