@@ -21,6 +21,7 @@ using System.Configuration;
 using System.Data;
 using System.Data.Odbc;
 using System.Drawing;
+using System.Drawing.Drawing2D;
 using System.Drawing.Printing;
 using System.IO;
 using System.Linq;
@@ -435,10 +436,17 @@ namespace CrystalDecisions.CrystalReports.Engine
             PrintDocument doc = new PrintDocument { DocumentName = Title };
             doc.DefaultPageSettings.Landscape = landscape;
             Font font = new Font(FontFamily.GenericMonospace, 9f);
+            string widest = lines.OrderByDescending(l => l.Length).FirstOrDefault() ?? "";
             int next = 0, page = 0;
             doc.BeginPrint += (s, e) => { next = 0; page = 0; };
             doc.PrintPage += (s, e) =>
             {
+                // Mono's printer draws a unit as a point, not as the hundredth of an inch that the page's bounds are in.
+                if (Type.GetType("Mono.Runtime") != null) e.Graphics.Transform = new Matrix(0.72f, 0, 0, 0.72f, 0, 0);
+                // The report's widest line fits between the margins: the font shrinks (in the steps its glyphs take) as it must.
+                float wide;
+                while ((wide = e.Graphics.MeasureString(widest, font).Width) > e.MarginBounds.Width)
+                { font.Dispose(); font = new Font(FontFamily.GenericMonospace, font.Size * e.MarginBounds.Width / wide); }
                 float height = font.GetHeight(e.Graphics);
                 int perPage = Math.Max((int)(e.MarginBounds.Height / height), 1);
                 while (true)

@@ -182,6 +182,7 @@ Public Class CheckCashingTests
         Dim text As String = PrintedSince(before)
         Assert.Contains("Check Cashing Receipt", text)
         Assert.Contains("TransID: " & rows(0)("TransID").ToString, text)
+        Assert.Contains("198.00", text)                     ' paid, the receipt line's last column
         Assert.Empty(Program.Errors)
     End Sub
 
