@@ -129,7 +129,7 @@ Public Class CheckCashingTests
 
     Private Sub OpenDrawer()
         If DrawerID <> "" AndAlso New ZaldaLia.Drawer(Db).GetDrawer(DrawerID) IsNot Nothing Then Exit Sub
-        Dim d As New ZaldaLia.Drawer(Db) With {.LocationID = StoreLocation.UID, .UserID = UserSecurity.UserName, .CurrentFunds = 1000}
+        Dim d As New ZaldaLia.Drawer(Db) With {.LocationID = StoreLocation.UID, .UserID = UserSecurity.UID, .CurrentFunds = 1000}
         DrawerID = d.CreateDrawer()
     End Sub
 
