@@ -436,7 +436,8 @@ namespace CrystalDecisions.CrystalReports.Engine
             PrintDocument doc = new PrintDocument { DocumentName = Title };
             doc.DefaultPageSettings.Landscape = landscape;
             Font font = new Font(FontFamily.GenericMonospace, 9f);
-            string widest = lines.OrderByDescending(l => l.Length).FirstOrDefault() ?? "";
+            // The widest line but the selection, which grows with each record picked (a deposit slip's checks) and may run off.
+            string widest = lines.Where(l => !l.StartsWith("Selection: ")).OrderByDescending(l => l.Length).FirstOrDefault() ?? "";
             int next = 0, page = 0;
             doc.BeginPrint += (s, e) => { next = 0; page = 0; };
             doc.PrintPage += (s, e) =>
