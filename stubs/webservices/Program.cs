@@ -11,7 +11,7 @@
 //   GET /files/<name> hands a file over; a meeting ID is made for each meeting request;
 // - error reports are accepted and discarded;
 // - Check21 batches (the processor's XML, posted to the store's Check21 URL) are accepted check by
-//   check and their status answered from what was received.
+//   check and their status answered from what was received; a customer's company sent in that XML is accepted too.
 // Usage: mono WebServices.exe [port] [data folder]. On start it points the program's RenewURL
 // registry override (HKLM\SOFTWARE\CyviNia\MelvaLor\Configuration) at itself.
 using System;
@@ -121,20 +121,21 @@ namespace WebServices
 
         // The payment processor's XML interface (TCProcessor), used here for Check21: each check of a
         // batch is a payment request carrying the batch ID, which is accepted and counted; a status
-        // request answers what the batch holds, an unknown batch fails.
+        // request answers what the batch holds, an unknown batch fails. A customer's company (its
+        // CheckDetails beside the Authentication, with no Request) is accepted as a payment is.
         static readonly Dictionary<string, List<decimal>> Batches = new Dictionary<string, List<decimal>>();
 
         static XElement Processor(XElement request)
         {
             var auth = request.Element("Authentication");
             var req = request.Element("Request");
-            string id = (string)req.Attribute("id") ?? "";
+            string id = (string)req?.Attribute("id") ?? "";
             Func<string, string, XElement> failed = (status, message) =>
                 new XElement("TransactionResponse", new XElement("Response", new XAttribute("id", id), new XAttribute("status", status), message));
             if (auth == null || string.IsNullOrEmpty((string)auth.Attribute("username")))
                 return failed("failed", "Authentication failed: no user name");
-            string command = (string)req.Attribute("command") ?? "";
-            string batch = (string)req.Descendants("TransactionID").FirstOrDefault()?.Attribute("value") ?? id;
+            string command = (string)req?.Attribute("command") ?? "";
+            string batch = (string)req?.Descendants("TransactionID").FirstOrDefault()?.Attribute("value") ?? id;
             lock (Batches)
             {
                 if (command == "status")
@@ -144,11 +145,15 @@ namespace WebServices
                     return new XElement("TransactionResponse", new XElement("Response", new XAttribute("id", id), new XAttribute("status", "successful"),
                         new XElement("Status", new XAttribute("value", "Received: " + checks.Count + " check(s), " + checks.Sum().ToString("0.00")))));
                 }
-                var details = req.Descendants("CheckDetails").FirstOrDefault();
-                if (command != "payment" || details == null) return failed("error", "Unsupported request: " + command);
+                var details = request.Descendants("CheckDetails").FirstOrDefault();
+                bool company = req == null && details?.Attribute("company") != null;
+                if ((command != "payment" && !company) || details == null) return failed("error", "Unsupported request: " + command);
                 if (string.IsNullOrEmpty((string)details.Attribute("routing")) || string.IsNullOrEmpty((string)details.Attribute("account")))
                     return new XElement("TransactionResponse", new XElement("Response", new XAttribute("id", id), new XAttribute("status", "successful"),
                         new XElement("TransactionID", new XAttribute("value", batch), new XAttribute("status", "failed"), "The check has no routing or account number")));
+                if (company)
+                    return new XElement("TransactionResponse", new XElement("Response", new XAttribute("id", id), new XAttribute("status", "successful"),
+                        new XElement("TransactionID", new XAttribute("value", batch), new XAttribute("status", "accepted"), "Company " + (string)details.Attribute("company") + " saved")));
                 if (!Batches.ContainsKey(batch)) Batches[batch] = new List<decimal>();
                 decimal amount;
                 decimal.TryParse((string)req.Descendants("Payment").FirstOrDefault()?.Attribute("amount"), System.Globalization.NumberStyles.Number, System.Globalization.CultureInfo.InvariantCulture, out amount);
