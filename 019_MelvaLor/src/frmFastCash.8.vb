@@ -618,8 +618,8 @@ Partial Public Class frmFastCash
             Case ViewState.Hidden, ViewState.Visible
                 mnuImportABABanks.Visible = State = ViewState.Visible
             Case Else
-                ' The import needs the bank list file (aba.xml) in the data folder.
-                mnuImportABABanks.Enabled = State = ViewState.Enabled AndAlso Not ImportingABA AndAlso IO.File.Exists(IO.Path.Combine(CommonDataPath, "aba.xml"))
+                ' The import needs the bank list file (aba.xml) that ships beside the program.
+                mnuImportABABanks.Enabled = State = ViewState.Enabled AndAlso Not ImportingABA AndAlso IO.File.Exists(IO.Path.Combine(ApplicationPath, "aba.xml"))
         End Select
     End Sub
 
@@ -632,7 +632,7 @@ Partial Public Class frmFastCash
         Try
             Me.Invoke(New InvokeDelegate(Sub() ImportABAMenu(ViewState.Disabled)))
             Dim ds As New DataSet
-            ds.ReadXml(IO.Path.Combine(CommonDataPath, "aba.xml"))
+            ds.ReadXml(IO.Path.Combine(ApplicationPath, "aba.xml"))
             Dim rows As DataRowCollection = ds.Tables(0).Rows
             Dim known As New HashSet(Of String)
             For Each b As ZaldaLia.Bank In New ZaldaLia.Bank(DataObject).Find

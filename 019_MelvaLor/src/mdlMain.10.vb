@@ -20,9 +20,7 @@ Partial Module mdlMain
         ApplicationPath = Application.StartupPath
         CommonDataPath = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CyviNia", "MelvaLor")
         Directory.CreateDirectory(CommonDataPath)
-        ' The bank list (aba.xml) that ships beside the program is read from the data folder.
-        If Not File.Exists(Path.Combine(CommonDataPath, "aba.xml")) And File.Exists(Path.Combine(ApplicationPath, "aba.xml")) Then File.Copy(Path.Combine(ApplicationPath, "aba.xml"), Path.Combine(CommonDataPath, "aba.xml"))
-        ' So is the ID verification page's template, read from CheckGuard's data folder.
+        ' The ID verification page's template, which ships beside the program, is read from CheckGuard's data folder.
         Dim checkGuardPath As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.CommonApplicationData), "CyviNia", "CheckGuard")
         Directory.CreateDirectory(checkGuardPath)
         If Not File.Exists(Path.Combine(checkGuardPath, "idverifytemplate.htm")) And File.Exists(Path.Combine(ApplicationPath, "idverifytemplate.htm")) Then File.Copy(Path.Combine(ApplicationPath, "idverifytemplate.htm"), Path.Combine(checkGuardPath, "idverifytemplate.htm"))

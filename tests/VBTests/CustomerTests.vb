@@ -700,10 +700,9 @@ Public Class CustomerTests
     End Sub
     <Fact>
     Public Sub LeavingTheRoutingNumberFillsTheBankFromTheABAList()
-        ' The bank list shipped with the program, imported from the main window's menu. The start copies it from the
-        ' program's folder, which under the test host is not the one it starts from.
-        Dim shipped As String = IO.Path.Combine(MelvaLor.mdlMain.CommonDataPath, "aba.xml")
-        If Not IO.File.Exists(shipped) Then IO.File.Copy(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "aba.xml"), shipped)
+        ' The bank list shipped beside the program, imported from the main window's menu; under the test host the
+        ' program's folder is not the one it starts from.
+        MelvaLor.mdlMain.ApplicationPath = AppDomain.CurrentDomain.BaseDirectory
         Dim main As MelvaLor.frmFastCash = MelvaLor.My.MyProject.Forms.frmFastCash
         If Not main.Visible Then main.Show()
         CType(GetType(MelvaLor.frmFastCash).GetProperty("mnuImportABABanks", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(main), DevComponents.DotNetBar.ButtonItem).RaiseClick()

@@ -145,22 +145,43 @@ Public Class SetupAndAdminTests
     End Sub
 
     <Fact>
-    Public Sub TheABABankListIsImportedIntoBanks()
+    Public Sub TheShippedABABankListIsImportedIntoBanksAfterACustomersCompanyIsSentToCheckGuard()
         Main()
-        Dim aba As String = Path.Combine(MelvaLor.mdlMain.CommonDataPath, "aba.xml")
-        Dim shipped As String = If(File.Exists(aba), File.ReadAllText(aba), Nothing)
-        File.WriteAllText(aba,
-            "<Banks><Bank><RoutingNo>011000015</RoutingNo><BankName>FEDERAL RESERVE BANK</BankName><City>BOSTON</City><State>MA</State></Bank>" &
-            "<Bank><RoutingNo>021000021</RoutingNo><BankName>HARBOR TRUST</BankName><City>NEW YORK</City><State>NY</State></Bank></Banks>")
+        ' The program's folder, where the bank list ships, which under the test host is not the one it starts from.
+        MelvaLor.mdlMain.ApplicationPath = AppDomain.CurrentDomain.BaseDirectory
+        ' A customer with a company and bank saved online with CheckGuard on, whose company request is written to the
+        ' data folder's aba.xml.
+        Dim store As ZaldaLia.Location = MelvaLor.mdlMain.StoreLocation
+        store.UseCheckGuard = True
+        store.ServiceURL = If(Environment.GetEnvironmentVariable("MELVALOR_WS_URL"), "http://127.0.0.1:18733/") & "checkguard.asmx"
+        MelvaLor.mdlMain.InetConnected = True
+        Try
+            Dim f As New MelvaLor.frmCustomers
+            f.Show()
+            Application.DoEvents()
+            f.txtCustFirst.Text = "Mona"
+            f.txtCustLast.Text = "Morrow"
+            f.txtCompanyName.Text = "MORROW FLORAL LLC"
+            f.txtBankRoutingNo.Text = "999888666"
+            f.txtBankName.Text = "MORROW COUNTY BANK"
+            f.txtCompanyAccountNo.Text = "4400123"
+            f.btnApply.PerformClick()
+            f.Close()
+        Finally
+            store.UseCheckGuard = False
+        End Try
+        Assert.Empty(Program.Errors)
+
+        Dim db As PeldaLin.PeldaLinHelper = MelvaLor.mdlMain.DataObject
+        db.ExecuteNonQuery(db.GetConnectionString, "DELETE FROM Banks", New Object() {})
         Click("mnuImportABABanks")
         Dim until As Date = Now.AddSeconds(30)
-        Do While New ZaldaLia.Bank(MelvaLor.mdlMain.DataObject).Find.Length < 2 And Now < until
+        Do While New ZaldaLia.Bank(db).Find.Length < 2 And Now < until
             Application.DoEvents()
             Threading.Thread.Sleep(50)
         Loop
-        If shipped IsNot Nothing Then File.WriteAllText(aba, shipped) Else File.Delete(aba)
-        Dim banks = New ZaldaLia.Bank(MelvaLor.mdlMain.DataObject).Find
-        Assert.Contains(banks, Function(b) b.RoutingNo = "021000021" And b.BankName = "HARBOR TRUST")
+        Dim banks = New ZaldaLia.Bank(db).Find
+        Assert.Contains(banks, Function(b) b.RoutingNo = "999888760" And b.BankName = "SECOND EXAMPLE SAVINGS")
         Assert.Equal(2, banks.Length)
     End Sub
 
