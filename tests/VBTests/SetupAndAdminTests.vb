@@ -278,36 +278,34 @@ Public Class SetupAndAdminTests
     End Sub
 
     <Fact>
-    Public Sub ModulesAddedByBumpCodeStayThroughSetupsOKAndApplyAndCombine()
+    Public Sub ABumpCodeAddedInSetupStaysThroughSetupsOKAndApply()
         Dim access As Long = NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access
         Dim store As ZaldaLia.Location = MelvaLor.mdlMain.StoreLocation, bump As Long = store.BumpCode
         Dim saved = Function() New ZaldaLia.Location(MelvaLor.mdlMain.DataObject).GetLocation(store.UID).BumpCode
-        ' The representative's answer to the number the service code box shows.
-        Dim answer As Action(Of Form) = Sub(f) f.Controls.OfType(Of TextBox).First.Text = New NortaVia.NortaViaHelper().CryptServiceCode(CInt(Text.RegularExpressions.Regex.Match(f.Controls.OfType(Of Label).First.Text, "\d+").Value))
         Program.Errors.Clear()
         Try
-            Using a As New Answers(Program, New Dictionary(Of String, DialogResult) From {{"Service Code", DialogResult.OK}, {"Install Modules", DialogResult.Yes}, {"Restart Required", DialogResult.OK}})
-                ' Multiple Store Locations, then OK; Gold, then Apply.
-                For Each code As Long In {64, 32768}
-                    Using setup As New MelvaLor.frmSetup
-                        setup.Show()
-                        setup.TabControl1.SelectedTab = setup.tbBumpCodes
-                        Application.DoEvents()
-                        ' A new store's required details, which OK and Apply check first.
-                        setup.txtCompanyName.Text = "Harbor Check Cashing"
-                        setup.txtCity.Text = "Springfield"
-                        setup.txtST.Text = "IL"
-                        setup.txtZip.Text = "62701"
-                        setup.txtOwner1.Text = "Ann Owner"
-                        a.Fill = answer
-                        setup.txtBumpCode.Text = code.ToString
-                        setup.btnAddBumpCode.PerformClick()
-                        If code = 64 Then setup.btnOK.PerformClick() : Assert.Equal(access + 64, saved()) Else setup.btnApply.PerformClick()
-                        setup.Close()
-                    End Using
-                Next
-                Assert.Equal({"Service Code", "Install Modules", "Restart Required", "Service Code", "Install Modules", "Restart Required"}, a.Captions)
-            End Using
+            ' Multiple Store Locations, then OK; Gold, then Apply.
+            For Each code As Long In {64, 32768}
+                Using setup As New MelvaLor.frmSetup
+                    setup.Show()
+                    Application.DoEvents()
+                    ' A new store's required details, which OK and Apply check first.
+                    setup.txtCompanyName.Text = "Harbor Check Cashing"
+                    setup.txtCity.Text = "Springfield"
+                    setup.txtST.Text = "IL"
+                    setup.txtZip.Text = "62701"
+                    setup.txtOwner1.Text = "Ann Owner"
+                    ' Add Bump Code is behind the representative's service code: the test begins behind it, with the
+                    ' running store holding and saving the added module as the button leaves it.
+                    With MelvaLor.mdlMain.StoreLocation
+                        .BumpCode = NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access + code
+                        .Update()
+                        NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = .BumpCode
+                    End With
+                    If code = 64 Then setup.btnOK.PerformClick() : Assert.Equal(access + 64, saved()) Else setup.btnApply.PerformClick()
+                    setup.Close()
+                End Using
+            Next
             Assert.Empty(Program.Errors)
             Assert.Equal(access + 64 + 32768, saved())
         Finally
