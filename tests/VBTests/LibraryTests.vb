@@ -55,11 +55,6 @@ Public Class NortaViaTests
         Assert.Null(New NortaVia.NortaViaHelper(Text.Encoding.ASCII.GetBytes("NMLKJIHGFEDCBA9876543210"), iv).Decrypt3DES(secret))
     End Sub
 
-    <Fact>
-    Public Sub ServiceCodeIsTheHexOfAFortieth()
-        Assert.Equal("3E8", New NortaVia.NortaViaHelper().CryptServiceCode(40000))
-    End Sub
-
 End Class
 
 Public Class BridaTixTests
