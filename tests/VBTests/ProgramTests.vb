@@ -126,7 +126,7 @@ End Class
 
 ''' <summary>
 ''' What the machine's printer (stubs/printer, CUPS' PDF printer) printed: it writes each job as a PDF to ~/PDF, read
-''' here with Ghostscript once CUPS holds no job.
+''' here with poppler's pdftotext once CUPS holds no job, its ligatures (the font's fi, ff, ffi) as plain letters.
 ''' </summary>
 Friend Module PrinterOutput
     ''' <summary>The text of the last job printed since the time given; "" when none was.</summary>
@@ -138,11 +138,11 @@ Friend Module PrinterOutput
         Dim folder As New IO.DirectoryInfo(IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF"))
         Dim printed As IO.FileInfo = If(folder.Exists, folder.GetFiles("*.pdf").Where(Function(f) f.LastWriteTime >= before).OrderBy(Function(f) f.LastWriteTime).LastOrDefault, Nothing)
         If printed Is Nothing Then Return ""
-        Return Run("gs", "-q -dNOPAUSE -dBATCH -sDEVICE=txtwrite -sOutputFile=- """ & printed.FullName & """")
+        Return Run("pdftotext", "-layout """ & printed.FullName & """ -").Normalize(Text.NormalizationForm.FormKC)
     End Function
 
     Private Function Run(ByVal program As String, ByVal arguments As String) As String
-        Using p As Process = Process.Start(New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Using p As Process = Process.Start(New ProcessStartInfo(program, arguments) With {.UseShellExecute = False, .RedirectStandardOutput = True, .StandardOutputEncoding = Text.Encoding.UTF8})
             Dim output As String = p.StandardOutput.ReadToEnd
             p.WaitForExit()
             Return output
