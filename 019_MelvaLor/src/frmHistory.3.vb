@@ -67,13 +67,18 @@ Partial Public Class frmHistory
         H1.Enabled = False
     End Sub
 
+    ''' <summary>The transaction selected in the list; Nothing for none, or for a check record.</summary>
+    Private Function SelectedTransaction() As ZaldaLia.Transaction
+        If lvHistory.SelectedItems.Count = 0 OrElse IsNothing(lvHistory.SelectedItems(0).Tag) Then Return Nothing
+        If lvHistory.SelectedItems(0).Tag.ToString.Contains("[CheckRecord]") Then Return Nothing
+        Return New ZaldaLia.Transaction(DataObject).GetTransaction(lvHistory.SelectedItems(0).Tag.ToString)
+    End Function
+
     ''' <summary>Shows the selected transaction: its check, images, and notes (H1 pages through them, newest last).</summary>
     Private Sub lvHistory_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles lvHistory.SelectedIndexChanged
         Try
             ClearDetails()
-            If lvHistory.SelectedItems.Count = 0 OrElse IsNothing(lvHistory.SelectedItems(0).Tag) Then Exit Sub
-            If lvHistory.SelectedItems(0).Tag.ToString.Contains("[CheckRecord]") Then Exit Sub
-            Dim t As ZaldaLia.Transaction = New ZaldaLia.Transaction(DataObject).GetTransaction(lvHistory.SelectedItems(0).Tag.ToString)
+            Dim t As ZaldaLia.Transaction = SelectedTransaction()
             If IsNothing(t) Then Exit Sub
             txtCheckNo.Text = CStr(t.Check.CheckNo)
             txtDate.Text = t.TransDate.ToString
@@ -134,9 +139,7 @@ Partial Public Class frmHistory
     ''' <summary>Flags the selected transaction Pending, Good or Bad, then shows the history again. A void one stays void.</summary>
     Private Sub mnuFlag_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFlagPending.Click, mnuFlagGood.Click, mnuFlagBad.Click
         Try
-            If lvHistory.SelectedItems.Count = 0 OrElse IsNothing(lvHistory.SelectedItems(0).Tag) Then Exit Sub
-            If lvHistory.SelectedItems(0).Tag.ToString.Contains("[CheckRecord]") Then Exit Sub
-            Dim t As ZaldaLia.Transaction = New ZaldaLia.Transaction(DataObject).GetTransaction(lvHistory.SelectedItems(0).Tag.ToString)
+            Dim t As ZaldaLia.Transaction = SelectedTransaction()
             If IsNothing(t) Then Exit Sub
             If t.CurrentStatus = ZaldaLia.Transaction.StatusTypes.Void Then
                 MessageBox.Show(Me, TranslateText("This transaction has already been voided."), TranslateText("Invalid Procedure"), MessageBoxButtons.OK, MessageBoxIcon.Error)
