@@ -39,7 +39,7 @@ Public Class DeviceSetupTests
         MelvaLor.My.MySettings.Default.Save()
     End Sub
 
-    Private Shared Function OpenSetup() As MelvaLor.frmSetup
+    Friend Shared Function OpenSetup() As MelvaLor.frmSetup
         Dim setup As New MelvaLor.frmSetup
         setup.Show()
         Application.DoEvents()

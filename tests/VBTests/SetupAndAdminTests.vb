@@ -34,14 +34,7 @@ Public Class SetupAndAdminTests
     <Fact>
     Public Sub StoreAndSystemOptionsAreSavedAndReadBack()
         Program.Errors.Clear()
-        Using setup As New MelvaLor.frmSetup
-            setup.Show()
-            Application.DoEvents()
-            setup.txtCompanyName.Text = "Harbor Check Cashing"
-            setup.txtCity.Text = "Springfield"
-            setup.txtST.Text = "IL"
-            setup.txtZip.Text = "62701"
-            setup.txtOwner1.Text = "Ann Owner"
+        Using setup = DeviceSetupTests.OpenSetup()
             setup.txtCTRMin.Text = "12345"
             setup.chkWarnSequential.Checked = True
             setup.btnOK.PerformClick()
@@ -286,15 +279,7 @@ Public Class SetupAndAdminTests
         Try
             ' Multiple Store Locations, then OK; Gold, then Apply.
             For Each code As Long In {64, 32768}
-                Using setup As New MelvaLor.frmSetup
-                    setup.Show()
-                    Application.DoEvents()
-                    ' A new store's required details, which OK and Apply check first.
-                    setup.txtCompanyName.Text = "Harbor Check Cashing"
-                    setup.txtCity.Text = "Springfield"
-                    setup.txtST.Text = "IL"
-                    setup.txtZip.Text = "62701"
-                    setup.txtOwner1.Text = "Ann Owner"
+                Using setup = DeviceSetupTests.OpenSetup()
                     ' Add Bump Code is behind the representative's service code: the test begins behind it, with the
                     ' running store holding and saving the added module as the button leaves it.
                     With MelvaLor.mdlMain.StoreLocation
