@@ -144,8 +144,18 @@ Public Class CheckCashingTests
         Return maker
     End Function
 
-    ''' <summary>Puts a check in the scanner (its MICR line and both sides) and presses Scan Check.</summary>
-    Private Sub ScanCheck(ByVal MICR As String)
+    ''' <summary>The store sends its Check21 batches to the web services' stand-in.</summary>
+    Private Sub UseCheck21()
+        StoreLocation.UseCheck21 = 1
+        StoreLocation.Check21URL = "http://127.0.0.1:" & If(Environment.GetEnvironmentVariable("MELVALOR_WS_PORT"), "18733") & "/"
+        StoreLocation.Check21UserName = "teller"
+        StoreLocation.Check21TestMode = False
+    End Sub
+
+    ''' <summary>Puts the customer on a cleared screen and a check in the scanner (its MICR line and both sides), and presses Scan Check.</summary>
+    Private Sub ScanCheck(ByVal c As ZaldaLia.Customer, ByVal MICR As String)
+        Main.ClearTransaction()
+        Main.Customer = c
         Dim folder As String = Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "devices")
         Directory.CreateDirectory(folder)
         File.WriteAllText(Path.Combine(folder, "micr.txt"), MICR)
@@ -374,9 +384,7 @@ Public Class CheckCashingTests
     Public Sub AScannedCheckFillsTheScreenWithTheMakerOfTheAccount()
         Dim c As ZaldaLia.Customer = NewCustomer("Sam")
         Dim maker As ZaldaLia.Company = NewAccount(c, "011000015", "55120")
-        Main.ClearTransaction()
-        Main.Customer = c
-        ScanCheck("T011000015T55120U4101$0000012345$")
+        ScanCheck(c, "T011000015T55120U4101$0000012345$")
         Assert.Equal("4101", Main.txtCheckNo.Text)
         Assert.Equal(123.45.ToString("C2"), Main.txtCheckAmount.Text)
         Assert.Equal(maker.UID, Main.Company.UID)
@@ -438,9 +446,7 @@ Public Class CheckCashingTests
         OpenDrawer()
         Dim c As ZaldaLia.Customer = NewCustomer("Betty")
         NewAccount(c, "026009593", "90910")
-        Main.ClearTransaction()
-        Main.Customer = c
-        ScanCheck("T026009593T90910U7301$0000020000$")
+        ScanCheck(c, "T026009593T90910U7301$0000020000$")
         Main.btnSaveNew.PerformClick()
         Assert.Equal(1, Transactions(c).Count)
         Fill = Sub(f)
@@ -463,17 +469,11 @@ Public Class CheckCashingTests
     <Fact>
     Public Sub TheCheck21BatchIsSentAndItsStatusRead()
         OpenDrawer()
-        Dim port As String = If(Environment.GetEnvironmentVariable("MELVALOR_WS_PORT"), "18733")
-        StoreLocation.UseCheck21 = 1
-        StoreLocation.Check21URL = "http://127.0.0.1:" & port & "/"
-        StoreLocation.Check21UserName = "teller"
-        StoreLocation.Check21TestMode = False
+        UseCheck21()
         Try
             Dim c As ZaldaLia.Customer = NewCustomer("Carla")
             NewAccount(c, "011000015", "21210")
-            Main.ClearTransaction()
-            Main.Customer = c
-            ScanCheck("T011000015T21210U8801$0000030000$")
+            ScanCheck(c, "T011000015T21210U8801$0000030000$")
             Main.btnSaveNew.PerformClick()
             Dim TransID As String = Transactions(c)(0)("TransID").ToString
             Assert.Equal("TBD", New ZaldaLia.Transaction(Db).GetTransaction(TransID).Check21ID)
@@ -495,16 +495,11 @@ Public Class CheckCashingTests
     <Fact>
     Public Sub AVoidedCheckIsLeftOutOfTheCheck21Batch()
         OpenDrawer()
-        StoreLocation.UseCheck21 = 1
-        StoreLocation.Check21URL = "http://127.0.0.1:" & If(Environment.GetEnvironmentVariable("MELVALOR_WS_PORT"), "18733") & "/"
-        StoreLocation.Check21UserName = "teller"
-        StoreLocation.Check21TestMode = False
+        UseCheck21()
         Try
             Dim c As ZaldaLia.Customer = NewCustomer("Vera")
             NewAccount(c, "011000015", "21299")
-            Main.ClearTransaction()
-            Main.Customer = c
-            ScanCheck("T011000015T21299U8802$0000008800$")
+            ScanCheck(c, "T011000015T21299U8802$0000008800$")
             Main.btnSaveNew.PerformClick()
             Dim TransID As String = Transactions(c)(0)("TransID").ToString
             Main.LoadTransactions()
