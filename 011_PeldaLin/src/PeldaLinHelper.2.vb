@@ -38,7 +38,7 @@ Partial Public Class PeldaLinHelper
                 ' outside a transaction, which a batch of statements opens.
                 For Each statement As String In If(TypeOf cn Is OdbcConnection, Regex.Split(OdbcSql(sql), ";(?=(?:[^']*'[^']*')*[^']*$)"), New String() {sql})
                     If statement.Trim = "" Then Continue For
-                    Using cmd As DbCommand = NewCommand(statement, cn, Parameters)
+                    Using cmd As DbCommand = NewCommand(statement, cn, Parameters, TypeOf cn Is OdbcConnection)
                         cmd.ExecuteNonQuery()
                     End Using
                 Next
@@ -72,15 +72,15 @@ Partial Public Class PeldaLinHelper
     End Function
 
     ''' <summary>
-    ''' On the ODBC route the T-SQL is rewritten for the engine (see OdbcSql) and @pN become ?, with
-    ''' the values added in the order the placeholders appear.
+    ''' On the ODBC route the T-SQL is rewritten for the engine (see OdbcSql; Translated: it already is)
+    ''' and @pN become ?, with the values added in the order the placeholders appear.
     ''' </summary>
-    Private Function NewCommand(ByVal sql As String, ByVal cn As DbConnection, ByVal Parameters() As Object) As DbCommand
+    Private Function NewCommand(ByVal sql As String, ByVal cn As DbConnection, ByVal Parameters() As Object, Optional ByVal Translated As Boolean = False) As DbCommand
         Dim cmd As DbCommand = cn.CreateCommand()
         cmd.CommandTimeout = intCommandTimeOut
         If Parameters Is Nothing Then Parameters = New Object() {}
         If TypeOf cn Is OdbcConnection Then
-            sql = OdbcSql(sql)
+            If Not Translated Then sql = OdbcSql(sql)
             For Each m As Match In Regex.Matches(sql, "@p(\d+)\b")
                 cmd.Parameters.Add(NewParameter(cmd, "@p" & m.Groups(1).Value, Parameters(CInt(m.Groups(1).Value))))
             Next
@@ -111,7 +111,7 @@ Partial Public Class PeldaLinHelper
     ''' creates the database by its name as two statements.
     ''' </summary>
     Public Shared Function OdbcSql(ByVal sql As String) As String
-        sql = Regex.Replace(sql, "('(?:[^']|'')*')|\bEXEC(?:UTE)?\s+(\w+)\s*((?:'(?:[^']|'')*'|[^;'])*)|\bDBCC\s+([^;]*)|(?<!CALL\s+)\bRECONFIGURE\b|" & _
+        sql = Regex.Replace(sql, "('(?:[^']|'')*')|\bEXEC(?:UTE)?\s+(\w+)\s*((?:'(?:[^']|'')*'|[^;'])*)|\bDBCC\s+([^;]*)|\bRECONFIGURE\b|" & _
             "IF\s+EXISTS\s*\((?:'(?:[^']|'')*'|[^)'])*\)\s*DROP\s+DATABASE\s+\[([^\]]*)\]\s*CREATE\s+DATABASE\s+\[([^\]]*)\]", AddressOf EngineCommand, RegexOptions.IgnoreCase)
         Dim parts() As String = Regex.Split(sql, "('(?:[^']|'')*')")
         Dim top As String = ""
