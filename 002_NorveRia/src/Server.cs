@@ -56,6 +56,7 @@ namespace NorveRia
 					DBPath = System.IO.Path.Combine(DBPath,"dralevio.config");
 				}
 				SetConnString();
+				dh = new DataHelper(conn, uid, pwd);
 				stEngineParam.CandidateNumber = 10;
 				
             //Initilize UKS Matching engine, and then..  register beginning sampee...
@@ -121,7 +122,7 @@ namespace NorveRia
 						{
 							stIDUserInfo.FingerNumber = stFIRInfo.FPInfo[i].FingerNumber;
 							stIDUserInfo.SampleNumber = stFIRInfo.FPInfo[i].SampleNumber;
-							if(stIDUserInfo.SampleNumber != 0)
+							if(stIDUserInfo.SampleNumber == 0)
 							{
 								//add fingerprint into memeory
 								ret = (SecuSearch.SecuSearchError) SecuSearch.SecuSrchAPI_RegisterFPEx(strFIR, ref stIDUserInfo); 
@@ -150,7 +151,8 @@ namespace NorveRia
 				string result;
 				while(oFile.Peek() > 0)
 				{
-					string[] strLine = Split(oFile.ReadLine(), "=");
+					string strRaw = oFile.ReadLine();
+					string[] strLine = Split(strRaw, "=");
 					switch(strLine[0].ToString().ToLower())
 					{
 						case "dbtype":
@@ -172,7 +174,7 @@ namespace NorveRia
 							result = strLine[1].ToString();
 							break;
 						case "connstring":
-							conn = strLine[1].ToString();
+							conn = strRaw.Substring(strRaw.IndexOf("=") + 1);
 							break;
 					}	
 				}
@@ -508,13 +510,15 @@ namespace NorveRia
 							{
 								dh = new DataHelper(conn, uid, pwd);
 								dh.ExecuteNonQuery("DELETE FROM FirTable WHERE (ID = " + stIDUserInfo.ID + ")");
+								return (int)error + 10000;
 							}
 
 							return 0;
 						}
 						else
 						{
-							error = SecuSearch.SecuSearchError.FPS_ERROR_ALREADY_IN_DB;
+							dh = new DataHelper(conn, uid, pwd);
+							dh.ExecuteNonQuery("DELETE FROM FirTable WHERE (ID = " + stIDUserInfo.ID + ")");
 						}
 					}
 					if (error != SecuSearch.SecuSearchError.FPS_ERROR_NONE)
@@ -613,7 +617,11 @@ namespace NorveRia
 				if(error == SecuSearch.SecuSearchError.FPS_ERROR_NONE)
 				{
 					error = (SecuSearch.SecuSearchError)ss.IdentifyFPEx(strFIR, security, ref stIDUserInfo);
-					for(int i = 0; i<stFIRInfo.FingerCount - 1; i+=2)
+					if(error != SecuSearch.SecuSearchError.FPS_ERROR_NONE)
+					{
+						return (int)error + 10000;
+					}
+					for(int i = 0; i<stFIRInfo.FingerCount; i++)
 					{
 						//get finger info
 						stIDUserInfo.FingerNumber = stFIRInfo.FPInfo[i].FingerNumber;
