@@ -45,7 +45,7 @@ namespace CustomProgressBar
 			set { xMinValue = value; ValueChangedEvent?.Invoke(); UpdateGraphics(); }
 		}
 
-		private int xMaxValue;
+		private int xMaxValue = 100;
 
 		public int MaxValue {
 			get { return xMaxValue; }
@@ -59,7 +59,7 @@ namespace CustomProgressBar
 			set { xValue = value; ValueChangedEvent?.Invoke(); UpdateGraphics(); }
 		}
 
-		private Color xStartColor;
+		private Color xStartColor = System.Drawing.Color.Blue;
 
 		/// <summary>
 		/// Colour changes do not redraw; they show on the next value change, resize or paint.
@@ -69,7 +69,7 @@ namespace CustomProgressBar
 			set { xStartColor = value; }
 		}
 
-		private Color xEndColor;
+		private Color xEndColor = System.Drawing.Color.Red;
 
 		public Color EndColor {
 			get { return xEndColor; }
@@ -95,9 +95,11 @@ namespace CustomProgressBar
 				intWidth = Convert.ToInt32(this.Size.Width * ((double) Value / (double) checked(MaxValue - MinValue)));
 				intHeight = this.Size.Height;
 				recRectangle = new Rectangle(0, 0, intWidth, intHeight);
-				brushPBar = new System.Drawing.Drawing2D.LinearGradientBrush(recRectangle, StartColor, EndColor, System.Drawing.Drawing2D.LinearGradientMode.Horizontal);
-				grfx.FillRectangle(brushPBar, recRectangle);
-				brushPBar.Dispose();
+				if (intWidth > 0) {
+					brushPBar = new System.Drawing.Drawing2D.LinearGradientBrush(recRectangle, StartColor, EndColor, System.Drawing.Drawing2D.LinearGradientMode.Horizontal);
+					grfx.FillRectangle(brushPBar, recRectangle);
+					brushPBar.Dispose();
+				}
 			}
 
 			grfx.Dispose();
@@ -109,12 +111,8 @@ namespace CustomProgressBar
 		}
 		protected override void OnCreateControl()
 		{
-			// Each setter raises ValueChanged and redraws, so this runs three times.
-			MaxValue = 100;
-			MinValue = 0;
-			Value = 0;
-			EndColor = System.Drawing.Color.Red;
-			StartColor = System.Drawing.Color.Blue;
+			// Defaults (range 0 to 100, blue to red) are set on the fields.
+			base.OnCreateControl();
 		}
 		protected override void OnPaint(PaintEventArgs e)
 		{
