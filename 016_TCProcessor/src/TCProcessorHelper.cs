@@ -4,6 +4,7 @@ using System.Text;
 using System.Net;
 using System.Xml;
 using System.Data;
+using System.Globalization;
 using System.Runtime.InteropServices;
 using System.Runtime.CompilerServices;
 using System.Drawing;
@@ -501,11 +502,14 @@ namespace TCProcessor
 			{
 				System.Data.DataColumn col;
 
-				// The file built above is then posted here, so the Results from ProcessCheck21 is
-				// always replaced by the reply.
-				System.IO.StreamReader sr = new System.IO.StreamReader(strFilePath);
-				Response = PostXML(sr);
-				sr.Close();
+				// The file built above is posted here only when it was built without error, and
+				// then the Results from ProcessCheck21 is replaced by the reply.
+				if (Response.Status == StatusCodes.Success)
+				{
+					System.IO.StreamReader sr = new System.IO.StreamReader(strFilePath);
+					Response = PostXML(sr);
+					sr.Close();
+				}
 
 				DataSet ds = new DataSet();
 
@@ -553,12 +557,13 @@ namespace TCProcessor
 			{
 				// Card tenders return an empty Results with status Success without contacting the
 				// service, and an unset tender (-1) falls through to the Check21 request.
-				// CheckUpdate also falls through to Check21 and is never sent to
-				// ProcessCheckUpdate.
+				// CheckUpdate is sent to ProcessCheckUpdate.
 				switch (eTenderType)
 				{
 					case (int) TenderTypes.SaveCompany:
 						return ProcessSaveCompany(true);
+					case (int) TenderTypes.CheckUpdate:
+						return ProcessCheckUpdate(true);
 					case (int) TenderTypes.ABA:
 						return ProcessABA(true);
 					case (int) TenderTypes.OFAC:
@@ -622,14 +627,15 @@ namespace TCProcessor
 					writer.WriteEndDocument();
 					writer.Close();
 
-					// This reader is passed to PostXML, which closes it on success; when
-					// RunXMLPost is false it is left open and the file stays locked.
+					// This reader is passed to PostXML, which closes it; when RunXMLPost is false it
+					// is closed here.
 					StreamReader sr = new StreamReader(FilePath);
 
 					if (RunXMLPost == true)
 					{
 						return PostXML(sr);
 					}
+					sr.Close();
 				}
 			}
 			catch (Exception sendTransactionXMLException)
@@ -678,6 +684,7 @@ namespace TCProcessor
 					{
 						return PostXML(sr);
 					}
+					sr.Close();
 				}
 			}
 			catch (Exception sendTransactionXMLException)
@@ -725,6 +732,7 @@ namespace TCProcessor
 					{
 						return PostXML(sr);
 					}
+					sr.Close();
 				}
 
 			}
@@ -783,13 +791,13 @@ namespace TCProcessor
 					writer.WriteAttributeString("routing", sCheck.RoutingNumber.ToString());
 					writer.WriteAttributeString("account", sCheck.AccountNumber.ToString());
 					writer.WriteAttributeString("checkno", sCheck.CheckNumber.ToString());
-					// Amount and dates go through the VB conversion rules and are not formatted as
-					// in ProcessCheck21, so their text depends on the machine's culture settings.
-					writer.WriteAttributeString("amount", Conversions.ToString(dblAmount));
+					// Amount and dates are written with the invariant culture, so their text does
+					// not depend on the machine's culture settings.
+					writer.WriteAttributeString("amount", Conversions.ToString(dblAmount, NumberFormatInfo.InvariantInfo));
 					writer.WriteAttributeString("micr", sCheck.RawMICR.ToString());
 					writer.WriteAttributeString("status", Conversions.ToString(intCurrentStatus));
-					writer.WriteAttributeString("checkdate", Conversions.ToString(dtCheckDate));
-					writer.WriteAttributeString("enterdate", Conversions.ToString(dtDateEntered));
+					writer.WriteAttributeString("checkdate", dtCheckDate.ToString(DateTimeFormatInfo.InvariantInfo));
+					writer.WriteAttributeString("enterdate", dtDateEntered.ToString(DateTimeFormatInfo.InvariantInfo));
 					writer.WriteAttributeString("note", strNote);
 					writer.WriteAttributeString("checkid", strCheckID);
 
@@ -835,6 +843,7 @@ namespace TCProcessor
 					{
 						return PostXML(sr);
 					}
+					sr.Close();
 				}
 			}
 			catch (Exception sendTransactionXMLException)
@@ -876,7 +885,7 @@ namespace TCProcessor
 					writer.WriteAttributeString("routing", sCheck.RoutingNumber.ToString());
 					writer.WriteAttributeString("account", sCheck.AccountNumber.ToString());
 					writer.WriteAttributeString("checkno", sCheck.CheckNumber.ToString());
-					writer.WriteAttributeString("amount", dblAmount.ToString());
+					writer.WriteAttributeString("amount", dblAmount.ToString(NumberFormatInfo.InvariantInfo));
 					writer.WriteAttributeString("first", CustomerFirst.ToString());
 					writer.WriteAttributeString("last", CustomerLast.ToString());
 					writer.WriteEndElement();
@@ -890,6 +899,7 @@ namespace TCProcessor
 					{
 						return PostXML(sr);
 					}
+					sr.Close();
 				}
 			}
 			catch (Exception sendTransactionXMLException)
@@ -951,7 +961,7 @@ namespace TCProcessor
 						writer.WriteAttributeString("type", Enum.GetName(typeof (PaymentTypes), PaymentType).ToLower());
 						// The format gives at least one integer digit and two decimals, for
 						// example 5.5 becomes "5.50" and 0.125 becomes "0.13".
-						writer.WriteAttributeString("amount", dblAmount.ToString("######0.00"));
+						writer.WriteAttributeString("amount", dblAmount.ToString("######0.00", NumberFormatInfo.InvariantInfo));
 					}
 
 					// TenderType is -1 until it is set, and then no Tender element is written.
@@ -959,7 +969,7 @@ namespace TCProcessor
 					{
 						writer.WriteStartElement("Tender");
 						writer.WriteAttributeString("type", Enum.GetName(typeof (TenderTypes), TenderType).ToLower());
-						writer.WriteAttributeString("amount", dblAmount.ToString("######0.00"));
+						writer.WriteAttributeString("amount", dblAmount.ToString("######0.00", NumberFormatInfo.InvariantInfo));
 					}
 
 					if (TenderType == TenderTypes.Check21)
@@ -1012,10 +1022,9 @@ namespace TCProcessor
 							writer.WriteEndElement();
 						}
 					}
-					// This closes Payment when the payment type is set, but Payment is opened only
-					// for Debit; with Credit this extra close can end the wrong element. The two
+					// This closes Payment, which is opened only for Debit. The two
 					// closes after this one end Request and TransactionRequest.
-					if (ePaymentType != -1)
+					if (PaymentType == PaymentTypes.Debit)
 						writer.WriteEndElement();
 					if (eTenderType != -1)
 						writer.WriteEndElement();
@@ -1030,6 +1039,7 @@ namespace TCProcessor
 					{
 						return PostXML(sr);
 					}
+					sr.Close();
 				}
 			}
 			catch (Exception sendTransactionXMLException)
@@ -1043,8 +1053,7 @@ namespace TCProcessor
 		}
 
 		/// <summary>
-		/// The image is saved in its own original format, so the bytes are TIFF only if the source
-		/// image was TIFF, whatever the "tif" filetype attribute says.
+		/// The image is saved as TIFF, matching the "tif" filetype attribute.
 		/// </summary>
 		private Byte[] ConvertPictureToTIFF(Image Picture)
 		{
@@ -1052,7 +1061,7 @@ namespace TCProcessor
 			{
 				Image myImage = Picture;
 				MemoryStream sm = new MemoryStream();
-				myImage.Save(sm, Picture.RawFormat);
+				myImage.Save(sm, ImageFormat.Tiff);
 				return sm.ToArray();
 			}
 			catch (Exception ex)
@@ -1196,7 +1205,7 @@ namespace TCProcessor
 							}
 							else if (String.Compare(reader.Value, "failed", false) == 0)
 							{
-								result.Status = StatusCodes.Warning;
+								result.Status = StatusCodes.Failed;
 								result.ErrorMessage = reader.ReadElementString();
 							}
 							else if (String.Compare(reader.Value, "error", false) == 0)
@@ -1240,23 +1249,23 @@ namespace TCProcessor
 		private Results PostXML(StreamReader XMLData)
 		{
 			Results _result = new Results();
+			Stream dataStream = null;
+			HttpWebResponse httpResponse = null;
 
 			try
 			{
 				Byte[] byteArray;
 				int byteArrayCount;
-				Stream dataStream = null;
 				Stream responseStream = null;
 				WebRequest httpRequest = HttpWebRequest.Create(strURL);
-				HttpWebResponse httpResponse = null;
 				httpRequest.ContentType = "text/xml";
 				httpRequest.Method = "POST";
 				dataStream = httpRequest.GetRequestStream();
 				string XMLString = XMLData.ReadToEnd();
 
 				// Every double quote in the request is turned into a single quote before it is
-				// sent, and this changes any quote inside attribute values as well.
-				XMLString = XMLString.Replace("\"", "'");
+				// sent; apostrophes are escaped first so they cannot end a value early.
+				XMLString = XMLString.Replace("'", "&apos;").Replace("\"", "'");
 
 				byteArray = new Byte[XMLString.Length + 1];
 				// The byte array allocated on the line above is replaced here; ASCII encoding
@@ -1274,8 +1283,8 @@ namespace TCProcessor
 				responseStream = httpResponse.GetResponseStream();
 
 				_result = ReceiveResults(responseStream);
-				// The streams are closed only on success; when an exception is thrown they are
-				// left open.
+				// The streams are closed here on success and in the catch below when an
+				// exception is thrown.
 				if (!(XMLData == null))
 					XMLData.Close();
 				if (!(httpResponse == null))
@@ -1285,6 +1294,15 @@ namespace TCProcessor
 			}
 			catch (Exception postXMLException)
 			{
+				WebException webException = postXMLException as WebException;
+				if (webException != null && webException.Response != null)
+					webException.Response.Close();
+				if (!(XMLData == null))
+					XMLData.Close();
+				if (!(httpResponse == null))
+					httpResponse.Close();
+				if (!(dataStream == null))
+					dataStream.Close();
 				_result.Status = StatusCodes.Error;
 				_result.ErrorCode = -1;
 				_result.ErrorMessage = "Unknown Error: Possibly a connection failure with the server";
