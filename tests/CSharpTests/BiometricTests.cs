@@ -20,10 +20,7 @@ public class NorveRiaTests
     [Fact]
     public void BioSocketStoresTheLoginPathSentOverTcp()
     {
-        var free = new TcpListener(IPAddress.Loopback, 0);
-        free.Start();
-        int port = ((IPEndPoint)free.LocalEndpoint).Port;
-        free.Stop();
+        int port = FreePort();
         new NorveRia.BioSocket().Listen(port);
         using (var client = new TcpClient("127.0.0.1", port))
         {
@@ -41,23 +38,14 @@ public class NorveRiaTests
     [Fact]
     public void BioSocketServesAClientAfterAnotherHasLeft()
     {
-        var free = new TcpListener(IPAddress.Loopback, 0);
-        free.Start();
-        int port = ((IPEndPoint)free.LocalEndpoint).Port;
-        free.Stop();
-        // The server in a process of its own, as the README starts it: a fault on a client's leaving ends the process.
-        var server = System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo("csharp",
-            "-r:" + typeof(NorveRia.BioSocket).Assembly.Location + " -e \"new NorveRia.BioSocket().Listen(" + port + "); System.Threading.Thread.Sleep(-1);\"") { UseShellExecute = false });
+        int port = FreePort();
+        var server = StartServer(port);
         try
         {
             byte[] command = System.Text.Encoding.ASCII.GetBytes("FkNumeric");
             for (int i = 0; i < 2; i++)
             {
-                TcpClient client = null;
-                for (int tries = 0; client == null; tries++)
-                    try { client = new TcpClient("127.0.0.1", port); }
-                    catch (SocketException) when (tries < 100) { System.Threading.Thread.Sleep(200); }
-                using (client)
+                using (var client = Connect(port))
                 {
                     client.GetStream().Write(command, 0, command.Length);
                     Assert.Equal('0', (char)client.GetStream().ReadByte());
@@ -70,5 +58,57 @@ public class NorveRiaTests
         {
             if (!server.HasExited) server.Kill();
         }
+    }
+
+    [Fact]
+    public void AServerGivenAWholeConnectionStringAnswersARemovalByKeyAsItsFirstRequest()
+    {
+        var login = new System.Data.Common.DbConnectionStringBuilder { ConnectionString = System.Environment.GetEnvironmentVariable("MELVALOR_TEST_DSN") ?? "DSN=MelvaLor;UID=melvalor;PWD=melvalor" };
+        string config = System.IO.Path.GetTempFileName();
+        System.IO.File.WriteAllText(config, "connstring=Data Source=" + login["DSN"] + ";User ID=" + login["UID"] + ";Password=" + login["PWD"] + "\n");
+        using (var key = Registry.LocalMachine.CreateSubKey("SOFTWARE\\DraleVio"))
+            key.SetValue("DBPath", config);
+        int port = FreePort();
+        var server = StartServer(port);
+        try
+        {
+            using (var client = Connect(port))
+            {
+                byte[] command = System.Text.Encoding.GetEncoding(28591).GetBytes("RemoveKeyAlpha\u00feno-such-customer");
+                client.GetStream().Write(command, 0, command.Length);
+                byte[] reply = new byte[64];
+                Assert.Equal("10702", System.Text.Encoding.ASCII.GetString(reply, 0, client.GetStream().Read(reply, 0, reply.Length)));
+            }
+        }
+        finally
+        {
+            if (!server.HasExited) server.Kill();
+            using (var key = Registry.LocalMachine.OpenSubKey("SOFTWARE\\DraleVio", true))
+                key.DeleteValue("DBPath");
+            System.IO.File.Delete(config);
+        }
+    }
+
+    private static int FreePort()
+    {
+        var free = new TcpListener(IPAddress.Loopback, 0);
+        free.Start();
+        int port = ((IPEndPoint)free.LocalEndpoint).Port;
+        free.Stop();
+        return port;
+    }
+
+    // The server in a process of its own, as the README starts it: a fault on a client's leaving ends the process.
+    private static System.Diagnostics.Process StartServer(int port)
+    {
+        return System.Diagnostics.Process.Start(new System.Diagnostics.ProcessStartInfo("csharp",
+            "-r:" + typeof(NorveRia.BioSocket).Assembly.Location + " -e \"new NorveRia.BioSocket().Listen(" + port + "); System.Threading.Thread.Sleep(-1);\"") { UseShellExecute = false });
+    }
+
+    private static TcpClient Connect(int port)
+    {
+        for (int tries = 0; ; tries++)
+            try { return new TcpClient("127.0.0.1", port); }
+            catch (SocketException) when (tries < 100) { System.Threading.Thread.Sleep(200); }
     }
 }
