@@ -191,6 +191,24 @@ Public Class Check21Tests
         Assert.Equal(TCProcessor.TCProcessorHelper.StatusCodes.Failed, result.Status)
         Assert.Equal("Check 1002: both sides of the check must be imaged", result.ErrorMessage)
     End Sub
+
+    <Fact>
+    Public Sub ARequestWrittenUnderACommaCultureSendsItsAmountWithAPoint()
+        Dim culture = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("de-DE")
+        Dim request As New TCProcessor.TCProcessorHelper With {.FilePath = Path.GetTempFileName, .Amount = 315.4,
+            .TenderType = TCProcessor.TCProcessorHelper.TenderTypes.Check21, .PaymentType = TCProcessor.TCProcessorHelper.PaymentTypes.Debit,
+            .CheckDetails = New TCProcessor.TCProcessorHelper.Check With {.RoutingNumber = "011000015", .AccountNumber = "12345678", .CheckNumber = "1001", .RawMICR = ""}}
+        Try
+            Assert.Equal(TCProcessor.TCProcessorHelper.StatusCodes.Success, request.ProcessCheck21(False).Status)
+            Assert.Equal("315.40", XDocument.Load(request.FilePath).Descendants("Payment").Single.@amount)
+            Assert.Equal(TCProcessor.TCProcessorHelper.StatusCodes.Success, request.ProcessCheckGuard(False).Status)
+            Assert.Equal("315.4", XDocument.Load(request.FilePath).Descendants("CheckDetails").Single.@amount)
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = culture
+            File.Delete(request.FilePath)
+        End Try
+    End Sub
 End Class
 
 Public Class PrintTests
