@@ -37,6 +37,13 @@ Public Class WebServiceTests
     End Sub
 
     <Fact>
+    Public Sub ACompanyWhoseNameHoldsAnApostropheIsAcceptedByCheckGuard()
+        Dim request As New TCProcessor.TCProcessorHelper With {.URL = BaseUrl & "checkguard.asmx", .UserName = "STORE1", .FilePath = IO.Path.GetTempFileName, .CompanyName = "Joe's Diner",
+            .CheckDetails = New TCProcessor.TCProcessorHelper.Check With {.RoutingNumber = "011000015", .AccountNumber = "12345678"}}
+        Assert.Equal(TCProcessor.TCProcessorHelper.StatusCodes.Success, request.ProcessSaveCompany(True).Status)
+    End Sub
+
+    <Fact>
     Public Sub AnIDIsCheckedAgainstTheRecordOfItsSSN()
         Dim id As New IDInformation With {.FirstName = "Mary", .LastName = "Sampleton", .SSN = "999-00-0001",
                                           .Address = "12 Maple Ave", .ZipCode = "00001", .Phone = "(555) 010-9999"}
