@@ -74,7 +74,7 @@ Namespace CheckGuard1
 
     ''' <summary>
     ''' The program's proxy (MelvaLor.CheckGuard1.CheckGuard) has two operations this proxy lacks;
-    ''' their event arguments and handlers follow the pattern of Reference.2.vb.
+    ''' their event arguments and handlers follow the pattern of Reference.IDResultsAndEventArgs.vb.
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Web.Services", "4.0.30319.1"),  _
      System.Diagnostics.DebuggerStepThroughAttribute(),  _
