@@ -7,8 +7,8 @@ Imports System.Xml.Serialization
 Namespace TCInHouse
 
     ''' <summary>
-    ''' The generated types that Reference.vb and Reference.2.vb name and did not hold: the
-    ''' completed-event handlers, the event arguments not in Reference.2.vb, and the enums of the
+    ''' The generated types that Reference.vb and Reference.DataClasses.vb name and did not hold: the
+    ''' completed-event handlers, the event arguments not in Reference.DataClasses.vb, and the enums of the
     ''' service's data classes. Enum members travel by name; frmMakePayment.3 fixes their names and,
     ''' where it stores a number (AVX = 0, LITE = 1), their order.
     ''' </summary>
