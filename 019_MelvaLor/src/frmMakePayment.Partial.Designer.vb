@@ -1,4 +1,0 @@
-Partial Class frmMakePayment
-    Inherits System.Windows.Forms.Form
-
-End Class
