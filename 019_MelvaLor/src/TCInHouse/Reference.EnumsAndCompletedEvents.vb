@@ -9,7 +9,7 @@ Namespace TCInHouse
     ''' <summary>
     ''' The generated types that Reference.vb and Reference.DataClasses.vb name and did not hold: the
     ''' completed-event handlers, the event arguments not in Reference.DataClasses.vb, and the enums of the
-    ''' service's data classes. Enum members travel by name; frmMakePayment.3 fixes their names and,
+    ''' service's data classes. Enum members travel by name; frmMakePayment.ProcessPayment.vb fixes their names and,
     ''' where it stores a number (AVX = 0, LITE = 1), their order.
     ''' </summary>
     <System.CodeDom.Compiler.GeneratedCodeAttribute("System.Xml", "4.0.30319.17929"),  _
