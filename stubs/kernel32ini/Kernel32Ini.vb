@@ -1,5 +1,5 @@
 ' Stand-in for the two INI calls of kernel32 (GetPrivateProfileStringW, WritePrivateProfileStringW) that
-' TCINIAccess declares; kernel32 can't be had here. Compiled into 013 (TCINIAccess.vbproj), it reads and
+' TCINIAccess declares; kernel32 can't be had here. Compiled into TCINIAccess (TCINIAccess.vbproj), it reads and
 ' writes the INI file itself, with the same names and arguments: section and key names match without
 ' regard to case; a missing key gives the default; a null key lists the section's keys and a null section
 ' lists the sections (each followed by a null character); a null value deletes the key and a null key the

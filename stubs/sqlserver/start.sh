@@ -65,12 +65,12 @@ rm -f "$ini"
 
 # A database without tables gets the program's (the script's parts are split on GO as the program does).
 if [ -z "$(psql_su -d "$db" -tAc "SELECT to_regclass('public.location')")" ]; then
-  sed 's/^GO\r\?$/;/' "$here/../../019_MelvaLor/src/MelvaLor.sql" \
+  sed 's/^GO\r\?$/;/' "$here/../../MelvaLor/MelvaLor.sql" \
     | PGPASSWORD="$pass" "$bin/psql" -h 127.0.0.1 -p "$port" -U "$user" -d "$db" -v ON_ERROR_STOP=1 -q >/dev/null
 fi
-# The fingerprint server's (002) table, where it is missing.
+# The fingerprint server's (NorveRia) table, where it is missing.
 if [ -z "$(psql_su -d "$db" -tAc "SELECT to_regclass('public.firtable')")" ]; then
   PGPASSWORD="$pass" "$bin/psql" -h 127.0.0.1 -p "$port" -U "$user" -d "$db" -v ON_ERROR_STOP=1 -q \
-    -f "$here/../../002_NorveRia/src/FirTable.sql" >/dev/null
+    -f "$here/../../NorveRia/FirTable.sql" >/dev/null
 fi
 echo "SQL Server stand-in: PostgreSQL on 127.0.0.1:$port, database $db, login $user, ODBC data source $db"

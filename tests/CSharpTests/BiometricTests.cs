@@ -49,7 +49,7 @@ public class NorveRiaTests
                 {
                     client.GetStream().Write(command, 0, command.Length);
                     Assert.Equal('0', (char)client.GetStream().ReadByte());
-                    client.Client.Shutdown(SocketShutdown.Both);   // as 001's client disconnects
+                    client.Client.Shutdown(SocketShutdown.Both);   // as DraleVio's client disconnects
                 }
                 System.Threading.Thread.Sleep(500);
             }

@@ -49,10 +49,10 @@ Public Class CheckCashingTests
         frmMelvaLor = Main
         DisableShutdownPrompts = True
         Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until Directory.Exists(Path.Combine(dir.FullName, "019_MelvaLor", "src", "Reports", "Receipts"))
+        Do Until Directory.Exists(Path.Combine(dir.FullName, "MelvaLor", "Reports", "Receipts"))
             dir = dir.Parent
         Loop
-        ApplicationPath = Path.Combine(dir.FullName, "019_MelvaLor", "src")   ' where the program's Reports folder is
+        ApplicationPath = Path.Combine(dir.FullName, "MelvaLor")   ' where the program's Reports folder is
         If Not Main.Visible Then Main.Show()
         Application.DoEvents()
         ' The teller answers the dialogs in place of the fixture's watchdog, which would cancel the payout.

@@ -16,10 +16,10 @@ Public Class MelvaLorDatabase
         login.ConnectionString = If(Environment.GetEnvironmentVariable("MELVALOR_TEST_DSN"), "DSN=MelvaLor;UID=melvalor;PWD=melvalor")
         Data.LoginInfo = login
         Dim dir As New DirectoryInfo(AppDomain.CurrentDomain.BaseDirectory)
-        Do Until File.Exists(Path.Combine(dir.FullName, "019_MelvaLor", "src", "MelvaLor.sql"))
+        Do Until File.Exists(Path.Combine(dir.FullName, "MelvaLor", "MelvaLor.sql"))
             dir = dir.Parent
         Loop
-        Dim script As String = File.ReadAllText(Path.Combine(dir.FullName, "019_MelvaLor", "src", "MelvaLor.sql"))
+        Dim script As String = File.ReadAllText(Path.Combine(dir.FullName, "MelvaLor", "MelvaLor.sql"))
         For Each part As String In script.Replace("GO", vbNullChar).Split(vbNullChar)
             If part.Trim <> "" And Not part.Trim.Contains("CREATE DATABASE") Then
                 If Not Data.ExecuteNonQuery(Data.GetConnectionString, part.Trim) Then Throw Data.LastDataError.GetException

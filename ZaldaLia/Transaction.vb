@@ -44,7 +44,7 @@ Imports PeldaLin
     Public Enum StatusTypes As Integer
         Pending = 0
         Bad = 5
-        ' History's Flag Good: 010 TCExtensionClasses' AllNormal (50), a check with nothing wrong with
+        ' History's Flag Good: TCExtensionClasses' AllNormal (50), a check with nothing wrong with
         ' it, the opposite of BadCheck. Its 1-7 (Approved, Submitted, Hold ...) are steps of the
         ' check's processing, as TCProcessor's statuses are, not a teller's verdict.
         Good = 50
