@@ -19,7 +19,7 @@ namespace CustomProgressBar
 
 		public CustomProgressBar() : base()
 		{
-			base.Resize += UserControl1_Resize;
+			base.Resize += CustomProgressBar_Resize;
 			InitializeComponent();
 		}
 
@@ -105,14 +105,9 @@ namespace CustomProgressBar
 			grfx.Dispose();
 		}
 
-		private void UserControl1_Resize(object sender, System.EventArgs e)
+		private void CustomProgressBar_Resize(object sender, System.EventArgs e)
 		{
 			UpdateGraphics();
-		}
-		protected override void OnCreateControl()
-		{
-			// Defaults (range 0 to 100, blue to red) are set on the fields.
-			base.OnCreateControl();
 		}
 		protected override void OnPaint(PaintEventArgs e)
 		{
