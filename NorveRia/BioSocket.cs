@@ -187,7 +187,7 @@ namespace NorveRia
 					//parse and spilt string
 					string[] strBuffer = strData.Split(Convert.ToChar(254));
 					RegAcc regAcc = new RegAcc();
-					switch(strBuffer[0].ToString())
+					switch(strBuffer[0])
 					{
 						case "SetPort":
 							regAcc.Write("SOFTWARE\\DraleVio\\", "Port" ,strBuffer[1]);
@@ -197,24 +197,24 @@ namespace NorveRia
 							return " ";
 						case "EnrollFIR":
 							int _buff = Math.Abs( Convert.ToInt32(strBuffer[5]) );
-							string strFIR = strBuffer[1].ToString();
+							string strFIR = strBuffer[1];
 							int FkNumeric = Convert.ToInt32(strBuffer[2]);
-							string FkAlpha = strBuffer[3].ToString();
+							string FkAlpha = strBuffer[3];
 							Server.eRole Role = (Server.eRole)Convert.ToInt32(strBuffer[4]);
 							bool blnEnable = Convert.ToBoolean(_buff);
 							return BioServer.EnrollFIR(strFIR, FkNumeric, FkAlpha, Role, blnEnable).ToString();
 
 						case "RemoveKeyAlpha":
-							return BioServer.RemoveKeyAlpha(strBuffer[1].ToString()).ToString();
+							return BioServer.RemoveKeyAlpha(strBuffer[1]).ToString();
 
 						case "RemoveKeyNumeric":
 							return BioServer.RemoveKeyNumeric(Convert.ToInt32(strBuffer[1])).ToString();
 
 						case "RemoveFIR":
-							return BioServer.RemoveFIR(strBuffer[1].ToString()).ToString();
+							return BioServer.RemoveFIR(strBuffer[1]).ToString();
 						
 						case "IdentifyFIR":
-							return BioServer.IdentifyFIR(strBuffer[1].ToString()).ToString();
+							return BioServer.IdentifyFIR(strBuffer[1]).ToString();
 
 						case "FIR":
 							if(BioServer.pFIR != "")
