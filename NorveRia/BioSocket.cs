@@ -162,7 +162,7 @@ namespace NorveRia
 				}
 				catch(SocketException se)
 				{
-					if (se.ErrorCode == 10054 || se.SocketErrorCode == SocketError.Shutdown) // Connection reset by peer, or (under Mono) shut down by it
+					if (se.ErrorCode == (int)SocketError.ConnectionReset || se.SocketErrorCode == SocketError.Shutdown) // Connection reset by peer, or (under Mono) shut down by it
 					{
 						m_workerSocketList[theSockId.m_clientNumber - 1] = null;                         
 					}
