@@ -127,9 +127,7 @@ namespace NorveRia
 			{
 				socketNumber -= 1;
 
-				Socket workerSocket = null;
-				
-				workerSocket = (Socket)m_workerSocketList[socketNumber];
+				Socket workerSocket = (Socket)m_workerSocketList[socketNumber];
 				
 				if ( workerSocket!= null ) 
 				{
