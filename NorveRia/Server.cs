@@ -100,7 +100,7 @@ namespace NorveRia
 		{
 			try
 			{
-				DataSet result = new DataSet();
+				DataSet result;
 				DataHelper loadHelper = new DataHelper(conn, uid, pwd);
 				result = (DataSet)loadHelper.ExecuteDataset("SELECT FirTable.* FROM FirTable");
 
@@ -295,7 +295,7 @@ namespace NorveRia
 					error = (SecuSearch.SecuSearchError)ss.IdentifyFPEx(strFIR, security, ref stIDUserInfo); 
 					if(error == SecuSearch.SecuSearchError.FPS_ERROR_NONE)
 					{
-						DataSet oDataSet = new DataSet();
+						DataSet oDataSet;
 						dh = new DataHelper(conn, uid, pwd);			//for easy form functions call
 						oDataSet =(DataSet)dh.ExecuteDataset("SELECT FirTable.* FROM FirTable WHERE (ID = " + stIDUserInfo.ID + " AND Enable <> 0)");
 						if(oDataSet.Tables[0].Rows.Count > 0)
@@ -337,7 +337,7 @@ namespace NorveRia
 				}
 				else
 				{
-					DataSet oDataSet = new DataSet();
+					DataSet oDataSet;
 					dh = new DataHelper(SQLDBconn, uid, pwd);			//for easy form functions call
 					oDataSet =(DataSet)dh.ExecuteSQLDataset("SELECT * FROM FirTable");
 					error = SecuSearch.SecuSearchError.FPS_ERROR_IDENTIFICATION_FAIL;
@@ -462,7 +462,7 @@ namespace NorveRia
 					error = (SecuSearch.SecuSearchError) ss.IdentifyFPEx(strFIR, security, ref stIDUserInfo); 
 				else
 				{
-					DataSet oDataSet = new DataSet();
+					DataSet oDataSet;
 					error = SecuSearch.SecuSearchError.FPS_ERROR_NOT_IN_DB;
 					dh = new DataHelper(SQLDBconn, uid, pwd);			//for easy form functions call
 					oDataSet =(DataSet)dh.ExecuteSQLDataset("SELECT * FROM FirTable");
@@ -578,7 +578,7 @@ namespace NorveRia
 				}
 				else
 				{
-					DataSet oDataSet = new DataSet();
+					DataSet oDataSet;
 					dh = new DataHelper(SQLDBconn, uid, pwd);			//for easy form functions call
 					oDataSet =(DataSet)dh.ExecuteSQLDataset("SELECT * FROM FirTable WHERE FIR LIKE '" + EscapeSql(strFIR) + "'");
 					if(oDataSet.Tables[0].Rows.Count > 0)
@@ -657,7 +657,7 @@ namespace NorveRia
 			{
 				if(strKey != "")
 				{
-					DataSet oDataSet = new DataSet();
+					DataSet oDataSet;
 
 					//remove item from DBMS
 					oDataSet = (DataSet)dh.ExecuteDataset("SELECT FirTable.* FROM FirTable WHERE (FkAlpha = '" + EscapeSql(strKey) + "')");
@@ -696,7 +696,7 @@ namespace NorveRia
 			try
 			{
 				SecuSearch2.FIR_Info stFIRInfo = new SecuSearch2.FIR_Info();
-				DataSet oDataSet = new DataSet();
+				DataSet oDataSet;
 
 				//remove item from DBMS
 				oDataSet =(DataSet)dh.ExecuteDataset("SELECT FirTable.* FROM FirTable WHERE (FkNumeric = " + lngKey + ")");
