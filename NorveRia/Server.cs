@@ -153,25 +153,25 @@ namespace NorveRia
 				{
 					string strRaw = oFile.ReadLine();
 					string[] strLine = Split(strRaw, "=");
-					switch(strLine[0].ToString().ToLower())
+					switch(strLine[0].ToLower())
 					{
 						case "dbtype":
-							strDBType = strLine[1].ToString();
+							strDBType = strLine[1];
 							break;
 						case "dbname":
-							strDBName = strLine[1].ToString();
+							strDBName = strLine[1];
 							break;
 						case "provider":
-							strDBPath = strLine[1].ToString();
+							strDBPath = strLine[1];
 							break;
 						case "username":
-							strUID = Decrypt(strLine[1].ToString());
+							strUID = Decrypt(strLine[1]);
 							break;
 						case "password":
-							strPWD = Decrypt(strLine[1].ToString());
+							strPWD = Decrypt(strLine[1]);
 							break;
 						case "params":
-							result = strLine[1].ToString();
+							result = strLine[1];
 							break;
 						case "connstring":
 							conn = strRaw.Substring(strRaw.IndexOf("=") + 1);
