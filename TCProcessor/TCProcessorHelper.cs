@@ -515,7 +515,6 @@ namespace TCProcessor
 
 				ds.Tables.Add();
 				col = new DataColumn();
-				col = new DataColumn();
 
 				col.ColumnName = "TransactionID";
 				ds.Tables[0].Columns.Add(col);
