@@ -594,7 +594,6 @@ namespace TCProcessor
 			try
 			{
 				XmlWriterSettings settings = new XmlWriterSettings();
-				string XMLData = "";
 
 				settings.CheckCharacters = true;
 				settings.CloseOutput = true;
@@ -656,7 +655,6 @@ namespace TCProcessor
 			try
 			{
 				XmlWriterSettings settings = new XmlWriterSettings();
-				string XMLData = "";
 
 				settings.CheckCharacters = true;
 				settings.CloseOutput = true;
@@ -703,7 +701,6 @@ namespace TCProcessor
 			{
 
 				XmlWriterSettings settings = new XmlWriterSettings();
-				string XMLData = "";
 
 				settings.CheckCharacters = true;
 				settings.CloseOutput = true;
@@ -761,7 +758,6 @@ namespace TCProcessor
 			{
 
 				XmlWriterSettings settings = new XmlWriterSettings();
-				string XMLData = "";
 
 				settings.CheckCharacters = true;
 				settings.CloseOutput = true;
@@ -863,7 +859,6 @@ namespace TCProcessor
 			{
 
 				XmlWriterSettings settings = new XmlWriterSettings();
-				string XMLData = "";
 
 				settings.CheckCharacters = true;
 				settings.CloseOutput = true;
@@ -921,7 +916,6 @@ namespace TCProcessor
 			{
 
 				XmlWriterSettings settings = new XmlWriterSettings();
-				string XMLData = "";
 
 				settings.CheckCharacters = true;
 				settings.CloseOutput = true;
