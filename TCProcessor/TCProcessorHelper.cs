@@ -1248,7 +1248,6 @@ namespace TCProcessor
 			try
 			{
 				Byte[] byteArray;
-				int byteArrayCount;
 				Stream responseStream = null;
 				WebRequest httpRequest = HttpWebRequest.Create(strURL);
 				httpRequest.ContentType = "text/xml";
@@ -1260,14 +1259,11 @@ namespace TCProcessor
 				// sent; apostrophes are escaped first so they cannot end a value early.
 				XMLString = XMLString.Replace("'", "&apos;").Replace("\"", "'");
 
-				byteArray = new Byte[XMLString.Length + 1];
-				// The byte array allocated on the line above is replaced here; ASCII encoding
-				// turns each non-ASCII character into '?', so names or notes with accented letters
-				// reach the server altered.
+				// ASCII encoding turns each non-ASCII character into '?', so names or notes with
+				// accented letters reach the server altered.
 				byteArray = new ASCIIEncoding().GetBytes(XMLString);
-				byteArrayCount = byteArray.Length;
 
-				dataStream.Write(byteArray, 0, byteArrayCount);
+				dataStream.Write(byteArray, 0, byteArray.Length);
 				dataStream.Close();
 
 				// An HTTP error status makes GetResponse throw, and that throw lands in the catch
