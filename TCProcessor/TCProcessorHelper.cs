@@ -575,8 +575,7 @@ namespace TCProcessor
 						return ProcessCheck21(true);
 					case (int) TenderTypes.CreditCard:
 					case (int) TenderTypes.DebitCard:
-						Results Response = new Results();
-						return Response;
+						return new Results();
 				}
 
 				return ProcessCheck21(true);
@@ -1052,9 +1051,8 @@ namespace TCProcessor
 		{
 			try
 			{
-				Image myImage = Picture;
 				MemoryStream sm = new MemoryStream();
-				myImage.Save(sm, ImageFormat.Tiff);
+				Picture.Save(sm, ImageFormat.Tiff);
 				return sm.ToArray();
 			}
 			catch (Exception ex)
