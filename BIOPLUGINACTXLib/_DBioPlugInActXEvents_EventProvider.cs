@@ -38,7 +38,7 @@ namespace BIOPLUGINACTXLib
             // If the lookup fails, interop throws before either field is assigned. The connection
             // point stays null, so the next add tries Init again.
             this.m_ConnectionPointContainer.FindConnectionPoint(ref guid, out point);
-            this.m_ConnectionPoint = (IConnectionPoint) point;
+            this.m_ConnectionPoint = point;
             // Any list left from an earlier connection was already set to null on the last
             // removal, so a fresh one is created for each connection.
             this.m_aEventSinkHelpers = new ArrayList();
