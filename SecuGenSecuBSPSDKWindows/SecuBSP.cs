@@ -167,7 +167,7 @@ namespace SecuGen.SecuBSPSDK.Windows
 			public WindowOption()
 			{
 				m_WelcomePage = true;
-				m_WindowStyle = 0;
+				m_WindowStyle = (int) global::SecuGen.SecuBSPSDK.Windows.WindowStyle.POPUP;
 				m_ShowFPImage = true;
 				m_FingerWindow = 0;
 				m_ParentWindow = 0;
