@@ -27,7 +27,7 @@ Public Class frmSecurity
         lvUsers.Items.Clear()
         For Each u As ZaldaLia.UserSecurity In New ZaldaLia.UserSecurity(DataObject).GetUsers
             Dim itm As ListViewItem = lvUsers.Items.Add(u.UserName)
-            itm.SubItems.Add(CType(CInt(u.UserType), ZaldaLia.UserSecurity.UserTypes).ToString)
+            itm.SubItems.Add(u.UserType.ToString)
             itm.Tag = u
             If u.UID = SelectUID Then itm.Selected = True
         Next
