@@ -26,7 +26,7 @@ Public Class frmDepositSlipSelector
           lItem.SubItems.Add(arr(x).Check.CheckNo)
           lItem.SubItems.Add(arr(x).Customer.LastName & ", " & arr(x).Customer.FirstName)
           lItem.SubItems.Add(arr(x).Company.CompanyName)
-          lItem.SubItems.Add(CDbl(arr(x).Check.TransAmount).ToString("C2"))
+          lItem.SubItems.Add(arr(x).Check.TransAmount.ToString("C2"))
 
           Me.lvItems.Items.Add(lItem)
         Else
