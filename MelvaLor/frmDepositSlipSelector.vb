@@ -45,7 +45,6 @@ Public Class frmDepositSlipSelector
   Private Sub lvItems_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvItems.ColumnClick
 
     Try
-      Dim lIsNumeric As Boolean = False
       Dim s As New SortClass
       s.column = e.Column
 
