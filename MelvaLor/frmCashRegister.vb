@@ -199,8 +199,8 @@ Public Class frmCashRegister
                             CustomerName = tmpCustomer.FirstName
                         End If
                         CreditForm.txtCustomer.Text = CustomerName
-                        CreditForm.txtCurrentCredit.Text = CDbl(tmpCustomer.Credit).ToString("C2")
-                        CreditForm.txtChangeDue.Text = CDbl(Unformat(TotalDue)).ToString("C2")
+                        CreditForm.txtCurrentCredit.Text = tmpCustomer.Credit.ToString("C2")
+                        CreditForm.txtChangeDue.Text = Unformat(TotalDue).ToString("C2")
                         ' Offer the credit already chosen, else the whole amount due.
                         If CreditAmountUsed > 0.0 Then
                             CreditForm.txtCredit.Text = CreditAmountUsed.ToString("C2")
@@ -235,8 +235,8 @@ Public Class frmCashRegister
                         CustomerName = tmpCustomer.FirstName
                     End If
                     CreditForm.txtCustomer.Text = CustomerName
-                    CreditForm.txtCurrentCredit.Text = CDbl(tmpCustomer.Credit).ToString("C2")
-                    CreditForm.txtChangeDue.Text = CDbl(Unformat(TotalDue)).ToString("C2")
+                    CreditForm.txtCurrentCredit.Text = tmpCustomer.Credit.ToString("C2")
+                    CreditForm.txtChangeDue.Text = Unformat(TotalDue).ToString("C2")
                     If CreditAmountUsed > 0.0 Then
                         CreditForm.txtCredit.Text = CreditAmountUsed.ToString("C2")
                     Else
