@@ -53,7 +53,7 @@ Public Class frmDocumentViewer
                 Me.txtDateAdded.Text = objCustomerDoc.DateAdded
                 Me.txtDescription.Text = objCustomerDoc.DocumentDescription
 
-                picImage.Image = DirectCast(objCustomerDoc.Image, System.Drawing.Image)
+                picImage.Image = objCustomerDoc.Image
             End If
             SetNavigation()
             ' Keeps the selected thumbnail visible when it is reached with Previous or Next.
@@ -134,7 +134,7 @@ Public Class frmDocumentViewer
                 'set the image parent panel
                 img1.Parent = p1
                 'set the image 
-                img1.Image = DirectCast(arrCustomerDocs(i).Image, System.Drawing.Image)
+                img1.Image = arrCustomerDocs(i).Image
                 img1.Visible = True
 
                 ' Thumbnails are 80 wide with an 8-pixel gap, so lefts run 3, 91, 179 and so on.
