@@ -146,7 +146,7 @@ Public Class frmBadCheck
                 myCR.BankName = oldTrans(0).Bank.BankName
                 myCR.CheckDate = oldTrans(0).TransDate
                 myCR.CheckNo = Convert.ToInt64(txtCheckNo.Text)
-                myCR.CheckAmount = Convert.ToDouble(oldTrans(0).Check.TransAmount)
+                myCR.CheckAmount = oldTrans(0).Check.TransAmount
                 myCR.CompanyName = oldTrans(0).Company.CompanyName
                 myCR.CurrentStatus = ZaldaLia.CheckRecord.StatusTypes.Bad
                 myCR.CustomerName = oldTrans(0).Customer.FirstName.Trim & " " & oldTrans(0).Customer.LastName.Trim
