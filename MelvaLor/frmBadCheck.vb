@@ -281,8 +281,7 @@ Public Class frmBadCheck
             If My.Settings.RS232Port.Contains("STX") Or My.Settings.RS232Port.Contains("ImageSafe") Then
                 Dim rc As ZaldaLia.CheckReader = ChkReader.ProcessDocument()
                 If rc.Result = ZaldaLia.CheckReader.Results.SUCCESS Then
-                    Dim ci As New TCReader.CheckInfo
-                    ci = ParseMICRString(Me, rc.MICRData.RawMICRData)
+                    Dim ci As TCReader.CheckInfo = ParseMICRString(Me, rc.MICRData.RawMICRData)
                     CatchCheckRead(ci)
                 Else
                     'Display the image stuff to the new image boxes 
