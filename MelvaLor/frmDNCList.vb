@@ -99,8 +99,8 @@ Public Class frmDNCList
             End If
 
             NewDNC.MatchText = Me.txtMatch.Text
-            NewDNC.Prevent = CBool(Me.chkPrevent.Checked)
-            NewDNC.Warn = CBool(Me.chkWarning.Checked)
+            NewDNC.Prevent = Me.chkPrevent.Checked
+            NewDNC.Warn = Me.chkWarning.Checked
             ' The row is added only after Add returns; if Add throws, the list is left unchanged.
             NewDNC.Add()
 
@@ -201,8 +201,8 @@ Public Class frmDNCList
                 End Select
 
                 txtMatch.Text = dnc.MatchText
-                chkPrevent.Checked = CBool(dnc.Prevent)
-                chkWarning.Checked = CBool(dnc.Warn)
+                chkPrevent.Checked = dnc.Prevent
+                chkWarning.Checked = dnc.Warn
             End If
         End If
     End Sub
