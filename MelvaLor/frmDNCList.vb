@@ -146,9 +146,6 @@ Public Class frmDNCList
     End Sub
 
     Private Sub lvDNC_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvDNC.ColumnClick
-        Dim blnSortAscending As Boolean = False
-        Dim strCheck As String
-
         Dim objSort As New SortClass
         objSort.column = e.Column
         Try
