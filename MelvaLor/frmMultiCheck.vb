@@ -98,7 +98,7 @@ Public Class frmMultiCheck
             End If
 
             If IsNumeric(txtCheckAmount.Text) Then
-                If CDbl(Unformat(txtCheckAmount.Text)) <= 0 Then
+                If Unformat(txtCheckAmount.Text) <= 0 Then
                     ErrorMsg = TranslateText("Invalid check amount") & vbNewLine & TranslateText("Please enter a valid check amount")
                     MessageBox.Show(ErrorMsg, "Invalid Check Amount", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     SetFocus(txtCheckAmount)
