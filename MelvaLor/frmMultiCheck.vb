@@ -270,8 +270,7 @@ Public Class frmMultiCheck
                     ' condition holds. "And" evaluates all of the conditions.
                     If InetConnected And Not WorkingOffline And StoreLocation.UseCheckGuard And (StoreLocation.CheckGuardMode = ZaldaLia.Location.CheckGuardModes.Internet) Then
                         Dim q As New CheckGuard1.CheckGuard
-                        Dim L As New CheckGuardAPI.CheckGuard1.Location
-                        L = GetStoreInfo()
+                        Dim L As CheckGuardAPI.CheckGuard1.Location = GetStoreInfo()
                         Dim retArray As CheckGuardAPI.CheckGuard1.sInfoData = q.GetInfoData(L, txtRoutingNo.Text, txtAcctNo.Text)
                         If retArray.BankExists Then
                             lblBankName.Text = "(" & retArray.BankName & ")"
@@ -744,8 +743,7 @@ Public Class frmMultiCheck
                 Dim chk As ZaldaLia.CheckReader
                 chk = ChkReader.ProcessDocument
                 If chk.Result = ZaldaLia.CheckReader.Results.Accepted Then
-                    Dim CheckInfo As New TCReader.CheckInfo
-                    CheckInfo = ParseMICRString(Me, chk.MICRData.RawMICRData)
+                    Dim CheckInfo As TCReader.CheckInfo = ParseMICRString(Me, chk.MICRData.RawMICRData)
                     If CheckInfo.ReadStatus = TCReader.ReadStatus.Matched Then
                         picCheckImageS1 = chk.MICRData.ImageS1
                         picCheckImageS2 = chk.MICRData.ImageS2
@@ -925,7 +923,6 @@ Public Class frmMultiCheck
     ''' because sender is cast to TextBox.
     ''' </summary>
     Private Sub FocusSet(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRoutingNo.GotFocus, txtAcctNo.GotFocus, txtCheckNo.GotFocus, txtCheckAmount.GotFocus
-        Dim txt As TextBox = CType(sender, TextBox)
-        txt.SelectAll()
+        CType(sender, TextBox).SelectAll()
     End Sub
 End Class
