@@ -161,7 +161,6 @@ Public Class frmMultiCheck
             strAcctNo = MICR.Substring(MICR.LastIndexOf("@") + 1)
             Bank = LookupBank(strRoutingNo)
             Dim CustomerBanks As New ZaldaLia.CustomerBanks(DataObject)
-            Dim Comp As New ZaldaLia.Company(DataObject)
             If Not IsNothing(Bank) Then
                 Company = LookupCompany(Bank, strAcctNo)
             Else
@@ -732,7 +731,6 @@ Public Class frmMultiCheck
         Try
             ClearAll()
             Dim Answer As MsgBoxResult = 0
-            Dim Val As Boolean = False
             If My.Settings.RS232Port.Contains("STX") Or My.Settings.RS232Port.Contains("ImageSafe") Then
                 If Not IsScannerInitialized Then
                     MessageBox.Show("Your scanner has not been properly initialized." & vbNewLine & vbNewLine & _
