@@ -288,21 +288,21 @@ Public Class frmMultiCheck
     Private Sub CalculateFee(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheckAmount.Leave, cboTable.SelectedValueChanged
         Try
             Dim Fee As New ZaldaLia.Fee(DataObject)
-            Dim strFeeAmount As Double = 0
+            Dim dblFeeAmount As Double = 0
             Dim TotalFeeCharge As Double = 0
             Dim CheckAmount As Double = 0
             Dim due As Double
             Dim sActualFee As String
-            Dim FeeAmount As String = txtCheckAmount.Text
+            Dim strCheckAmount As String = txtCheckAmount.Text
 
             ' Currency symbol and parentheses are stripped because this box is rewritten in "C2"
             ' format and may show a negative value as "($250.00)". That becomes "250.00", and
             ' Math.Abs keeps the amount positive.
-            FeeAmount = FeeAmount.Replace(CurrencySymbol, "")
-            FeeAmount = FeeAmount.Replace("(", "")
-            FeeAmount = FeeAmount.Replace(")", "")
-            If IsNumeric(FeeAmount) Then
-                CheckAmount = Math.Abs(CDec(FeeAmount))
+            strCheckAmount = strCheckAmount.Replace(CurrencySymbol, "")
+            strCheckAmount = strCheckAmount.Replace("(", "")
+            strCheckAmount = strCheckAmount.Replace(")", "")
+            If IsNumeric(strCheckAmount) Then
+                CheckAmount = Math.Abs(CDec(strCheckAmount))
             Else
                 txtCheckAmount.Text = "0.00"
             End If
@@ -320,7 +320,7 @@ Public Class frmMultiCheck
             sActualFee = ""
             If Fee.FeeAmount.EndsWith("%") Then
                 sActualFee = Fee.FeeAmount.Substring(0, Fee.FeeAmount.Length - 1)
-                strFeeAmount = (CDbl(sActualFee) / 100) * Decimal.ToDouble(CheckAmount)
+                dblFeeAmount = (CDbl(sActualFee) / 100) * Decimal.ToDouble(CheckAmount)
                 sActualFee &= "%"
                 ' Amount rounding works on whole units. 2.5% of 210 is 5.25, which rounds up to 6
                 ' or down to 5. With any other RoundType the percentage fee keeps full precision
@@ -328,31 +328,31 @@ Public Class frmMultiCheck
                 If Fee.RoundType = ZaldaLia.Fee.RoundTypes.Amount Then
                     Select Case Fee.Round
                         Case ZaldaLia.Fee.eRound.Up
-                            strFeeAmount = Math.Ceiling(strFeeAmount)
+                            dblFeeAmount = Math.Ceiling(dblFeeAmount)
                         Case ZaldaLia.Fee.eRound.Down
-                            strFeeAmount = Math.Floor(strFeeAmount)
+                            dblFeeAmount = Math.Floor(dblFeeAmount)
                     End Select
                 ElseIf Fee.RoundType = ZaldaLia.Fee.RoundTypes.Percent Then
                     sActualFee = RollFeeToRound(CheckAmount, sActualFee, Fee.Round)
                     due = Decimal.ToDouble(CheckAmount) * (CDbl(sActualFee) / 100)
-                    strFeeAmount = Math.Round(due, 2)
+                    dblFeeAmount = Math.Round(due, 2)
                     sActualFee = CDbl(sActualFee) & "%"
                 End If
             Else
                 sActualFee = CurrencySymbol & Fee.FeeAmount
-                strFeeAmount = CDbl(Fee.FeeAmount)
+                dblFeeAmount = CDbl(Fee.FeeAmount)
             End If
 
             ' AdditionalCharge is added after rounding, so it is never rounded.
-            strFeeAmount += Fee.AdditionalCharge
+            dblFeeAmount += Fee.AdditionalCharge
 
             ' TotalFeeCharge is always 0 here. For example, 200 at 2.5% plus an additional charge
             ' of 1 gives a fee of 6 and 194 due.
-            due = CheckAmount - (strFeeAmount + TotalFeeCharge)
+            due = CheckAmount - (dblFeeAmount + TotalFeeCharge)
 
             txtCheckAmount.Text = CheckAmount.ToString("C2")
             txtCheckAmount.Tag = "1"
-            txtCheckFee.Text = strFeeAmount.ToString("C2")
+            txtCheckFee.Text = dblFeeAmount.ToString("C2")
             txtAmountDue.Text = due.ToString("C2")
             ' The raw table value ("2.5%" or a flat amount) is stored. strActualFee holds the rate
             ' actually applied after any percent rounding.
