@@ -277,10 +277,9 @@ Public Class ctlGoldXChange
 
             frmMelvaLor.RemoveLinks(frmMelvaLor.navPanelHistory)
 
-            Dim ds As New DataSet
             ' Single quotes in the UID are doubled to keep it inside the literal. This takes the
             ' newest 20 transactions, excluding status 99.
-            ds = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT TOP 20 CompanyName, TransDate FROM Transactions INNER JOIN Company ON Transactions.CompanyID = Company.CompanyID WHERE CustomerID = '" & Customer.UID.Replace("'", "''") & "' AND CurrentStatus <> 99 ORDER BY TransDate DESC")
+            Dim ds As DataSet = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT TOP 20 CompanyName, TransDate FROM Transactions INNER JOIN Company ON Transactions.CompanyID = Company.CompanyID WHERE CustomerID = '" & Customer.UID.Replace("'", "''") & "' AND CurrentStatus <> 99 ORDER BY TransDate DESC")
 
             Dim i2 As Integer = 0
             For i2 = 0 To ds.Tables(0).Rows.Count - 1
