@@ -138,19 +138,19 @@ Public Class ctlGoldXChange
 
                 Dim sMessage As String
                 Dim ret As Integer
-                ' 7 is the No result of MsgBox. Users without access 512 get no offer and take the
-                ' same path as answering No.
-                If FCSecurity.CheckUserAccess(512) Then
+                ' Users without the right to add customers get no offer and take the same path as
+                ' answering No.
+                If FCSecurity.CheckUserAccess(NortaVia.NortaViaHelper.ePermissions.AddCustomer) Then
                     sMessage = TranslateText("That customer does not exist") & vbNewLine & TranslateText("Would you like to add this as a new customer?")
                     ret = CInt(MsgBox(sMessage, MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, TranslateText("Add New Customer?")))
                 Else
-                    ret = 7
+                    ret = MsgBoxResult.No
                     sMessage = TranslateText("That customer does not exist")
                     MsgBox(sMessage, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, TranslateText("Customer does not exist"))
                 End If
 
 
-                If ret = 7 Then
+                If ret = MsgBoxResult.No Then
                     btnClear_Click(Nothing, Nothing)
                     Exit Sub
                 End If
