@@ -84,7 +84,6 @@ Public Class ctlMiniPOS
     Public Sub LoadSales()
         Try
 
-            Dim total As Double = 0.0
             Dim los As New Invoice(DataObject)
             lvSales.Items.Clear()
             los.SaleDate = Now.Date
@@ -95,14 +94,12 @@ Public Class ctlMiniPOS
             los.Status = Invoice.StatusTypes.Completed
             Dim sales() = los.Find("SaleDate", PeldaLin.PeldaLinHelper.SortDirections.Descending)
             For i As Integer = 0 To sales.Length - 1
-                Dim itm As New ListViewItem
-                itm = lvSales.Items.Add(sales(i).SaleDate.ToLongTimeString)
+                Dim itm As ListViewItem = lvSales.Items.Add(sales(i).SaleDate.ToLongTimeString)
                 ' Void and print read the invoice UID from Tag.
                 itm.Tag = sales(i).UID
                 itm.SubItems.Add(sales(i).InvoiceNo)
                 itm.SubItems.Add(sales(i).Description)
-                total = sales(i).Total
-                itm.SubItems.Add(total.ToString("C2"))
+                itm.SubItems.Add(sales(i).Total.ToString("C2"))
                 If UserSecurity.UserType = UserSecurity.UserTypes.Administrator Then
                     itm.SubItems.Add(los.CashierName)
                 End If
