@@ -126,7 +126,7 @@ Public Class ctlMiniPOS
 
     Private Sub CalculateItemTotal()
         Try
-            Dim subTotal, tax As Double
+            Dim subTotal As Double
             If bTaxable Then
                 CalculateTax()
             Else
@@ -436,7 +436,6 @@ Public Class ctlMiniPOS
     ''' </summary>
     Private Sub lvSales_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvSales.ColumnClick, lvInvoiceDetails.ColumnClick
         Try
-            Dim bIsNum As Boolean = False
             Dim objSort As New SortClass
             objSort.column = e.Column
             ' An empty list is left unsorted before Items(0) is read.
@@ -524,7 +523,6 @@ Public Class ctlMiniPOS
             End If
 
             Dim inv As New Invoice(DataObject)
-            Dim det As New InvoiceDetail(DataObject)
             Dim items() As InvoiceDetail = {}
             Dim ResultsNew As DataSet
             Dim total As Double = 0.0
