@@ -580,7 +580,7 @@ Public Class ctlMiniPOS
                     inv.LocationID = StoreLocation.UID
                     inv.DrawerID = DrawerID
                     inv.Description = txtInvoiceDescription.Text
-                    inv.Status = 2
+                    inv.Status = Invoice.StatusTypes.Completed
                     inv.CashierName = UserSecurity.UserName
                     inv.ItemDetails = items
                     ' Subtotal and Total are both the sum of the line totals, which already
