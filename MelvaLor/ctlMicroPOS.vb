@@ -48,7 +48,6 @@ Public Class ctlMicroPOS
     ''' </summary>
     Public Sub LoadSales()
         Try
-            Dim dTotal As Double = 0
             Dim CurrentMicroSales As New TCInvoiceBase.Invoice(DataObject)
             lvSales.Items.Clear()
             CurrentMicroSales.SaleDate = Now.Date
@@ -59,13 +58,11 @@ Public Class ctlMicroPOS
             CurrentMicroSales.Status = TCInvoiceBase.Invoice.StatusTypes.Closed
 
             For Each SalesRecord As TCInvoiceBase.Invoice In CurrentMicroSales.Find("SaleDate", PeldaLin.PeldaLinHelper.SortDirections.Ascending)
-                Dim lvItem As New ListViewItem
-                lvItem = lvSales.Items.Add(SalesRecord.SaleDate.ToLongTimeString)
+                Dim lvItem As ListViewItem = lvSales.Items.Add(SalesRecord.SaleDate.ToLongTimeString)
                 lvItem.Tag = SalesRecord.UID
                 lvItem.SubItems.Add(SalesRecord.InvoiceNo)
                 lvItem.SubItems.Add(SalesRecord.Description)
-                dTotal = SalesRecord.Total
-                lvItem.SubItems.Add(dTotal.ToString("C2"))
+                lvItem.SubItems.Add(SalesRecord.Total.ToString("C2"))
                 ' Administrators get an extra subitem holding the cashier's name.
                 If UserSecurity.UserType = ZaldaLia.UserSecurity.UserTypes.Administrator Then
                     lvItem.SubItems.Add(SalesRecord.CashierName)
