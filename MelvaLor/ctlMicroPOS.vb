@@ -251,7 +251,6 @@ Public Class ctlMicroPOS
     ''' </summary>
     Private Sub lvSales_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvSales.ColumnClick, lvInvoiceDetails.ColumnClick
         Try
-            Dim bIsDate As Boolean = False
             Dim myCompare As New SortClass
             myCompare.column = e.Column
             If sender.Items.Count = 0 Then
@@ -340,7 +339,6 @@ Public Class ctlMicroPOS
                 Exit Sub
             End If
             Dim invoice As New TCInvoiceBase.Invoice(DataObject)
-            Dim invoiceDetail As New TCInvoiceBase.InvoiceDetail(DataObject)
             Dim invoiceDetailList() As TCInvoiceBase.InvoiceDetail = {}
             Dim dTotal As Double = 0
             Dim dTransNo As Long = 0
