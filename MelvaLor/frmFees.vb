@@ -202,7 +202,7 @@ Public Class frmFees
                     lvItem.Tag = .UID
                     lvItem.Text = .StartAmount.ToString("C2")
                     lvItem.SubItems.Add(.EndAmount.ToString("C2"))
-                    lvItem.SubItems.Add(Convert.ToString(.FeeAmount))
+                    lvItem.SubItems.Add(.FeeAmount)
                     lvItem.SubItems.Add(.AdditionalCharge.ToString("C2"))
                     lvFees.Items.Add(lvItem)
 
@@ -420,7 +420,7 @@ Public Class frmFees
 
                 ' Taken before ClearAll, which drops Fee. For example, an end of 100 makes the
                 ' next start 100.01.
-                Dim dEndAmount As Double = CDbl(Fee.EndAmount) + 0.01
+                Dim dEndAmount As Double = Fee.EndAmount + 0.01
 
                 ' Without a UID the fee is inserted and its UID stored in the item Tag. Otherwise
                 ' the Fee loaded from the selected row is overwritten, so Add also acts as an
