@@ -94,8 +94,6 @@ Public Class frmFees
     End Function
 
     Private Sub lvFees_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvFees.ColumnClick
-        Dim bIsNumeric As Boolean = False
-
         Dim s As New SortClass
         s.column = e.Column
         Try
@@ -217,7 +215,6 @@ Public Class frmFees
             lblRowsRemaining.Text = "(" & 4 - i & " rows remaining)"
 
 
-            Dim bIsNumeric As Boolean = False
             Dim s As New SortClass
             s.column = 0
 
