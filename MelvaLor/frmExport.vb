@@ -225,15 +225,13 @@ Public Class frmExport
                     tcRE.ExcelFileFormat = ExcelFileFormats.xlsWorkbookNormal
                     Dim iD As New TCRecordsExport.TCRecordsExport.ExcelData
                     Dim TableName As String
-                    Dim dSet As DataSet
                     ' The whole of each checked table is read with SELECT * and added to the
                     ' single file at ExportPath.
                     For TableIndex As Integer = 0 To xlsTableList.CheckedItems.Count - 1
                         TableName = xlsTableList.CheckedItems.Item(TableIndex)
                         ' Lets the window repaint between table queries, which can take a while.
                         Application.DoEvents()
-                        dSet = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT * FROM " & TableName)
-                        iD.ExcelData = dSet
+                        iD.ExcelData = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT * FROM " & TableName)
                         iD.FilePath = tcRE.ExportPath
                         iD.TableName = TableName
                         tcRE.AddData(iD)
@@ -277,8 +275,7 @@ Public Class frmExport
                             NewFilePath = Path.Combine(txtExportPath.Text, txtFileName.Text & "_" & TableName & "." & FileExt)
                         End If
                         Application.DoEvents()
-                        Dim dSet As DataSet = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT * FROM " & TableName)
-                        iD.CSVData = dSet
+                        iD.CSVData = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT * FROM " & TableName)
                         iD.FilePath = NewFilePath
                         iD.TableName = TableName
                         tcRE.AddData(iD)
@@ -289,7 +286,6 @@ Public Class frmExport
                     tcRE.Exporter = TCRecordsExport.TCRecordsExport.Exporters.XMLFile
                     Dim iD As New TCRecordsExport.TCRecordsExport.XMLData
                     Dim TableName As String
-                    Dim dSet As DataSet
                     Dim NewFilePath As String
                     ' XML also writes one file per table, with the same naming rule as CSV.
                     For TableIndex As Integer = 0 To xmlTableList.CheckedItems.Count - 1
@@ -301,8 +297,7 @@ Public Class frmExport
                             NewFilePath = Path.Combine(txtExportPath.Text, txtFileName.Text & "_" & TableName & "." & FileExt)
                         End If
                         Application.DoEvents()
-                        dSet = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT * FROM " & TableName)
-                        iD.XMLData = dSet
+                        iD.XMLData = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT * FROM " & TableName)
                         iD.FilePath = NewFilePath
                         iD.TableName = TableName
                         tcRE.AddData(iD)
