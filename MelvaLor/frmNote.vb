@@ -74,8 +74,7 @@ Public Class frmNote
                 ' An empty array has upper bound -1, so the loop is skipped and the list stays
                 ' empty.
                 For Index = 0 To AllNotes.GetUpperBound(0)
-                    Dim lvItem As New ListViewItem
-                    lvItem = lvNotes.Items.Add(AllNotes(Index).NoteDate)
+                    Dim lvItem As ListViewItem = lvNotes.Items.Add(AllNotes(Index).NoteDate)
                     ' Tag holds the note UID, which the SelectedIndexChanged handler passes back
                     ' to ShowNote.
                     lvItem.Tag = AllNotes(Index).UID
