@@ -153,8 +153,6 @@ Public Class frmNote
 
     Private mIntSelectedCol As Integer
     Private Sub lvNotes_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvNotes.ColumnClick
-        Dim blnAltSort As Boolean = False
-
         Try
             'Create the Sort Class instance.
             Dim sortClass As SortClass = New SortClass
