@@ -41,7 +41,6 @@ Public Class frmOFACResults
     ''' throws at Items(0), which is logged, and nothing is sorted.
     ''' </summary>
     Private Sub lvResults_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvResults.ColumnClick
-        Dim blnNumeric As Boolean = False
         Dim objSort As New SortClass
 
         objSort.column = e.Column
