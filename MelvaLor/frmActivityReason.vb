@@ -48,7 +48,6 @@ Public Class frmActivityReason
             LoginInfo.UseDSN = UseDSN
             LoginInfo.ConnectionString = ConnectionString
 
-            Dim PH As New TCPrint.TCPrintHelper
             Dim PrinterInfo As New TCPrint.TCPrintHelper.PrinterInfo
 
             PrinterInfo.PrinterName = My.Settings.ReportPrinter
