@@ -84,7 +84,6 @@ Public Class frmOthers
     End Sub
 
     Private Sub lvOtherCharges_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvOtherCharges.ColumnClick
-        Dim mSortIt As Boolean = False
         Dim tmpSorter As New SortClass
         tmpSorter.column = e.Column
 
