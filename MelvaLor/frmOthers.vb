@@ -136,7 +136,7 @@ Public Class frmOthers
     Private Sub ResetCharges()
         Dim arrOtherCharges() As OtherChargesList
         Dim i As Integer
-        Dim strTmp As ListViewItem
+        Dim lvItem As ListViewItem
 
         Try
             lvOtherCharges.Items.Clear()
@@ -145,12 +145,12 @@ Public Class frmOthers
             ' An empty result leaves the list empty.
             If arrOtherCharges.Count > 0 Then
                 For i = 0 To arrOtherCharges.Length - 1
-                    strTmp = New ListViewItem
-                    strTmp.Tag = arrOtherCharges(i).UID
-                    strTmp.Text = arrOtherCharges(i).ItemName
-                    strTmp.SubItems.Add(arrOtherCharges(i).ItemDescription)
-                    strTmp.SubItems.Add(arrOtherCharges(i).DefaultPrice.ToString("C2"))
-                    lvOtherCharges.Items.Add(strTmp)
+                    lvItem = New ListViewItem
+                    lvItem.Tag = arrOtherCharges(i).UID
+                    lvItem.Text = arrOtherCharges(i).ItemName
+                    lvItem.SubItems.Add(arrOtherCharges(i).ItemDescription)
+                    lvItem.SubItems.Add(arrOtherCharges(i).DefaultPrice.ToString("C2"))
+                    lvOtherCharges.Items.Add(lvItem)
                 Next
             End If
             ' Nothing loaded after a refresh, so Add starts a new record.
