@@ -149,8 +149,6 @@ Public Class ctlPrintReports
             ' When no user matches, the filter below runs against the search object itself.
             If users.Length > 0 Then usrSecurity = usrSecurity.GetUser(users(0).UID)
 
-            Dim printCtl As New TCPrint.TCPrintHelper
-
             Dim reportName As String = ""
             For i As Integer = 0 To reports.Length - 1
                 ' Only the file name after the last backslash is kept, in proper case. The list
