@@ -121,7 +121,7 @@ Public Class ctlPrintReports
         End Try
     End Sub
 
-    Private Sub frmPrintReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ctlPrintReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Cursor = Cursors.WaitCursor
 
