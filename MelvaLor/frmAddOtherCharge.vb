@@ -221,7 +221,6 @@ Public Class frmAddOtherCharge
     ' LAST MODIFIED: 3/27/08 @ 6:43AM
 
     Private Sub lvOtherCharges_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvOtherCharges.ColumnClick
-        Dim FormSort As Boolean = False
         Dim ClassSort As New SortClass
 
         ' SET SORT COLUMN
