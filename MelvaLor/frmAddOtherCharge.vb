@@ -258,10 +258,9 @@ Public Class frmAddOtherCharge
             End If
 
             ' CARRY OUT SORT
-            Dim IComparer As IComparer = ClassSort
             ' Assigning the sorter sorts the list at once. Column type comes from the first row
             ' only, so mixed values in a column still use that row's type.
-            lvOtherCharges.ListViewItemSorter = IComparer
+            lvOtherCharges.ListViewItemSorter = ClassSort
 
         Catch ex As Exception
 
