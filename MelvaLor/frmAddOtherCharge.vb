@@ -301,7 +301,7 @@ Public Class frmAddOtherCharge
 
 #Region "Form Events"
 
-    Private Sub frmOthers_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmAddOtherCharge_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         ' SAVE DIMENSIONS/POSITION OF FORM
         SaveTheme(Me)
@@ -311,7 +311,7 @@ Public Class frmAddOtherCharge
     ' PURPOSE: LOAD OBJECT, VARIABLES, AND PARAMETERS
     ' LAST MODIFIED: 3/27/08 @ 6:07AM
 
-    Private Sub frmOthers_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddOtherCharge_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Enter in any field triggers Add.
         Try
             ' SET DEFAULT BUTTON TO ADD
