@@ -171,10 +171,10 @@ Public Class frmCashDrawer
       DrawerID = selGUID.ToString
       ' The drawer number is the list position plus one. This relies on the load loop adding
       ' exactly one item for each drawer number, in order from 1, so index 0 is drawer 1.
-      DrawerNumber = CInt((cboDrawer.SelectedIndex + 1))
+      DrawerNumber = cboDrawer.SelectedIndex + 1
       DrawerTotal = Unformat(txtTotal.Text)
 
-      objDrawers.DrawerNumber = CInt((cboDrawer.SelectedIndex + 1))
+      objDrawers.DrawerNumber = cboDrawer.SelectedIndex + 1
       objDrawers.UserID = UserSecurity.UID
       objDrawers.CurrentFunds = Unformat(txtTotal.Text)
       objDrawers.LocationID = StoreLocation.UID
