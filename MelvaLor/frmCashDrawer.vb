@@ -167,8 +167,7 @@ Public Class frmCashDrawer
         Next
       End If
 
-      Dim selGUID As Guid = Guid.NewGuid
-      DrawerID = selGUID.ToString
+      DrawerID = Guid.NewGuid.ToString
       ' The drawer number is the list position plus one. This relies on the load loop adding
       ' exactly one item for each drawer number, in order from 1, so index 0 is drawer 1.
       DrawerNumber = cboDrawer.SelectedIndex + 1
