@@ -79,9 +79,6 @@ Public Class frmCashDrawer
 
   Private Sub frmCashDrawer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     Try
-      Dim db As New PeldaLin.PeldaLinHelper
-      db.LoginInfo = GetDataLogin()
-      Dim locDrawers As New DataSet
       Dim blnAvailable As Boolean = True
       ' Every drawer number gets exactly one item, whether it is free, open or closed, so list
       ' positions stay in step with drawer numbers.
