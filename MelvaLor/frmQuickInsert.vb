@@ -194,9 +194,7 @@ Public Class frmQuickInsert
         If My.Settings.RS232Port.Contains("STX") Or My.Settings.RS232Port.Contains("ImageSafe") Then
             Dim CheckData As ZaldaLia.CheckReader = ChkReader.ProcessDocument
             If CheckData.Result = ZaldaLia.CheckReader.Results.Success Then
-                Dim CheckInfo As New TCReader.CheckInfo
-
-                CheckInfo = ParseMICRString(Me, CheckData.MICRData.RawMICRData)
+                Dim CheckInfo As TCReader.CheckInfo = ParseMICRString(Me, CheckData.MICRData.RawMICRData)
                 ' A failed parse leaves the form unchanged.
                 If CheckInfo.ReadStatus = TCReader.ReadStatus.Successful Then
                     ' Load the data into the screen
