@@ -146,11 +146,8 @@ Public Class frmPicture
    Public Function ShowPictureDialog() As Boolean
       Try
          Dim imageDialog As OpenFileDialog = New OpenFileDialog
-         Dim filterText As String
 
-         filterText = "Pictures|*.jpg;*.bmp;*.gif;*.png|All Files (*.*)|*.*"
-
-         imageDialog.Filter = filterText
+         imageDialog.Filter = "Pictures|*.jpg;*.bmp;*.gif;*.png|All Files (*.*)|*.*"
          imageDialog.ShowDialog()
          Me.btnTakePicture.Text = "Save Picture"
 
@@ -274,14 +271,13 @@ Public Class frmPicture
             Me.picPicture.Image.Save(tempFilePath, System.Drawing.Imaging.ImageFormat.Jpeg)
 
             If System.IO.File.Exists(tempFilePath) Then
-               Dim p As Process
                Dim startInfo As New ProcessStartInfo
                startInfo.CreateNoWindow = False
                ' Printing goes through the shell "print" verb of the .jpg handler, not a
                ' PrintDocument.
                startInfo.Verb = "print"
                startInfo.FileName = tempFilePath
-               p = Process.Start(startInfo)
+               Process.Start(startInfo)
             End If
          End If
       Catch ex As Exception
