@@ -60,9 +60,8 @@ Public Class frmDrawerList
     End Sub
 
     Private Sub frmDrawerList_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles Me.KeyPress
-        ' 27 is the Escape key; KeyPreview on the form lets it arrive here even while the list has
-        ' focus.
-        If Asc(e.KeyChar.ToString) = 27 Then Me.Close()
+        ' KeyPreview on the form lets Escape arrive here even while the list has focus.
+        If Asc(e.KeyChar.ToString) = Keys.Escape Then Me.Close()
     End Sub
 
     Private Sub frmDrawerList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
