@@ -323,7 +323,7 @@ Public Class frmTestMICR
         ' the date track, then the ID track.
         Dim strName As String = MAG.Substring(0, MAG.IndexOf("?"))
         Dim strDateOfBirth As String = ""
-        Dim strIDNumber As String = ""
+        Dim strIDTrack As String = ""
 
         '****************************************************
         '** Tracks Read keep track of how many tracks were
@@ -351,15 +351,15 @@ Public Class frmTestMICR
 
         strDateOfBirth = strDateOfBirth.Replace(vbCr, "")
 
-        strIDNumber = ""
+        strIDTrack = ""
 
         If MAG.Contains("?") Then
-            strIDNumber = MAG.Substring(0, MAG.IndexOf("?"))
+            strIDTrack = MAG.Substring(0, MAG.IndexOf("?"))
             MAG = MAG.Substring(MAG.IndexOf("?") + 1)
-            strIDNumber = strIDNumber.PadRight(82)
+            strIDTrack = strIDTrack.PadRight(82)
         End If
 
-        strIDNumber = strIDNumber.Replace(vbCr, "")
+        strIDTrack = strIDTrack.Replace(vbCr, "")
         '*******************************
         '** Parse the relevant data out
         '*******************************
@@ -432,8 +432,8 @@ Public Class frmTestMICR
 
         End If
 
+        Dim strIDNumber As String = ""
         Dim strExpirationDate As String = ""
-        Dim strHeigth As String = ""
         Dim strBirthDate As String = ""
         If strDateOfBirth <> "" Then
             intTracksRead += 1
@@ -442,7 +442,7 @@ Public Class frmTestMICR
             '*****************
             strDateOfBirth = strDateOfBirth.Substring(7)
 
-            strExpirationDate = strDateOfBirth.Substring(0, 14)
+            strIDNumber = strDateOfBirth.Substring(0, 14)
 
             Dim strDABDay As String = strDateOfBirth.Substring(0, 2)
 
@@ -452,40 +452,40 @@ Public Class frmTestMICR
                 strDABDay = ConvertNumberToLetter(strDABDay)
             End If
 
-            intLengthCounter = 14 - strExpirationDate.IndexOf("=", 1)
+            intLengthCounter = 14 - strIDNumber.IndexOf("=", 1)
             ' With no "=" the counter is 15. This guard leaves the 14-char window uncut instead of
             ' using a negative length.
-            If Not (strExpirationDate.Length - intLengthCounter < 0) Then
-                strExpirationDate = strExpirationDate.Substring(0, strExpirationDate.Length - intLengthCounter)
+            If Not (strIDNumber.Length - intLengthCounter < 0) Then
+                strIDNumber = strIDNumber.Substring(0, strIDNumber.Length - intLengthCounter)
             End If
 
-            strExpirationDate = strExpirationDate.Substring(2)
-            strDateOfBirth = strDateOfBirth.Substring(strExpirationDate.Length + 2)
+            strIDNumber = strIDNumber.Substring(2)
+            strDateOfBirth = strDateOfBirth.Substring(strIDNumber.Length + 2)
 
-            strExpirationDate = strExpirationDate.Replace("^", "")
-            strExpirationDate = strExpirationDate.Replace("$", "")
+            strIDNumber = strIDNumber.Replace("^", "")
+            strIDNumber = strIDNumber.Replace("$", "")
             strDateOfBirth = strDateOfBirth.Replace("=", "")
 
-            strExpirationDate = (strDABDay & strExpirationDate).Trim()
+            strIDNumber = (strDABDay & strIDNumber).Trim()
 
-            Dim strHeigthNumberArray As String = strDateOfBirth.Substring(0, 4)
-            intLengthCounter = 4 - strHeigthNumberArray.IndexOf("^", 1)
-            strDateOfBirth = strDateOfBirth.Substring(strHeigthNumberArray.Length)
+            Dim strExpirationField As String = strDateOfBirth.Substring(0, 4)
+            intLengthCounter = 4 - strExpirationField.IndexOf("^", 1)
+            strDateOfBirth = strDateOfBirth.Substring(strExpirationField.Length)
 
-            strHeigthNumberArray = strHeigthNumberArray.Replace("^", "")
-            strHeigthNumberArray = strHeigthNumberArray.Replace("$", "")
-            strHeigthNumberArray = strHeigthNumberArray.Replace("=", "")
+            strExpirationField = strExpirationField.Replace("^", "")
+            strExpirationField = strExpirationField.Replace("$", "")
+            strExpirationField = strExpirationField.Replace("=", "")
 
             ' Chars 2-3 go to strYear and chars 0-1 to strMonth. The text is built as year/1/month
             ' and parsed with the current culture's date rules.
-            Dim strYear As String = strHeigthNumberArray.Substring(2)
-            Dim strMonth As String = strHeigthNumberArray.Substring(0, 2)
+            Dim strYear As String = strExpirationField.Substring(2)
+            Dim strMonth As String = strExpirationField.Substring(0, 2)
 
             If IsDate(strYear & "/" & "1" & "/" & strMonth) Then
                 ' The DateTime is stored as culture-formatted text.
-                strHeigth = Convert.ToDateTime(strYear & "/" & "1" & "/" & strMonth)
+                strExpirationDate = Convert.ToDateTime(strYear & "/" & "1" & "/" & strMonth)
             Else
-                strHeigth = "1/1/9999"
+                strExpirationDate = "1/1/9999"
             End If
 
             strBirthDate = strDateOfBirth.Substring(0, 8)
@@ -504,29 +504,29 @@ Public Class frmTestMICR
 
         Dim strSex As String = ""
         Dim Heigth As String = ""
-        If strIDNumber <> "" Then
+        If strIDTrack <> "" Then
             intTracksRead += 1
             '*******************
             '** Remove the DAQ
             '*******************
-            strIDNumber = strIDNumber.Substring(3)
+            strIDTrack = strIDTrack.Substring(3)
 
-            strZipCode = strIDNumber.Substring(0, 11)
+            strZipCode = strIDTrack.Substring(0, 11)
 
             strZipCode = strZipCode.Substring(0, 5)
             ' ZIP is chars 0-4, a dash, then chars 5-8, e.g. "787010123" gives "78701-0123".
-            strZipCode = strZipCode & "-" & strIDNumber.Substring(5, 4)
+            strZipCode = strZipCode & "-" & strIDTrack.Substring(5, 4)
 
 
             ' Char 27 is mapped to Male/Female. Any other value is shown as read.
-            strSex = strIDNumber.Substring(27, 1)
+            strSex = strIDTrack.Substring(27, 1)
             If strSex = "M" Then
                 strSex = "Male"
             ElseIf strSex = "F" Then
                 strSex = "Female"
             End If
 
-            Heigth = strIDNumber.Substring(28, 3)
+            Heigth = strIDTrack.Substring(28, 3)
 
         End If
 
@@ -538,12 +538,10 @@ Public Class frmTestMICR
         strInfo = strInfo & "State: " & strState & vbCrLf
         strInfo = strInfo & "Zip Code: " & strZipCode & vbCrLf
         strInfo = strInfo & "BirthDay: " & strBirthDate & vbCrLf
-        strInfo = strInfo & "ExpirationDate: " & strHeigth & vbCrLf
+        strInfo = strInfo & "ExpirationDate: " & strExpirationDate & vbCrLf
         strInfo = strInfo & "Heigth: " & Heigth & vbCrLf
         strInfo = strInfo & "Sex: " & strSex & vbCrLf
-        ' Display labels do not follow the variable names: strExpirationDate is shown as IDNumber,
-        ' strHeigth as ExpirationDate and Heigth as Heigth.
-        strInfo = strInfo & "IDNumber: " & strExpirationDate & vbCrLf
+        strInfo = strInfo & "IDNumber: " & strIDNumber & vbCrLf
         ' This counts the tracks whose parsing block was entered, from 0 to 3.
         strInfo = strInfo & "Tracks Read: " & intTracksRead & vbCrLf
 
