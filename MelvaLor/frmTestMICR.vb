@@ -222,12 +222,12 @@ Public Class frmTestMICR
     End Function
 
 
-    Private Function ConvertNumberToLetter(ByVal strNumber As Integer) As String
-        If strNumber = 0 Then
+    Private Function ConvertNumberToLetter(ByVal intNumber As Integer) As String
+        If intNumber = 0 Then
             Return "00"
         Else
             ' 1 maps to "A" and 26 to "Z". 0 gives the two-character "00".
-            Return Chr(65 + strNumber - 1)
+            Return Chr(65 + intNumber - 1)
         End If
     End Function
 
