@@ -138,19 +138,19 @@ Public Class ctlGoldXChange
 
                 Dim sMessage As String
                 Dim ret As Integer
-                ' 7 is the No result of MsgBox. Users without access 512 get no offer and take the
-                ' same path as answering No.
-                If FCSecurity.CheckUserAccess(512) Then
+                ' Users without the right to add customers get no offer and take the same path as
+                ' answering No.
+                If FCSecurity.CheckUserAccess(NortaVia.NortaViaHelper.ePermissions.AddCustomer) Then
                     sMessage = TranslateText("That customer does not exist") & vbNewLine & TranslateText("Would you like to add this as a new customer?")
                     ret = CInt(MsgBox(sMessage, MsgBoxStyle.YesNo + MsgBoxStyle.Question + MsgBoxStyle.SystemModal, TranslateText("Add New Customer?")))
                 Else
-                    ret = 7
+                    ret = MsgBoxResult.No
                     sMessage = TranslateText("That customer does not exist")
                     MsgBox(sMessage, MsgBoxStyle.Critical + MsgBoxStyle.SystemModal, TranslateText("Customer does not exist"))
                 End If
 
 
-                If ret = 7 Then
+                If ret = MsgBoxResult.No Then
                     btnClear_Click(Nothing, Nothing)
                     Exit Sub
                 End If
@@ -277,10 +277,9 @@ Public Class ctlGoldXChange
 
             frmMelvaLor.RemoveLinks(frmMelvaLor.navPanelHistory)
 
-            Dim ds As New DataSet
             ' Single quotes in the UID are doubled to keep it inside the literal. This takes the
             ' newest 20 transactions, excluding status 99.
-            ds = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT TOP 20 CompanyName, TransDate FROM Transactions INNER JOIN Company ON Transactions.CompanyID = Company.CompanyID WHERE CustomerID = '" & CStr(Customer.UID).Replace("'", "''") & "' AND CurrentStatus <> 99 ORDER BY TransDate DESC")
+            Dim ds As DataSet = DataObject.ExecuteDataset(DataObject.GetConnectionString, "SELECT TOP 20 CompanyName, TransDate FROM Transactions INNER JOIN Company ON Transactions.CompanyID = Company.CompanyID WHERE CustomerID = '" & Customer.UID.Replace("'", "''") & "' AND CurrentStatus <> 99 ORDER BY TransDate DESC")
 
             Dim i2 As Integer = 0
             For i2 = 0 To ds.Tables(0).Rows.Count - 1

@@ -48,7 +48,6 @@ Public Class ctlMicroPOS
     ''' </summary>
     Public Sub LoadSales()
         Try
-            Dim dTotal As Double = 0
             Dim CurrentMicroSales As New TCInvoiceBase.Invoice(DataObject)
             lvSales.Items.Clear()
             CurrentMicroSales.SaleDate = Now.Date
@@ -59,13 +58,11 @@ Public Class ctlMicroPOS
             CurrentMicroSales.Status = TCInvoiceBase.Invoice.StatusTypes.Closed
 
             For Each SalesRecord As TCInvoiceBase.Invoice In CurrentMicroSales.Find("SaleDate", PeldaLin.PeldaLinHelper.SortDirections.Ascending)
-                Dim lvItem As New ListViewItem
-                lvItem = lvSales.Items.Add(SalesRecord.SaleDate.ToLongTimeString)
+                Dim lvItem As ListViewItem = lvSales.Items.Add(SalesRecord.SaleDate.ToLongTimeString)
                 lvItem.Tag = SalesRecord.UID
                 lvItem.SubItems.Add(SalesRecord.InvoiceNo)
                 lvItem.SubItems.Add(SalesRecord.Description)
-                dTotal = SalesRecord.Total
-                lvItem.SubItems.Add(dTotal.ToString("C2"))
+                lvItem.SubItems.Add(SalesRecord.Total.ToString("C2"))
                 ' Administrators get an extra subitem holding the cashier's name.
                 If UserSecurity.UserType = ZaldaLia.UserSecurity.UserTypes.Administrator Then
                     lvItem.SubItems.Add(SalesRecord.CashierName)
@@ -254,7 +251,6 @@ Public Class ctlMicroPOS
     ''' </summary>
     Private Sub lvSales_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvSales.ColumnClick, lvInvoiceDetails.ColumnClick
         Try
-            Dim bIsDate As Boolean = False
             Dim myCompare As New SortClass
             myCompare.column = e.Column
             If sender.Items.Count = 0 Then
@@ -343,7 +339,6 @@ Public Class ctlMicroPOS
                 Exit Sub
             End If
             Dim invoice As New TCInvoiceBase.Invoice(DataObject)
-            Dim invoiceDetail As New TCInvoiceBase.InvoiceDetail(DataObject)
             Dim invoiceDetailList() As TCInvoiceBase.InvoiceDetail = {}
             Dim dTotal As Double = 0
             Dim dTransNo As Long = 0

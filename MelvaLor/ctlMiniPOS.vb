@@ -84,7 +84,6 @@ Public Class ctlMiniPOS
     Public Sub LoadSales()
         Try
 
-            Dim total As Double = 0.0
             Dim los As New Invoice(DataObject)
             lvSales.Items.Clear()
             los.SaleDate = Now.Date
@@ -95,14 +94,12 @@ Public Class ctlMiniPOS
             los.Status = Invoice.StatusTypes.Completed
             Dim sales() = los.Find("SaleDate", PeldaLin.PeldaLinHelper.SortDirections.Descending)
             For i As Integer = 0 To sales.Length - 1
-                Dim itm As New ListViewItem
-                itm = lvSales.Items.Add(sales(i).SaleDate.ToLongTimeString)
+                Dim itm As ListViewItem = lvSales.Items.Add(sales(i).SaleDate.ToLongTimeString)
                 ' Void and print read the invoice UID from Tag.
                 itm.Tag = sales(i).UID
                 itm.SubItems.Add(sales(i).InvoiceNo)
                 itm.SubItems.Add(sales(i).Description)
-                total = sales(i).Total
-                itm.SubItems.Add(total.ToString("C2"))
+                itm.SubItems.Add(sales(i).Total.ToString("C2"))
                 If UserSecurity.UserType = UserSecurity.UserTypes.Administrator Then
                     itm.SubItems.Add(los.CashierName)
                 End If
@@ -129,7 +126,7 @@ Public Class ctlMiniPOS
 
     Private Sub CalculateItemTotal()
         Try
-            Dim subTotal, tax As Double
+            Dim subTotal As Double
             If bTaxable Then
                 CalculateTax()
             Else
@@ -439,7 +436,6 @@ Public Class ctlMiniPOS
     ''' </summary>
     Private Sub lvSales_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvSales.ColumnClick, lvInvoiceDetails.ColumnClick
         Try
-            Dim bIsNum As Boolean = False
             Dim objSort As New SortClass
             objSort.column = e.Column
             ' An empty list is left unsorted before Items(0) is read.
@@ -527,7 +523,6 @@ Public Class ctlMiniPOS
             End If
 
             Dim inv As New Invoice(DataObject)
-            Dim det As New InvoiceDetail(DataObject)
             Dim items() As InvoiceDetail = {}
             Dim ResultsNew As DataSet
             Dim total As Double = 0.0
@@ -585,7 +580,7 @@ Public Class ctlMiniPOS
                     inv.LocationID = StoreLocation.UID
                     inv.DrawerID = DrawerID
                     inv.Description = txtInvoiceDescription.Text
-                    inv.Status = 2
+                    inv.Status = Invoice.StatusTypes.Completed
                     inv.CashierName = UserSecurity.UserName
                     inv.ItemDetails = items
                     ' Subtotal and Total are both the sum of the line totals, which already

@@ -121,7 +121,7 @@ Public Class ctlPrintReports
         End Try
     End Sub
 
-    Private Sub frmPrintReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub ctlPrintReports_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
             Me.Cursor = Cursors.WaitCursor
 
@@ -148,8 +148,6 @@ Public Class ctlPrintReports
             Dim users() As ZaldaLia.UserSecurity = usrSecurity.Find
             ' When no user matches, the filter below runs against the search object itself.
             If users.Length > 0 Then usrSecurity = usrSecurity.GetUser(users(0).UID)
-
-            Dim printCtl As New TCPrint.TCPrintHelper
 
             Dim reportName As String = ""
             For i As Integer = 0 To reports.Length - 1

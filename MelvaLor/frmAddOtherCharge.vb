@@ -221,7 +221,6 @@ Public Class frmAddOtherCharge
     ' LAST MODIFIED: 3/27/08 @ 6:43AM
 
     Private Sub lvOtherCharges_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvOtherCharges.ColumnClick
-        Dim FormSort As Boolean = False
         Dim ClassSort As New SortClass
 
         ' SET SORT COLUMN
@@ -259,10 +258,9 @@ Public Class frmAddOtherCharge
             End If
 
             ' CARRY OUT SORT
-            Dim IComparer As IComparer = ClassSort
             ' Assigning the sorter sorts the list at once. Column type comes from the first row
             ' only, so mixed values in a column still use that row's type.
-            lvOtherCharges.ListViewItemSorter = IComparer
+            lvOtherCharges.ListViewItemSorter = ClassSort
 
         Catch ex As Exception
 
@@ -303,7 +301,7 @@ Public Class frmAddOtherCharge
 
 #Region "Form Events"
 
-    Private Sub frmOthers_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
+    Private Sub frmAddOtherCharge_FormClosed(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosedEventArgs) Handles MyBase.FormClosed
 
         ' SAVE DIMENSIONS/POSITION OF FORM
         SaveTheme(Me)
@@ -313,7 +311,7 @@ Public Class frmAddOtherCharge
     ' PURPOSE: LOAD OBJECT, VARIABLES, AND PARAMETERS
     ' LAST MODIFIED: 3/27/08 @ 6:07AM
 
-    Private Sub frmOthers_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub frmAddOtherCharge_Load(ByVal sender As Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ' Enter in any field triggers Add.
         Try
             ' SET DEFAULT BUTTON TO ADD

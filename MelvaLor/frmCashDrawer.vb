@@ -79,9 +79,6 @@ Public Class frmCashDrawer
 
   Private Sub frmCashDrawer_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
     Try
-      Dim db As New PeldaLin.PeldaLinHelper
-      db.LoginInfo = GetDataLogin()
-      Dim locDrawers As New DataSet
       Dim blnAvailable As Boolean = True
       ' Every drawer number gets exactly one item, whether it is free, open or closed, so list
       ' positions stay in step with drawer numbers.
@@ -167,14 +164,13 @@ Public Class frmCashDrawer
         Next
       End If
 
-      Dim selGUID As Guid = Guid.NewGuid
-      DrawerID = selGUID.ToString
+      DrawerID = Guid.NewGuid.ToString
       ' The drawer number is the list position plus one. This relies on the load loop adding
       ' exactly one item for each drawer number, in order from 1, so index 0 is drawer 1.
-      DrawerNumber = CInt((cboDrawer.SelectedIndex + 1))
+      DrawerNumber = cboDrawer.SelectedIndex + 1
       DrawerTotal = Unformat(txtTotal.Text)
 
-      objDrawers.DrawerNumber = CInt((cboDrawer.SelectedIndex + 1))
+      objDrawers.DrawerNumber = cboDrawer.SelectedIndex + 1
       objDrawers.UserID = UserSecurity.UID
       objDrawers.CurrentFunds = Unformat(txtTotal.Text)
       objDrawers.LocationID = StoreLocation.UID

@@ -99,8 +99,8 @@ Public Class frmDNCList
             End If
 
             NewDNC.MatchText = Me.txtMatch.Text
-            NewDNC.Prevent = CBool(Me.chkPrevent.Checked)
-            NewDNC.Warn = CBool(Me.chkWarning.Checked)
+            NewDNC.Prevent = Me.chkPrevent.Checked
+            NewDNC.Warn = Me.chkWarning.Checked
             ' The row is added only after Add returns; if Add throws, the list is left unchanged.
             NewDNC.Add()
 
@@ -146,9 +146,6 @@ Public Class frmDNCList
     End Sub
 
     Private Sub lvDNC_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvDNC.ColumnClick
-        Dim blnSortAscending As Boolean = False
-        Dim strCheck As String
-
         Dim objSort As New SortClass
         objSort.column = e.Column
         Try
@@ -201,8 +198,8 @@ Public Class frmDNCList
                 End Select
 
                 txtMatch.Text = dnc.MatchText
-                chkPrevent.Checked = CBool(dnc.Prevent)
-                chkWarning.Checked = CBool(dnc.Warn)
+                chkPrevent.Checked = dnc.Prevent
+                chkWarning.Checked = dnc.Warn
             End If
         End If
     End Sub

@@ -26,7 +26,7 @@ Public Class frmDepositSlipSelector
           lItem.SubItems.Add(arr(x).Check.CheckNo)
           lItem.SubItems.Add(arr(x).Customer.LastName & ", " & arr(x).Customer.FirstName)
           lItem.SubItems.Add(arr(x).Company.CompanyName)
-          lItem.SubItems.Add(CDbl(arr(x).Check.TransAmount).ToString("C2"))
+          lItem.SubItems.Add(arr(x).Check.TransAmount.ToString("C2"))
 
           Me.lvItems.Items.Add(lItem)
         Else
@@ -45,7 +45,6 @@ Public Class frmDepositSlipSelector
   Private Sub lvItems_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvItems.ColumnClick
 
     Try
-      Dim lIsNumeric As Boolean = False
       Dim s As New SortClass
       s.column = e.Column
 

@@ -94,8 +94,6 @@ Public Class frmFees
     End Function
 
     Private Sub lvFees_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvFees.ColumnClick
-        Dim bIsNumeric As Boolean = False
-
         Dim s As New SortClass
         s.column = e.Column
         Try
@@ -202,7 +200,7 @@ Public Class frmFees
                     lvItem.Tag = .UID
                     lvItem.Text = .StartAmount.ToString("C2")
                     lvItem.SubItems.Add(.EndAmount.ToString("C2"))
-                    lvItem.SubItems.Add(Convert.ToString(.FeeAmount))
+                    lvItem.SubItems.Add(.FeeAmount)
                     lvItem.SubItems.Add(.AdditionalCharge.ToString("C2"))
                     lvFees.Items.Add(lvItem)
 
@@ -217,7 +215,6 @@ Public Class frmFees
             lblRowsRemaining.Text = "(" & 4 - i & " rows remaining)"
 
 
-            Dim bIsNumeric As Boolean = False
             Dim s As New SortClass
             s.column = 0
 
@@ -420,7 +417,7 @@ Public Class frmFees
 
                 ' Taken before ClearAll, which drops Fee. For example, an end of 100 makes the
                 ' next start 100.01.
-                Dim dEndAmount As Double = CDbl(Fee.EndAmount) + 0.01
+                Dim dEndAmount As Double = Fee.EndAmount + 0.01
 
                 ' Without a UID the fee is inserted and its UID stored in the item Tag. Otherwise
                 ' the Fee loaded from the selected row is overwritten, so Add also acts as an

@@ -98,7 +98,7 @@ Public Class frmMultiCheck
             End If
 
             If IsNumeric(txtCheckAmount.Text) Then
-                If CDbl(Unformat(txtCheckAmount.Text)) <= 0 Then
+                If Unformat(txtCheckAmount.Text) <= 0 Then
                     ErrorMsg = TranslateText("Invalid check amount") & vbNewLine & TranslateText("Please enter a valid check amount")
                     MessageBox.Show(ErrorMsg, "Invalid Check Amount", MessageBoxButtons.OK, MessageBoxIcon.Error)
                     SetFocus(txtCheckAmount)
@@ -161,7 +161,6 @@ Public Class frmMultiCheck
             strAcctNo = MICR.Substring(MICR.LastIndexOf("@") + 1)
             Bank = LookupBank(strRoutingNo)
             Dim CustomerBanks As New ZaldaLia.CustomerBanks(DataObject)
-            Dim Comp As New ZaldaLia.Company(DataObject)
             If Not IsNothing(Bank) Then
                 Company = LookupCompany(Bank, strAcctNo)
             Else
@@ -270,8 +269,7 @@ Public Class frmMultiCheck
                     ' condition holds. "And" evaluates all of the conditions.
                     If InetConnected And Not WorkingOffline And StoreLocation.UseCheckGuard And (StoreLocation.CheckGuardMode = ZaldaLia.Location.CheckGuardModes.Internet) Then
                         Dim q As New CheckGuard1.CheckGuard
-                        Dim L As New CheckGuardAPI.CheckGuard1.Location
-                        L = GetStoreInfo()
+                        Dim L As CheckGuardAPI.CheckGuard1.Location = GetStoreInfo()
                         Dim retArray As CheckGuardAPI.CheckGuard1.sInfoData = q.GetInfoData(L, txtRoutingNo.Text, txtAcctNo.Text)
                         If retArray.BankExists Then
                             lblBankName.Text = "(" & retArray.BankName & ")"
@@ -290,21 +288,21 @@ Public Class frmMultiCheck
     Private Sub CalculateFee(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCheckAmount.Leave, cboTable.SelectedValueChanged
         Try
             Dim Fee As New ZaldaLia.Fee(DataObject)
-            Dim strFeeAmount As Double = 0
+            Dim dblFeeAmount As Double = 0
             Dim TotalFeeCharge As Double = 0
             Dim CheckAmount As Double = 0
             Dim due As Double
             Dim sActualFee As String
-            Dim FeeAmount As String = txtCheckAmount.Text
+            Dim strCheckAmount As String = txtCheckAmount.Text
 
             ' Currency symbol and parentheses are stripped because this box is rewritten in "C2"
             ' format and may show a negative value as "($250.00)". That becomes "250.00", and
             ' Math.Abs keeps the amount positive.
-            FeeAmount = FeeAmount.Replace(CurrencySymbol, "")
-            FeeAmount = FeeAmount.Replace("(", "")
-            FeeAmount = FeeAmount.Replace(")", "")
-            If IsNumeric(FeeAmount) Then
-                CheckAmount = Math.Abs(CDec(FeeAmount))
+            strCheckAmount = strCheckAmount.Replace(CurrencySymbol, "")
+            strCheckAmount = strCheckAmount.Replace("(", "")
+            strCheckAmount = strCheckAmount.Replace(")", "")
+            If IsNumeric(strCheckAmount) Then
+                CheckAmount = Math.Abs(CDec(strCheckAmount))
             Else
                 txtCheckAmount.Text = "0.00"
             End If
@@ -322,7 +320,7 @@ Public Class frmMultiCheck
             sActualFee = ""
             If Fee.FeeAmount.EndsWith("%") Then
                 sActualFee = Fee.FeeAmount.Substring(0, Fee.FeeAmount.Length - 1)
-                strFeeAmount = (CDbl(sActualFee) / 100) * Decimal.ToDouble(CheckAmount)
+                dblFeeAmount = (CDbl(sActualFee) / 100) * Decimal.ToDouble(CheckAmount)
                 sActualFee &= "%"
                 ' Amount rounding works on whole units. 2.5% of 210 is 5.25, which rounds up to 6
                 ' or down to 5. With any other RoundType the percentage fee keeps full precision
@@ -330,31 +328,31 @@ Public Class frmMultiCheck
                 If Fee.RoundType = ZaldaLia.Fee.RoundTypes.Amount Then
                     Select Case Fee.Round
                         Case ZaldaLia.Fee.eRound.Up
-                            strFeeAmount = Math.Ceiling(strFeeAmount)
+                            dblFeeAmount = Math.Ceiling(dblFeeAmount)
                         Case ZaldaLia.Fee.eRound.Down
-                            strFeeAmount = Math.Floor(strFeeAmount)
+                            dblFeeAmount = Math.Floor(dblFeeAmount)
                     End Select
                 ElseIf Fee.RoundType = ZaldaLia.Fee.RoundTypes.Percent Then
                     sActualFee = RollFeeToRound(CheckAmount, sActualFee, Fee.Round)
                     due = Decimal.ToDouble(CheckAmount) * (CDbl(sActualFee) / 100)
-                    strFeeAmount = Math.Round(due, 2)
+                    dblFeeAmount = Math.Round(due, 2)
                     sActualFee = CDbl(sActualFee) & "%"
                 End If
             Else
                 sActualFee = CurrencySymbol & Fee.FeeAmount
-                strFeeAmount = CDbl(Fee.FeeAmount)
+                dblFeeAmount = CDbl(Fee.FeeAmount)
             End If
 
             ' AdditionalCharge is added after rounding, so it is never rounded.
-            strFeeAmount += Fee.AdditionalCharge
+            dblFeeAmount += Fee.AdditionalCharge
 
             ' TotalFeeCharge is always 0 here. For example, 200 at 2.5% plus an additional charge
             ' of 1 gives a fee of 6 and 194 due.
-            due = CheckAmount - (strFeeAmount + TotalFeeCharge)
+            due = CheckAmount - (dblFeeAmount + TotalFeeCharge)
 
             txtCheckAmount.Text = CheckAmount.ToString("C2")
             txtCheckAmount.Tag = "1"
-            txtCheckFee.Text = strFeeAmount.ToString("C2")
+            txtCheckFee.Text = dblFeeAmount.ToString("C2")
             txtAmountDue.Text = due.ToString("C2")
             ' The raw table value ("2.5%" or a flat amount) is stored. strActualFee holds the rate
             ' actually applied after any percent rounding.
@@ -733,7 +731,6 @@ Public Class frmMultiCheck
         Try
             ClearAll()
             Dim Answer As MsgBoxResult = 0
-            Dim Val As Boolean = False
             If My.Settings.RS232Port.Contains("STX") Or My.Settings.RS232Port.Contains("ImageSafe") Then
                 If Not IsScannerInitialized Then
                     MessageBox.Show("Your scanner has not been properly initialized." & vbNewLine & vbNewLine & _
@@ -744,8 +741,7 @@ Public Class frmMultiCheck
                 Dim chk As ZaldaLia.CheckReader
                 chk = ChkReader.ProcessDocument
                 If chk.Result = ZaldaLia.CheckReader.Results.Accepted Then
-                    Dim CheckInfo As New TCReader.CheckInfo
-                    CheckInfo = ParseMICRString(Me, chk.MICRData.RawMICRData)
+                    Dim CheckInfo As TCReader.CheckInfo = ParseMICRString(Me, chk.MICRData.RawMICRData)
                     If CheckInfo.ReadStatus = TCReader.ReadStatus.Matched Then
                         picCheckImageS1 = chk.MICRData.ImageS1
                         picCheckImageS2 = chk.MICRData.ImageS2
@@ -925,7 +921,6 @@ Public Class frmMultiCheck
     ''' because sender is cast to TextBox.
     ''' </summary>
     Private Sub FocusSet(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtRoutingNo.GotFocus, txtAcctNo.GotFocus, txtCheckNo.GotFocus, txtCheckAmount.GotFocus
-        Dim txt As TextBox = CType(sender, TextBox)
-        txt.SelectAll()
+        CType(sender, TextBox).SelectAll()
     End Sub
 End Class

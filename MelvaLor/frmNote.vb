@@ -74,8 +74,7 @@ Public Class frmNote
                 ' An empty array has upper bound -1, so the loop is skipped and the list stays
                 ' empty.
                 For Index = 0 To AllNotes.GetUpperBound(0)
-                    Dim lvItem As New ListViewItem
-                    lvItem = lvNotes.Items.Add(AllNotes(Index).NoteDate)
+                    Dim lvItem As ListViewItem = lvNotes.Items.Add(AllNotes(Index).NoteDate)
                     ' Tag holds the note UID, which the SelectedIndexChanged handler passes back
                     ' to ShowNote.
                     lvItem.Tag = AllNotes(Index).UID
@@ -154,8 +153,6 @@ Public Class frmNote
 
     Private mIntSelectedCol As Integer
     Private Sub lvNotes_ColumnClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvNotes.ColumnClick
-        Dim blnAltSort As Boolean = False
-
         Try
             'Create the Sort Class instance.
             Dim sortClass As SortClass = New SortClass
