@@ -58,7 +58,7 @@ Partial Module mdlMain
             'Convert to decimal value
             dblPrice = CDbl(strValue)
             'Return formatted string
-            Return CDbl(dblPrice).ToString("C2")
+            Return dblPrice.ToString("C2")
         Catch ex As Exception
             'Default
             Return 0.ToString("C2")
@@ -251,7 +251,7 @@ Partial Module mdlMain
                 'Loop through each transaction
                 For i = 0 To transs.Length - 1
                     'Add the transaction to the total amount
-                    dblAmount += CDbl(transs(i).Check.TransAmount)
+                    dblAmount += transs(i).Check.TransAmount
                 Next
             End If
             'Return data
