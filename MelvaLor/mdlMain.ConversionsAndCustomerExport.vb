@@ -342,7 +342,6 @@ Partial Module mdlMain
             Dim dao As PeldaLin.PeldaLinHelper
             Dim olist As ZaldaLia.OtherChargesList
             Dim olists As ZaldaLia.OtherChargesList()
-            Dim strValue As String
 
             'Create new data access object
             dao = New PeldaLin.PeldaLinHelper
@@ -360,11 +359,9 @@ Partial Module mdlMain
                 'Check if mastercard purchase default exists
                 If olists.Length = 0 Then
                     'Add default record
-                    strValue = 15
-                    strValue = CDbl(strValue)
                     olist.ItemName = "MASTERCARD PURCHASE"
                     olist.ItemDescription = "Prepaid MasterCard Purchase"
-                    olist.DefaultPrice = strValue
+                    olist.DefaultPrice = 15
                     olist.AddNew()
                 End If
 
@@ -376,8 +373,6 @@ Partial Module mdlMain
                 'Check if mastercard load default exists
                 If olists.Length = 0 Then
                     'Add default record
-                    strValue = 15
-                    strValue = CDbl(strValue)
                     olist.ItemName = "MASTERCARD LOAD"
                     olist.ItemDescription = "Money Loaded on MasterCard"
                     olist.DefaultPrice = 0.0#
@@ -440,7 +435,6 @@ Partial Module mdlMain
             Dim strCompanys(-1) As String
             Dim strBanks(-1) As String
             Dim strMakers(-1) As String
-            customers = New DataSet
             strQuery = ""
             If Criteria = "" Then
                 strQuery = "SELECT TOP " & TopN & " CustomerID FROM Customers"
