@@ -29,7 +29,7 @@ Partial Module mdlMain
     'Converts officers to makers
     Public Sub ConvertOfficersToMakers(ByVal pb As DevComponents.DotNetBar.Controls.ProgressBarX)
         Try
-            Dim CustomerData As DataSet = New DataSet
+            Dim CustomerData As DataSet
             Dim sqlSelect As String
             Dim numRecs As Integer
             Dim counter As Integer
@@ -238,11 +238,9 @@ Partial Module mdlMain
             ' Each charge is added only when no item with that name exists yet, so repeated runs
             ' do not duplicate it. The purchase defaults to 15 and the load to 0.
             If OtherCharges.Length = 0 Then
-                Dim AccountInfo As String = 15
-                AccountInfo = CStr(Convert.ToDouble(AccountInfo))
                 t.ItemName = "MASTERCARD PURCHASE"
                 t.ItemDescription = "Prepaid MasterCard Purchase".ToUpper
-                t.DefaultPrice = CDbl(AccountInfo)
+                t.DefaultPrice = 15
                 t.AddNew()
             End If
 
@@ -252,8 +250,6 @@ Partial Module mdlMain
             t.ItemName = "MASTERCARD LOAD"
             OtherCharges = t.Find()
             If OtherCharges.Length = 0 Then
-                Dim AccountInfo As String = 15
-                AccountInfo = CStr(Convert.ToDouble(AccountInfo))
                 t.ItemName = "MASTERCARD LOAD"
                 t.ItemDescription = "Money Loaded on MasterCard".ToUpper
                 t.DefaultPrice = 0
