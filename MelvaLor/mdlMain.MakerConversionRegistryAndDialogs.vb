@@ -107,7 +107,7 @@ Partial Module mdlMain
                     Dim ii As Integer
                     For ii = 0 To Customers.GetUpperBound(0)
 
-                        Dim CustomerID As String = NewCompID
+                        Dim CompanyID As String = NewCompID
                         Dim BankID As String = Customers(ii).BankID
                         Dim AccountNumber As String = Customers(ii).AccountNumber
                         Dim Memo As String = Customers(ii).Memo
@@ -145,7 +145,7 @@ Partial Module mdlMain
                             ' built from the person and MakerID set to the payee copy. CustomerID
                             ' still points at the person.
                             Customers(ii).CustomerID = CardHolder.UID
-                            Customers(ii).CompanyID = CustomerID
+                            Customers(ii).CompanyID = CompanyID
                             Customers(ii).BankID = BankID
                             Customers(ii).MakerID = MakerID
                             Customers(ii).AccountNumber = AccountNumber
