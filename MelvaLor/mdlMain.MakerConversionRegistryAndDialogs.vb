@@ -666,7 +666,7 @@ Partial Module mdlMain
                 ' and y = 8 gives 0.5625, which rounds to 1. The value never falls on .5, so
                 ' banker's rounding never applies. The loop names are swapped: x runs over rows
                 ' and y over columns.
-                rawbyteplace = CInt(CInt(x * bmData.Stride) + (y - 3.5) / 8) 'the byte (all 8 pixels )that the entire position system lies in :)
+                rawbyteplace = CInt(x * bmData.Stride + (y - 3.5) / 8) 'the byte (all 8 pixels )that the entire position system lies in :)
                 ' A BitArray built from a byte puts the lowest bit at index 0. Flipping to 7 - (y
                 ' Mod 8) makes the leftmost pixel of each byte the high bit, which matches the
                 ' 1bpp row layout. For example, y = 0 gives bit 7 and y = 9 gives bit 6.
