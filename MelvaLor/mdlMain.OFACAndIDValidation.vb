@@ -37,7 +37,7 @@ Module mdlMain
                 Dim chkGuard As New CheckGuard1.CheckGuard
                 Dim OFACData() As CheckGuardAPI.CheckGuard1.sOFACData = Nothing
                 Dim OFACValidate As Boolean = False
-                Dim loc As New CheckGuardAPI.CheckGuard1.Location
+                Dim loc As CheckGuardAPI.CheckGuard1.Location
                 Dim msgresult As MsgBoxResult
 
                 loc = GetStoreInfo()
@@ -330,7 +330,7 @@ Module mdlMain
     ''' </summary>
     Public Function GetToday(ByVal IncludeTime As Boolean) As Date
         Dim DBWork As New PeldaLin.PeldaLinHelper
-        Dim dsTime As New DataSet
+        Dim dsTime As DataSet
         Dim sSQL As String
         Dim dtTime As Date
         Try
@@ -376,7 +376,6 @@ Module mdlMain
 
             dbComm.LoginInfo = GetDataLogin()
 
-            ds = New DataSet
             Dim blnDeleteResults As Boolean = False
             ' Any other database type leaves ds with no tables, so ds.Tables(0) throws and the
             ' result is False.
@@ -388,7 +387,6 @@ Module mdlMain
                 Case PeldaLin.PeldaLinHelper.eDataBaseType.MySQL
                     ' MySQL lists tables through information_schema. The connection goes to that
                     ' schema, and the query filters on the program's own database name.
-                    logininfo = New PeldaLin.PeldaLinHelper.eLoginInfo
                     logininfo = dbComm.LoginInfo
                     logininfo.Database = "information_schema"
                     dbWork2 = New PeldaLin.PeldaLinHelper
