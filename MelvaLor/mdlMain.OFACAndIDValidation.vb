@@ -94,10 +94,7 @@ Module mdlMain
             ' throws even when access is denied.
             If FCSecurity.CheckSystemAccess(NortaVia.eSystemOptions.UseIDVerification) And StoreLocation.UseCheckGuard Then
                 Dim chkguard As New CheckGuardAPI.CheckGuardAPI
-                Dim str As Boolean
-
-                str = chkguard.VerifyID(StoreLocation, IDInfo)
-                Return str
+                Return chkguard.VerifyID(StoreLocation, IDInfo)
             End If
             ' This is only reached when the check above is false, so it holds exactly when
             ' StoreLocation.UseCheckGuard is False. The verification page is opened and True is
