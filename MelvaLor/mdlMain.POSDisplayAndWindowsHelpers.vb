@@ -657,7 +657,7 @@ Partial Module mdlMain
                     Input = Input.Substring(0, Padding)
                 End If
 
-                PrepareText = Input.ToString.PadRight(Padding)
+                PrepareText = Input.PadRight(Padding)
 
                 'Print the productname
             End If
@@ -686,7 +686,7 @@ Partial Module mdlMain
 
                 'Print the productname
 
-                PrepareText = Input.ToString.PadRight(Padding, PaddingChar)
+                PrepareText = Input.PadRight(Padding, PaddingChar)
 
             End If
 
@@ -719,11 +719,11 @@ Partial Module mdlMain
                 Select Case Justify
                     Case HorizontalAlignment.Right
                         'Print the productname
-                        PrepareText = Input.ToString.PadLeft(Padding, PaddingChar)
+                        PrepareText = Input.PadLeft(Padding, PaddingChar)
                         Exit Function
                     Case HorizontalAlignment.Left
                         'Print the productname
-                        PrepareText = Input.ToString.PadRight(Padding, PaddingChar)
+                        PrepareText = Input.PadRight(Padding, PaddingChar)
                         Exit Function
                 End Select
 
