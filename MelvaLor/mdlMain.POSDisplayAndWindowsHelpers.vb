@@ -309,7 +309,7 @@ Partial Module mdlMain
             getWMIInfo = ""
 
             Dim mc As New ManagementClass()
-            Dim mo As New ManagementObject
+            Dim mo As ManagementObject
 
             'Sets the path of the class where the properties 
             'will be extracted from.
