@@ -284,9 +284,9 @@ Partial Module mdlMain
         Try
             If IsNothing(ExtensionPath) Then Return Nothing
             Dim Assembly As Assembly = Assembly.LoadFile(ExtensionPath)
-            Dim eMethods() As Object
-            eMethods = GetExtensionClasses(Assembly)
-            If eMethods.Length < 1 Then Return Nothing
+            Dim eClasses() As Object
+            eClasses = GetExtensionClasses(Assembly)
+            If eClasses.Length < 1 Then Return Nothing
             Dim eType As Type = Assembly.GetType(GetExtensionClasses(Assembly)(0))
             Dim sMethods() As String
             sMethods = GetExtensionMethods(eType)
