@@ -68,7 +68,7 @@ Partial Module mdlMain
                         eAtt = info.Invoke(eObj, Nothing)
                         For ii As Int32 = 0 To eClasses.Length - 1
                             Dim eType As Type = aBase.GetType(eClasses(i))
-                            Dim eMethods(-1) As String
+                            Dim eMethods() As String
                             eMethods = GetExtensionMethods(eType)
                             ' Attributes missing any required text field stop the extension from
                             ' running, but the host action still proceeds.
