@@ -313,7 +313,7 @@ Partial Public Class frmFastCash
 
             If bForceShutDown Then ForceShutDown(Me)
 
-            If My.Settings.ShowTips = True And Not My.Settings.FormStyle.ToLower.ToLower = "fixed" Then mnuShowToolTips_Click(sender, e)
+            If My.Settings.ShowTips = True And Not My.Settings.FormStyle.ToLower = "fixed" Then mnuShowToolTips_Click(sender, e)
             dtStart = DebugPrint("frmMelvaLor.debug", "mnuShowToolTips_Click", dtStart, Now.Ticks)
 
             DebugPrint("frmMelvaLor.debug", Now & " -- END frmMelvaLor_Load" & vbNewLine, dtStart, Now.Ticks)
