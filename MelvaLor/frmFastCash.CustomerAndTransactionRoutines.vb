@@ -107,7 +107,7 @@ Partial Public Class frmFastCash
             Else
                 btnPrevPage.Enabled = False
                 btnNextPage.Enabled = False
-                If FCSecurity.CheckUserAccess(512) Then
+                If FCSecurity.CheckUserAccess(availableRoles.AddCustomer) Then
                     If MessageBox.Show(TranslateText("That customer does not exist") & vbNewLine & TranslateText("Would you like to add this as a new customer?"), TranslateText("Add New Customer?"), MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.Yes Then AddNewCustomer()
                 Else
                     MessageBox.Show(TranslateText("That customer does not exist"), TranslateText("Customer does not exist"), MessageBoxButtons.OK, MessageBoxIcon.Stop)
@@ -489,7 +489,7 @@ Partial Public Class frmFastCash
             tbManageLoanCustomer.Visible = CheckSystemAccess(65536)
             btnLoanStats.Visible = CheckSystemAccess(65536)
             btnMasterCard.Visible = CheckSystemAccess(131072)
-            tbManageCustomers.Enabled = CheckUserAccess(512)
+            tbManageCustomers.Enabled = CheckUserAccess(availableRoles.AddCustomer)
             mnuRegister.Visible = IsDEMO
             btnRegister.Visible = IsDEMO
             mnuRenewMelvaLorRental.Visible = IsRENTAL
