@@ -25,7 +25,7 @@ Partial Public Class frmCustomers
 
 #End Region
 
-    Private Sub AboutToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
+    Private Sub mnuAbout_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuAbout.Click
         Try
             Dim dlg As frmAbout
             dlg = New frmAbout
@@ -483,15 +483,15 @@ Partial Public Class frmCustomers
     Private Sub lblMakerName_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles lblMakerName.Click, lblMakerName2.Click
         Me.Cursor = Cursors.AppStarting
         Try
-            Dim Company As String = ""
+            Dim MakerName As String = ""
             ' The individual screen researches the company name box, and the company screen
             ' researches the maker name box.
             If optIndividual.Checked Then
-                Company = txtCompanyName.Text
+                MakerName = txtCompanyName.Text
             Else
-                Company = txtMakerName.Text
+                MakerName = txtMakerName.Text
             End If
-            ResearchCheckMaker(Company)
+            ResearchCheckMaker(MakerName)
         Catch ex As Exception
             LogError(ex)
         End Try
