@@ -428,16 +428,16 @@ Partial Public Class frmCustomers
                     MessageBox.Show(TranslateText("Please re-try the fingerprint registration process"), TranslateText("Retry"), MessageBoxButtons.OK, MessageBoxIcon.Information)
 
                 Case "-2" 'error fingerprint already exists?
-                    Dim asnwer As MsgBoxResult
+                    Dim answer As MsgBoxResult
                     ' Only users with the FingerPrintRemoval role get the Yes/No choice. Everyone
                     ' else gets an OK-only error and nothing is removed.
                     If FCSecurity.CheckUserAccess(availableRoles.FingerPrintRemoval) Then
-                        asnwer = MessageBox.Show(TranslateText("This customer already has a fingerprint on record.") & vbNewLine & TranslateText("Would you like to remove the existing fingerprint?"), TranslateText("Existing Fingerprint"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+                        answer = MessageBox.Show(TranslateText("This customer already has a fingerprint on record.") & vbNewLine & TranslateText("Would you like to remove the existing fingerprint?"), TranslateText("Existing Fingerprint"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
                     Else
                         MessageBox.Show(TranslateText("This customer already has a fingerprint on record."), TranslateText("Existing Fingerprint"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
 
-                    If asnwer = MsgBoxResult.Yes Then
+                    If answer = MsgBoxResult.Yes Then
                         TCFingerprint.Delete(Customer.UID)
                         Fingerprint = Nothing
                         Customer.AdditionalImage2 = Fingerprint
@@ -452,15 +452,15 @@ Partial Public Class frmCustomers
                     Return
 
                 Case Else 'misrecognition of person with a different fingerprint
-                    Dim asnwer As MsgBoxResult
+                    Dim answer As MsgBoxResult
 
                     If FCSecurity.CheckUserAccess(availableRoles.FingerPrintRemoval) Then
-                        asnwer = MessageBox.Show(TranslateText("A DIFFERENT customer already exists that matches this fingerprint") & vbNewLine & TranslateText("Would you like to remove the existing fingerprint?"), TranslateText("Existing Fingerprint"), MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
+                        answer = MessageBox.Show(TranslateText("A DIFFERENT customer already exists that matches this fingerprint") & vbNewLine & TranslateText("Would you like to remove the existing fingerprint?"), TranslateText("Existing Fingerprint"), MessageBoxButtons.YesNo, MessageBoxIcon.Warning, MessageBoxDefaultButton.Button2)
                     Else
                         MessageBox.Show(TranslateText("A DIFFERENT customer already exists that matches this fingerprint"), TranslateText("Existing Fingerprint"), MessageBoxButtons.OK, MessageBoxIcon.Error)
                     End If
 
-                    If asnwer = MsgBoxResult.Yes Then
+                    If answer = MsgBoxResult.Yes Then
                         ' Here the matched customer's ID from result is deleted, not Customer.UID
                         ' as in the "-2" branch.
                         TCFingerprint.Delete(result)
