@@ -98,9 +98,6 @@ Partial Public Class frmCustomers
 
                     If ChkResult.Result = ZaldaLia.CheckReader.Results.Successful Then
                         'set requested check from MICR image
-                        MICRInfo = New CheckInfo
-                        ' The parsed result replaces the empty CheckInfo created on the line
-                        ' above.
                         MICRInfo = ParseMICRString(Me, ChkResult.MICRData.RawMICRData)
 
                         Select Case MICRInfo.ReadStatus
