@@ -494,7 +494,7 @@ Partial Public Class frmCustomers
     Private Sub btnFindCompany_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindCompany.Click
         Try
             Dim frmTemp = New frmSearch
-            Dim sCustID As String
+            Dim sCompanyID As String
 
             ' In Individual mode the company box holds a company. In Company mode it holds the
             ' officer (the person), so the search target switches to match.
@@ -512,8 +512,8 @@ Partial Public Class frmCustomers
 
             If frmTemp.lvResults.SelectedItems.Count > 0 And frmTemp.DialogResult = Windows.Forms.DialogResult.OK Then
                 'Found something
-                sCustID = frmTemp.lvResults.SelectedItems(0).Tag.ToString
-                SetCompany(sCustID)
+                sCompanyID = frmTemp.lvResults.SelectedItems(0).Tag.ToString
+                SetCompany(sCompanyID)
             Else
                 'Leave the form the way it is
             End If
@@ -600,7 +600,7 @@ Partial Public Class frmCustomers
     Private Sub btnFindBank_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFindBank.Click
         Try
             Dim frmTemp = New frmSearch
-            Dim sCustID As String
+            Dim sBankID As String
 
             'Search for Banks
             frmTemp.SearchBanks()
@@ -610,8 +610,8 @@ Partial Public Class frmCustomers
 
             If frmTemp.lvResults.SelectedItems.Count > 0 And frmTemp.DialogResult = Windows.Forms.DialogResult.OK Then
                 'Found something
-                sCustID = frmTemp.lvResults.SelectedItems(0).Tag.ToString
-                SetBank(sCustID)
+                sBankID = frmTemp.lvResults.SelectedItems(0).Tag.ToString
+                SetBank(sBankID)
             Else
                 'Leave the form the way it is
             End If
