@@ -290,7 +290,7 @@ Partial Public Class frmCustomers
                         ' ServiceTimeout is in seconds and Timeout takes milliseconds, so 30
                         ' becomes 30000.
                         CheckGuard.Timeout = SystemOptions.ServiceTimeout * 1000
-                        Dim loc As New Location
+                        Dim loc As Location
                         loc = GetStoreInfo()
                         Dim oInfoData As sInfoData = CheckGuard.GetInfoData(loc, txtBankRoutingNo.Text, txtCompanyAccountNo.Text)
                         ' The fields are only filled on screen. Nothing is stored until the
@@ -340,7 +340,7 @@ Partial Public Class frmCustomers
                 ' With no matches the form and result list stay as they were.
                 For i = 0 To Res.Length - 1
 
-                    Dim lvi As New ListViewItem
+                    Dim lvi As ListViewItem
                     ' Individuals are listed as "Last,First" in proper case, so "SMITH" and "JOHN"
                     ' show as "Smith,John". Other types show only FirstName, with image index 3.
                     If Res(i).CustomerType = ZaldaLia.Customer.CustomerTypes.Customer Then
