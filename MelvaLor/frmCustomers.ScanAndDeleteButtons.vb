@@ -275,7 +275,6 @@ Partial Public Class frmCustomers
                 Check.DeviceName = My.Settings.MSRReader
                 Check.ProcessDocument()
                 If Check.Result = ZaldaLia.CheckReader.Results.Accepted Then
-                    MagInfo = New MagInfo
                     MagInfo = ParseMAGString(Check.MICRData.RawMICRData)
                     If MagInfo.ReadStatus = ReadStatus.Success Then
                         CatchMAGRead(MagInfo)
