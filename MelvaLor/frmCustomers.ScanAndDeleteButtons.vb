@@ -43,10 +43,10 @@ Partial Public Class frmCustomers
             End If
 
 
-            ' Provider 1 does nothing; only provider 2 enrolls a fingerprint.
-            If My.Settings.BioProvider = 1 Then
+            ' M2SYS does nothing; only DigitalPersona enrolls a fingerprint.
+            If My.Settings.BioProvider = BioProvider.M2SYS Then
                 ' This is not supported UNDER DEVELOPMENT
-            ElseIf My.Settings.BioProvider = 2 Then
+            ElseIf My.Settings.BioProvider = BioProvider.DigitalPersona Then
 
 
                 Me.Cursor = Cursors.AppStarting
