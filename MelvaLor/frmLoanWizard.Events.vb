@@ -744,12 +744,12 @@ Partial Public Class frmLoanWizard
                 MessageBox.Show(TranslateText("This customer must be saved before adding a fingerprint"), TranslateText("Save Customer"), MessageBoxButtons.OK, MessageBoxIcon.Information)
                 Exit Sub
             End If
-            If My.Settings.BioProvider = 2 Then
+            If My.Settings.BioProvider = BioProvider.DigitalPersona Then
                 Me.Cursor = Cursors.AppStarting
                 TCFingerprint = New TCFingerprint.TCFingerprint(DataObject, Me)
                 TCFingerprint.Enroll(Customer.UID)
                 Me.Cursor = Cursors.Default
-            ElseIf My.Settings.BioProvider <> 1 Then
+            ElseIf My.Settings.BioProvider <> BioProvider.M2SYS Then
                 MessageBox.Show("You have not selected a fingerprint provider." & ControlChars.NewLine & "Please select your fingerprint provider under setup.", "No Provider Selected", MessageBoxButtons.OK, MessageBoxIcon.Error)
             End If
         Catch ex As Exception
