@@ -367,7 +367,7 @@ Partial Public Class frmCustomerWizard
                             ' example, 30 becomes 30000.
                             cg.Timeout = SystemOptions.ServiceTimeout * 1000
 
-                            Dim CGLoc As New CheckGuardAPI.CheckGuard1.Location
+                            Dim CGLoc As CheckGuardAPI.CheckGuard1.Location
                             CGLoc = GetStoreInfo()
 
                             Dim cgi As CheckGuardAPI.CheckGuard1.sInfoData
@@ -547,7 +547,7 @@ Partial Public Class frmCustomerWizard
                 ckrData.ProcessDocument()
 
                 If ckrData.Result = CheckReader.Results.Success Then
-                    Dim MagData As New MagInfo
+                    Dim MagData As MagInfo
 
                     MagData = ParseMAGString(ckrData.MICRData.RawMICRData)
 
