@@ -536,7 +536,7 @@ Partial Public Class frmCustomerWizard
                 Case "-2"
                     ' Removal is offered only with this access right. Without it, answer keeps its
                     ' default, which is not Yes, so the delete block below is skipped.
-                    If FCSecurity.CheckUserAccess(8589934592L) Then
+                    If FCSecurity.CheckUserAccess(availableRoles.FingerPrintRemoval) Then
                         answer = MessageBox.Show(TranslateText("This customer already has a fingerprint on record.") & vbCrLf & _
                                     TranslateText("Would you like to remove the existing fingerprint?"), _
                                     TranslateText("Existing Fingerprint"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -558,7 +558,7 @@ Partial Public Class frmCustomerWizard
                     Exit Sub
                 Case Else
                     'An existing fingerprint already exists for this fingerprint
-                    If FCSecurity.CheckUserAccess(8589934592L) Then
+                    If FCSecurity.CheckUserAccess(availableRoles.FingerPrintRemoval) Then
                         answer = MessageBox.Show(TranslateText("A DIFFERENT customer already exists that matches this fingerprint") & vbCrLf & _
                                     TranslateText("Would you like to remove the existing fingerprint?"), _
                                     TranslateText("Existing Fingerprint"), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
