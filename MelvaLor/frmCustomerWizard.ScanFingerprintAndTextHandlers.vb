@@ -92,7 +92,7 @@ Partial Public Class frmCustomerWizard
                 ' A successful read can still parse as Incomplete. That case is handled below,
                 ' with the same image steps.
                 If cr_results.Result = ZaldaLia.CheckReader.Results.Success Then
-                    Dim chkinfo As New TCReader.CheckInfo
+                    Dim chkinfo As TCReader.CheckInfo
 
                     'Now that we have all of the correctly read data, we need to parse
                     chkinfo = mdlMain.ParseMICRString(Me, cr_results.MICRData.RawMICRData)
@@ -339,7 +339,7 @@ Partial Public Class frmCustomerWizard
                         Dim cgo As New CheckGuard1.CheckGuard
                         ' The option is multiplied by 1000, so a value of 30 becomes 30000.
                         cgo.Timeout = SystemOptions.ServiceTimeout * 1000
-                        Dim loc As New CheckGuardAPI.CheckGuard1.Location
+                        Dim loc As CheckGuardAPI.CheckGuard1.Location
                         loc = GetStoreInfo()
 
                         Dim sinfo As CheckGuardAPI.CheckGuard1.sInfoData
