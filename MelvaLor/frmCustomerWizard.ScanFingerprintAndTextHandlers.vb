@@ -595,18 +595,18 @@ Partial Public Class frmCustomerWizard
     ''' The cursor is reset first, then the result is handled.
     ''' </summary>
     Private Sub TCFingerprint_OnEnrollmentComplete(ByVal CompleteStatus As TCFingerprint.TCFingerprint.eCompleteStatus, ByVal result As String) Handles TCFingerprint.OnEnrollmentComplete
-        Dim ab As New ResetFormCursorDelegate(AddressOf ResetFormCursor)
-        Dim bc As OnEnrollmentCompleteDelegate
+        Dim resetCursorDelegate As New ResetFormCursorDelegate(AddressOf ResetFormCursor)
+        Dim enrollmentDelegate As OnEnrollmentCompleteDelegate
         ' The two slots must match the parameter order of OnEnrollmentComplete: status first, then
         ' the result code.
         Dim args(1) As Object
         Try
-            Me.Invoke(ab)
+            Me.Invoke(resetCursorDelegate)
 
             args(0) = CompleteStatus
             args(1) = result
-            bc = New OnEnrollmentCompleteDelegate(AddressOf OnEnrollmentComplete)
-            Me.Invoke(bc, args)
+            enrollmentDelegate = New OnEnrollmentCompleteDelegate(AddressOf OnEnrollmentComplete)
+            Me.Invoke(enrollmentDelegate, args)
         Catch ex As Exception
             Me.TCFingerprint.StopCapture()
             DirectCast(Me.TCFingerprint, System.Windows.Forms.Form).Close()
