@@ -172,10 +172,10 @@ Public Class frmCustomerDocsManager
         frmPic.picPicture.Image = picImage.Image
         ' The viewer takes the image size plus 5 wide and 100 high. For example, an 800x600 image
         ' gives an 805x700 window.
-        frmPic.Size = CType(picImage.Image.Size, Size)
+        frmPic.Size = picImage.Image.Size
         frmPic.Height += 100
         frmPic.Width += 5
-        frmPic.picPicture.Size = CType(picImage.Image.Size, Size)
+        frmPic.picPicture.Size = picImage.Image.Size
         frmPic.btnTakePicture.Visible = False
         frmPic.ShowDialog(Me)
       Else
@@ -190,10 +190,10 @@ Public Class frmCustomerDocsManager
       Dim frmPic As New frmPicture
       If IsNothing(picImage.Image) = False Then
         frmPic.picPicture.Image = picImage.Image
-        frmPic.Size = CType(picImage.Image.Size, Size)
+        frmPic.Size = picImage.Image.Size
         frmPic.Height += 100
         frmPic.Width += 5
-        frmPic.picPicture.Size = CType(picImage.Image.Size, Size)
+        frmPic.picPicture.Size = picImage.Image.Size
         frmPic.btnTakePicture.Visible = False
         frmPic.ShowDialog(Me)
       Else
