@@ -194,13 +194,13 @@ Partial Public Class frmHistory
                 t = t.GetTransaction(lvHistory.SelectedItems(0).Tag.ToString)
                 ' The prompt starts with the first selected transaction's conductor. An empty
                 ' answer, which Cancel also returns, changes nothing.
-                Dim noname As String = InputBox("Type in new conductor.", "Change Conductor", t.Conductor)
-                If noname <> "" Then
+                Dim NewConductor As String = InputBox("Type in new conductor.", "Change Conductor", t.Conductor)
+                If NewConductor <> "" Then
                     For I As Integer = 0 To lvHistory.SelectedItems.Count - 1
                         If Not IsNothing(lvHistory.SelectedItems(I).Tag) Then
                             If lvHistory.SelectedItems(I).Tag.ToString.Contains("[CheckRecord]") = False Then
                                 t = t.GetTransaction(lvHistory.SelectedItems(I).Tag.ToString)
-                                t.Conductor = noname
+                                t.Conductor = NewConductor
                                 t.Update()
                                 ' Refreshes the details pane after each update so it shows the
                                 ' saved value.
