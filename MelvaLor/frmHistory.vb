@@ -149,14 +149,12 @@ Partial Public Class frmHistory
                 s.Visible = False
                 s.ShowDialog(Me)
                 If s.lvResults.SelectedItems.Count > 0 And s.DialogResult = DialogResult.OK Then
-                    ' This local UID shadows the form's UID field, so inside this block UID is the
-                    ' target customer, not the one whose history is shown.
-                    Dim UID As String = s.lvResults.SelectedItems(0).Tag
+                    Dim TargetUID As String = s.lvResults.SelectedItems(0).Tag
                     Dim oname As String = t.Customer.FirstName & " " & t.Customer.LastName
                     Dim nname As String = s.lvResults.SelectedItems(0).Text
                     ' The current owner comes from the first selected transaction only, and it is
                     ' the only one compared with the target.
-                    If UID <> t.Customer.UID Then
+                    If TargetUID <> t.Customer.UID Then
                         Dim result As MsgBoxResult = MessageBox.Show("Are you sure you want to transfer the selected check(s) from " & oname & " to " & nname & "?", "Confirm Transfer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         If result = MsgBoxResult.Yes Then
                             For I As Integer = lvHistory.SelectedItems.Count - 1 To 0 Step -1
@@ -164,7 +162,7 @@ Partial Public Class frmHistory
                                 If Not IsNothing(t) Then
                                     If Not IsNothing(t.Check) Then
                                         c = c.GetCheck(t.Check.UID)
-                                        c.TransferCheckTo(UID)
+                                        c.TransferCheckTo(TargetUID)
                                         lvHistory.Items.Remove(lvHistory.SelectedItems(I))
                                     End If
                                 End If
