@@ -12,7 +12,7 @@ Partial Public Class frmLoanWizard
     Private Delegate Sub OnEnrollmentCompleteDelegate(ByVal CompleteStatus As eCompleteStatus, ByVal result As String)
 
 
-    Private Sub btnTakePicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportPicture.Click
+    Private Sub btnImportPicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportPicture.Click
         Try
             Dim Form As New MelvaLor.frmPicture
             ' When ShowPictureDialog returns False, the handler exits before assigning, so an
