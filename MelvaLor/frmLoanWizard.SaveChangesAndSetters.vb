@@ -377,25 +377,25 @@ Partial Public Class frmLoanWizard
 
     End Sub
 
-    Public Sub SetLoan(ByVal oReference As ZaldaLia.Loan)
+    Public Sub SetLoan(ByVal oLoan As ZaldaLia.Loan)
 
         Try
-            If IsNothing(oReference) Then Exit Sub
-            Loan = oReference
-            txtLoanNumber.Text = oReference.LoanNumber
-            txtLoanType.SelectedIndex = CInt(oReference.LoanType)
-            txtLoanStartDate.Value = oReference.LoanDate
-            txtLoanAmount.Text = oReference.LoanAmount.ToString("C2")
-            txtLoanRate.Text = oReference.LoanRate
-            txtLoanFee.Text = oReference.LoanFee
-            txtLoanFrequency.Text = oReference.LoanFrequency
-            txtLoanTerm.Value = oReference.LoanTerm
-            txtLoanEndDate.Value = oReference.EndDate
-            txtBankAccountNo.Text = oReference.BankAccountNo
-            txtBankCheckNo.Text = oReference.BankCheckNo
-            txtLoanNotes.Text = oReference.Notes
-            If oReference.BankUID <> "" Then SetBank(oReference.BankUID)
-            If oReference.VehicleUID <> "" Then SetVehicle(New Vehicle(DataObject).GetVehicle(oReference.VehicleUID))
+            If IsNothing(oLoan) Then Exit Sub
+            Loan = oLoan
+            txtLoanNumber.Text = oLoan.LoanNumber
+            txtLoanType.SelectedIndex = CInt(oLoan.LoanType)
+            txtLoanStartDate.Value = oLoan.LoanDate
+            txtLoanAmount.Text = oLoan.LoanAmount.ToString("C2")
+            txtLoanRate.Text = oLoan.LoanRate
+            txtLoanFee.Text = oLoan.LoanFee
+            txtLoanFrequency.Text = oLoan.LoanFrequency
+            txtLoanTerm.Value = oLoan.LoanTerm
+            txtLoanEndDate.Value = oLoan.EndDate
+            txtBankAccountNo.Text = oLoan.BankAccountNo
+            txtBankCheckNo.Text = oLoan.BankCheckNo
+            txtLoanNotes.Text = oLoan.Notes
+            If oLoan.BankUID <> "" Then SetBank(oLoan.BankUID)
+            If oLoan.VehicleUID <> "" Then SetVehicle(New Vehicle(DataObject).GetVehicle(oLoan.VehicleUID))
 
         Catch ex As Exception
             LogError(ex)
