@@ -341,8 +341,6 @@ Partial Public Class frmLoanWizard
 
                 ' Need to delete loanrefernces that were added 
                 For i As Integer = 0 To lvReferences.Items.Count - 1
-                    Reference = New LoanReference(DataObject)
-
                     Reference = DirectCast(lvReferences.Items(i).Tag, LoanReference)
                     Reference.Delete(True)
                 Next
