@@ -282,10 +282,10 @@ Partial Public Class frmSearch
                         End If
                         ' "C2" is culture currency with two decimals. For example, 1234.5 shows as
                         ' $1,234.50 under en-US.
-                        objItem.SubItems.Add(CDate(lstChecks(lngCtr).TransDate).ToShortDateString)
-                        objItem.SubItems.Add(Convert.ToDouble(lstChecks(lngCtr).TransAmount).ToString("C2"))
-                        objItem.SubItems.Add(Convert.ToDouble(lstChecks(lngCtr).TransFee).ToString("C2"))
-                        objItem.SubItems.Add(Convert.ToDouble(lstChecks(lngCtr).TotalAmount).ToString("C2"))
+                        objItem.SubItems.Add(lstChecks(lngCtr).TransDate.ToShortDateString)
+                        objItem.SubItems.Add(lstChecks(lngCtr).TransAmount.ToString("C2"))
+                        objItem.SubItems.Add(lstChecks(lngCtr).TransFee.ToString("C2"))
+                        objItem.SubItems.Add(lstChecks(lngCtr).TotalAmount.ToString("C2"))
                         If IsNothing(lstChecks(lngCtr).CheckImageS1) Then
                             objItem.SubItems.Add("No")
                         Else
