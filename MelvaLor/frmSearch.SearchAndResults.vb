@@ -486,8 +486,7 @@ Partial Public Class frmSearch
     End Sub
 
     Private Sub lvResults_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles lvResults.KeyPress
-        ' Chr(13) is the Enter key.
-        If e.KeyChar = Chr(13) Then
+        If e.KeyChar = ControlChars.Cr Then
             lvResults_DoubleClick(sender, e)
         End If
     End Sub
