@@ -278,7 +278,7 @@ Partial Public Class frmSetup
                 Dim odbcMgr As New OdbcDotNet.OdbcDataSourceManager
                 Dim sources As SortedList = Nothing
                 ' A SortedList keeps its keys ordered, so data sources are listed in key order.
-                sources = CType(odbcMgr.GetAllDataSourceNames, SortedList)
+                sources = odbcMgr.GetAllDataSourceNames
 
                 For i As Integer = 0 To sources.Count - 1
                     Dim DataSourceName As String = CStr(sources.GetKey(i))
@@ -458,7 +458,7 @@ Partial Public Class frmSetup
             '===========================================
             'get the system options
             '-------------------------------------------
-            If CStr(TabControl1.TabPages(0).Tag.ToString()) <> "DB" Then
+            If TabControl1.TabPages(0).Tag.ToString() <> "DB" Then
                 SetLocation(strCurrentLocation)
 
                 ' An existing SystemOptions object is reused. A new one is built from DataObject
@@ -629,7 +629,7 @@ Partial Public Class frmSetup
                 chkMyLocation.Enabled = False
             End If
 
-            If CStr(TabControl1.TabPages(0).Tag.ToString()) <> "DB" Then
+            If TabControl1.TabPages(0).Tag.ToString() <> "DB" Then
                 If StoreLocation.GetLocations().Count > 0 Then
                     'If the store has multiple locations (besides the original),
                     'change the store location label to red.
