@@ -540,7 +540,7 @@ Partial Public Class frmSetup
             txtFailedInquiries.Text = sa.FailedInquiries
             ' The balance is shown as currency, for example 12.5 becomes "$12.50" under a US
             ' culture.
-            txtCGBalance.Text = CDbl(sa.RetentionAmountLeft).ToString("C2")
+            txtCGBalance.Text = sa.RetentionAmountLeft.ToString("C2")
 
             ' A balance of 5 or less is shown in red as a low-funds warning.
             If sa.RetentionAmountLeft <= 5 Then
