@@ -118,7 +118,7 @@ Partial Public Class frmSetup
         End Try
     End Sub
 
-    Private Sub txtDBServer2_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDBServer.DropDown
+    Private Sub txtDBServer_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDBServer.DropDown
         Try
             ' The list is filled once. The two default entries are re-added after Clear, so if no
             ' servers are found the count stays at 2 and the next drop-down searches again.
