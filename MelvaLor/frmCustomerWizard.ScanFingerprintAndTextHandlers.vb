@@ -92,7 +92,7 @@ Partial Public Class frmCustomerWizard
                 ' A successful read can still parse as Incomplete. That case is handled below,
                 ' with the same image steps.
                 If cr_results.Result = ZaldaLia.CheckReader.Results.Success Then
-                    Dim chkinfo As New TCReader.CheckInfo
+                    Dim chkinfo As TCReader.CheckInfo
 
                     'Now that we have all of the correctly read data, we need to parse
                     chkinfo = mdlMain.ParseMICRString(Me, cr_results.MICRData.RawMICRData)
@@ -339,7 +339,7 @@ Partial Public Class frmCustomerWizard
                         Dim cgo As New CheckGuard1.CheckGuard
                         ' The option is multiplied by 1000, so a value of 30 becomes 30000.
                         cgo.Timeout = SystemOptions.ServiceTimeout * 1000
-                        Dim loc As New CheckGuardAPI.CheckGuard1.Location
+                        Dim loc As CheckGuardAPI.CheckGuard1.Location
                         loc = GetStoreInfo()
 
                         Dim sinfo As CheckGuardAPI.CheckGuard1.sInfoData
@@ -536,7 +536,7 @@ Partial Public Class frmCustomerWizard
                 Case "-2"
                     ' Removal is offered only with this access right. Without it, answer keeps its
                     ' default, which is not Yes, so the delete block below is skipped.
-                    If FCSecurity.CheckUserAccess(8589934592L) Then
+                    If FCSecurity.CheckUserAccess(availableRoles.FingerPrintRemoval) Then
                         answer = MessageBox.Show(TranslateText("This customer already has a fingerprint on record.") & vbCrLf & _
                                     TranslateText("Would you like to remove the existing fingerprint?"), _
                                     TranslateText("Existing Fingerprint"), MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
@@ -558,7 +558,7 @@ Partial Public Class frmCustomerWizard
                     Exit Sub
                 Case Else
                     'An existing fingerprint already exists for this fingerprint
-                    If FCSecurity.CheckUserAccess(8589934592L) Then
+                    If FCSecurity.CheckUserAccess(availableRoles.FingerPrintRemoval) Then
                         answer = MessageBox.Show(TranslateText("A DIFFERENT customer already exists that matches this fingerprint") & vbCrLf & _
                                     TranslateText("Would you like to remove the existing fingerprint?"), _
                                     TranslateText("Existing Fingerprint"), MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2)
@@ -595,18 +595,18 @@ Partial Public Class frmCustomerWizard
     ''' The cursor is reset first, then the result is handled.
     ''' </summary>
     Private Sub TCFingerprint_OnEnrollmentComplete(ByVal CompleteStatus As TCFingerprint.TCFingerprint.eCompleteStatus, ByVal result As String) Handles TCFingerprint.OnEnrollmentComplete
-        Dim ab As New ResetFormCursorDelegate(AddressOf ResetFormCursor)
-        Dim bc As OnEnrollmentCompleteDelegate
+        Dim resetCursorDelegate As New ResetFormCursorDelegate(AddressOf ResetFormCursor)
+        Dim enrollmentDelegate As OnEnrollmentCompleteDelegate
         ' The two slots must match the parameter order of OnEnrollmentComplete: status first, then
         ' the result code.
         Dim args(1) As Object
         Try
-            Me.Invoke(ab)
+            Me.Invoke(resetCursorDelegate)
 
             args(0) = CompleteStatus
             args(1) = result
-            bc = New OnEnrollmentCompleteDelegate(AddressOf OnEnrollmentComplete)
-            Me.Invoke(bc, args)
+            enrollmentDelegate = New OnEnrollmentCompleteDelegate(AddressOf OnEnrollmentComplete)
+            Me.Invoke(enrollmentDelegate, args)
         Catch ex As Exception
             Me.TCFingerprint.StopCapture()
             DirectCast(Me.TCFingerprint, System.Windows.Forms.Form).Close()

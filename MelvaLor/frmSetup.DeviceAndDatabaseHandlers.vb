@@ -118,7 +118,7 @@ Partial Public Class frmSetup
         End Try
     End Sub
 
-    Private Sub txtDBServer2_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDBServer.DropDown
+    Private Sub txtDBServer_DropDown(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtDBServer.DropDown
         Try
             ' The list is filled once. The two default entries are re-added after Clear, so if no
             ' servers are found the count stays at 2 and the next drop-down searches again.
@@ -540,7 +540,7 @@ Partial Public Class frmSetup
             txtFailedInquiries.Text = sa.FailedInquiries
             ' The balance is shown as currency, for example 12.5 becomes "$12.50" under a US
             ' culture.
-            txtCGBalance.Text = CDbl(sa.RetentionAmountLeft).ToString("C2")
+            txtCGBalance.Text = sa.RetentionAmountLeft.ToString("C2")
 
             ' A balance of 5 or less is shown in red as a low-funds warning.
             If sa.RetentionAmountLeft <= 5 Then

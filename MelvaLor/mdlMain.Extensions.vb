@@ -68,7 +68,7 @@ Partial Module mdlMain
                         eAtt = info.Invoke(eObj, Nothing)
                         For ii As Int32 = 0 To eClasses.Length - 1
                             Dim eType As Type = aBase.GetType(eClasses(i))
-                            Dim eMethods(-1) As String
+                            Dim eMethods() As String
                             eMethods = GetExtensionMethods(eType)
                             ' Attributes missing any required text field stop the extension from
                             ' running, but the host action still proceeds.
@@ -284,9 +284,9 @@ Partial Module mdlMain
         Try
             If IsNothing(ExtensionPath) Then Return Nothing
             Dim Assembly As Assembly = Assembly.LoadFile(ExtensionPath)
-            Dim eMethods() As Object
-            eMethods = GetExtensionClasses(Assembly)
-            If eMethods.Length < 1 Then Return Nothing
+            Dim eClasses() As Object
+            eClasses = GetExtensionClasses(Assembly)
+            If eClasses.Length < 1 Then Return Nothing
             Dim eType As Type = Assembly.GetType(GetExtensionClasses(Assembly)(0))
             Dim sMethods() As String
             sMethods = GetExtensionMethods(eType)

@@ -29,7 +29,7 @@ Partial Module mdlMain
     'Converts officers to makers
     Public Sub ConvertOfficersToMakers(ByVal pb As DevComponents.DotNetBar.Controls.ProgressBarX)
         Try
-            Dim CustomerData As DataSet = New DataSet
+            Dim CustomerData As DataSet
             Dim sqlSelect As String
             Dim numRecs As Integer
             Dim counter As Integer
@@ -107,7 +107,7 @@ Partial Module mdlMain
                     Dim ii As Integer
                     For ii = 0 To Customers.GetUpperBound(0)
 
-                        Dim CustomerID As String = NewCompID
+                        Dim CompanyID As String = NewCompID
                         Dim BankID As String = Customers(ii).BankID
                         Dim AccountNumber As String = Customers(ii).AccountNumber
                         Dim Memo As String = Customers(ii).Memo
@@ -145,7 +145,7 @@ Partial Module mdlMain
                             ' built from the person and MakerID set to the payee copy. CustomerID
                             ' still points at the person.
                             Customers(ii).CustomerID = CardHolder.UID
-                            Customers(ii).CompanyID = CustomerID
+                            Customers(ii).CompanyID = CompanyID
                             Customers(ii).BankID = BankID
                             Customers(ii).MakerID = MakerID
                             Customers(ii).AccountNumber = AccountNumber
@@ -238,11 +238,9 @@ Partial Module mdlMain
             ' Each charge is added only when no item with that name exists yet, so repeated runs
             ' do not duplicate it. The purchase defaults to 15 and the load to 0.
             If OtherCharges.Length = 0 Then
-                Dim AccountInfo As String = 15
-                AccountInfo = CStr(Convert.ToDouble(AccountInfo))
                 t.ItemName = "MASTERCARD PURCHASE"
                 t.ItemDescription = "Prepaid MasterCard Purchase".ToUpper
-                t.DefaultPrice = CDbl(AccountInfo)
+                t.DefaultPrice = 15
                 t.AddNew()
             End If
 
@@ -252,8 +250,6 @@ Partial Module mdlMain
             t.ItemName = "MASTERCARD LOAD"
             OtherCharges = t.Find()
             If OtherCharges.Length = 0 Then
-                Dim AccountInfo As String = 15
-                AccountInfo = CStr(Convert.ToDouble(AccountInfo))
                 t.ItemName = "MASTERCARD LOAD"
                 t.ItemDescription = "Money Loaded on MasterCard".ToUpper
                 t.DefaultPrice = 0
@@ -670,7 +666,7 @@ Partial Module mdlMain
                 ' and y = 8 gives 0.5625, which rounds to 1. The value never falls on .5, so
                 ' banker's rounding never applies. The loop names are swapped: x runs over rows
                 ' and y over columns.
-                rawbyteplace = CInt(CInt(x * bmData.Stride) + (y - 3.5) / 8) 'the byte (all 8 pixels )that the entire position system lies in :)
+                rawbyteplace = CInt(x * bmData.Stride + (y - 3.5) / 8) 'the byte (all 8 pixels )that the entire position system lies in :)
                 ' A BitArray built from a byte puts the lowest bit at index 0. Flipping to 7 - (y
                 ' Mod 8) makes the leftmost pixel of each byte the high bit, which matches the
                 ' 1bpp row layout. For example, y = 0 gives bit 7 and y = 9 gives bit 6.
