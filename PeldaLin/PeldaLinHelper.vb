@@ -209,14 +209,14 @@ Public Class PeldaLinHelper
         End If
         Select Case If(LoginInfo.DatabaseType <> 0, LoginInfo.DatabaseType, DataBaseType)
             ' The Boolean is concatenated as "True" or "False".
-            Case 1
+            Case eDataBaseType.SQL2K
                 ' For MS SQL 2000
                 Return "server=" & LoginInfo.Server & "; User ID=" & LoginInfo.UserName & "; Password=" & LoginInfo.Password & "; database=" & LoginInfo.Database & "; Trusted_Connection=" & LoginInfo.UseTrustedConnection
             Case eDataBaseType.SQL2005, eDataBaseType.SQL2008, eDataBaseType.SQLExpress, eDataBaseType.SqlServer2005Express, eDataBaseType.SqlServer2008Express, eDataBaseType.Sybase
                 'for SQL2005
                 Return "Data Source=" & LoginInfo.Server & ";Initial Catalog=" & LoginInfo.Database & ";User ID=" & LoginInfo.UserName & ";Password=" & LoginInfo.Password & "; Trusted_Connection = " & LoginInfo.UseTrustedConnection
 
-            Case 3
+            Case eDataBaseType.MSACCESS
 
 
         End Select
