@@ -189,7 +189,7 @@ Public Class PeldaLinHelper
         cmd.CommandType = Data.CommandType.StoredProcedure
         cmd.CommandTimeout = intCommandTimeOut
 
-        Dim cp As New SqlParameter()
+        Dim cp As SqlParameter
 
         ' The ReturnValue parameter receives the procedure's integer RETURN value, which is
         ' readable only after execution.
@@ -229,7 +229,7 @@ Public Class PeldaLinHelper
 
     Public Function GetUserTables() As String()
         Try
-            Dim m_ds As New DataSet
+            Dim m_ds As DataSet
             Dim tblCount As Long
             ' Type 'U' selects user tables. dtproperties is left out because SQL Server flags it
             ' as a user table.
