@@ -42,7 +42,6 @@ Public Class CheckGuardAPI
             ms = New IO.MemoryStream(bytes)
 
             CarolinaRecord = New TCProcessor.TCProcessorHelper
-            transresults = New TCProcessor.TCProcessorHelper.Results
 
             transresults = CarolinaRecord.ReceiveResults(ms)
 
