@@ -71,7 +71,7 @@ Public Class CheckGuardAPI
         Dim frmResults As frmResults
 
         Dim results As DialogResult
-        Dim z As CheckGuard1.IDResults
+        Dim verification As CheckGuard1.IDResults
 
         Try
 
@@ -79,13 +79,13 @@ Public Class CheckGuardAPI
             CheckGuard.Url = StoreLocation.ServiceURL
             CheckGuard.AllowAutoRedirect = True
 
-            z = CheckGuard.VerifyID(GetStoreInfo(StoreLocation), IDInfo)
+            verification = CheckGuard.VerifyID(GetStoreInfo(StoreLocation), IDInfo)
 
             ' ErrorCode is compared as text, so any value other than "0", including an empty one,
             ' counts as an error.
-            If z.ErrorCode <> "0" Then
+            If verification.ErrorCode <> "0" Then
 
-                MessageBox.Show("An error occurred while verifying the ID" & vbCrLf & vbCrLf & "Error Message: " & z.ErrorCode, "An Error Occurred", MessageBoxButtons.OK, MessageBoxIcon.Error)
+                MessageBox.Show("An error occurred while verifying the ID" & vbCrLf & vbCrLf & "Error Message: " & verification.ErrorCode, "An Error Occurred", MessageBoxButtons.OK, MessageBoxIcon.Error)
 
                 Return False
 
@@ -93,7 +93,7 @@ Public Class CheckGuardAPI
 
             frmResults = New frmResults
 
-            frmResults.SetHTML(z)
+            frmResults.SetHTML(verification)
 
             results = frmResults.ShowDialog
 
