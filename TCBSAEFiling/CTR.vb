@@ -606,7 +606,7 @@ Public Class CTR
             If Input.Length > Padding Then
                 Input = Input.Substring(0, Padding)
             End If
-            Return Input.ToString.PadRight(Padding)
+            Return Input.PadRight(Padding)
         Catch ex As Exception
             Return ""
         End Try
@@ -624,7 +624,7 @@ Public Class CTR
             If Input.Length > Padding Then
                 Input = Input.Substring(0, Padding)
             End If
-            Return Input.ToString.PadRight(Padding, PaddingChar)
+            Return Input.PadRight(Padding, PaddingChar)
         Catch ex As Exception
             Return ""
         End Try
@@ -645,9 +645,9 @@ Public Class CTR
             End If
             Select Case Justify
                 Case HorizontalAlignment.Right
-                    Return Input.ToString.PadLeft(Padding, PaddingChar)
+                    Return Input.PadLeft(Padding, PaddingChar)
                 Case HorizontalAlignment.Left
-                    Return Input.ToString.PadRight(Padding, PaddingChar)
+                    Return Input.PadRight(Padding, PaddingChar)
             End Select
         Catch ex As Exception
             Return ""
