@@ -29,7 +29,7 @@ Public Class CTR
     ''' </summary>
     Public Function CreateElectronicCTR(ByVal CTRMinimumAmount As Double, ByVal StartDate As Date, ByVal EndDate As Date) As Boolean
         Try
-            Dim DV As New DataSet
+            Dim DV As DataSet
             Dim UID As String
             Dim CTRThreshold As Double
             Dim FileContents As String = ""
@@ -458,7 +458,6 @@ Public Class CTR
             'Output
 
             If FileHeaderDate <> "" Then
-                FileHeader = ""
                 FileHeader = PrepareText("1A", 2) 'RecordType
                 FileHeader += PrepareText(StoreLocation.CompanyName, 150) 'FinConnectUsers or Store we write for
                 FileHeader += PrepareText(StoreLocation.Address1, 100) 'FinConnectUserssAddress
