@@ -30,7 +30,7 @@ Public Class CTR
     Public Function CreateElectronicCTR(ByVal CTRMinimumAmount As Double, ByVal StartDate As Date, ByVal EndDate As Date) As Boolean
         Try
             Dim DV As DataSet
-            Dim UID As String
+            Dim SQL As String
             Dim CTRThreshold As Double
             Dim FileContents As String = ""
             Dim FileHeader As String = ""
@@ -65,7 +65,7 @@ Public Class CTR
             Dim CheckDate As Date
 
             Dim CurrentUID As Integer = 0
-            UID = ""
+            SQL = ""
             CTRThreshold = CTRMinimumAmount
             FileContents = ""
             FileHeaderDate = ""
@@ -95,8 +95,8 @@ Public Class CTR
                 ' day meet the threshold. Status 99 transactions are excluded. The date is joined
                 ' in through its default string form, so the day bounds follow the current
                 ' culture's date format.
-                UID = "SELECT Transactions.CustomerID + '/' + Transactions.CompanyID AS UID FROM Transactions INNER JOIN Checks ON Transactions.CheckID = Checks.CheckID INNER JOIN Company ON Transactions.CompanyID = Company.CompanyID WHERE (Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & dtRunDate & " 12:00:00 AM' AND '" & dtRunDate & " 11:59:59 PM') GROUP BY Transactions.CustomerID + '/' + Transactions.CompanyID HAVING (SUM(Checks.TotalAmount) >= " & CTRThreshold & ")"
-                DV = data.ExecuteDataset(data.GetConnectionString, UID)
+                SQL = "SELECT Transactions.CustomerID + '/' + Transactions.CompanyID AS UID FROM Transactions INNER JOIN Checks ON Transactions.CheckID = Checks.CheckID INNER JOIN Company ON Transactions.CompanyID = Company.CompanyID WHERE (Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & dtRunDate & " 12:00:00 AM' AND '" & dtRunDate & " 11:59:59 PM') GROUP BY Transactions.CustomerID + '/' + Transactions.CompanyID HAVING (SUM(Checks.TotalAmount) >= " & CTRThreshold & ")"
+                DV = data.ExecuteDataset(data.GetConnectionString, SQL)
                 If DV.Tables(0).Rows.Count > 0 Then
                     ' The header start date is the first day that returned any rows, and the end
                     ' date is the last such day. These can be narrower than StartDate and EndDate.
