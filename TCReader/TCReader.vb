@@ -167,11 +167,11 @@ Public Class TCReader
                 idNumber = trkTwo.Substring(0, 14)
 
                 'BM07/03/1973=0000001000=0111
-                Dim str_idPostfix As String 'BM - The two digit state code in Letters
-                str_idPostfix = trkTwo.Substring(0, 2)
-                If IsNumeric(str_idPostfix) Then
+                Dim str_idPrefix As String 'BM - The two digit state code in Letters
+                str_idPrefix = trkTwo.Substring(0, 2)
+                If IsNumeric(str_idPrefix) Then
                     ' A numeric prefix becomes a letter, so "02" gives "B".
-                    str_idPostfix = ConvertNumberToLetter(CInt(str_idPostfix))
+                    str_idPrefix = ConvertNumberToLetter(CInt(str_idPrefix))
                 End If
 
                 ' Cuts the ID at its "=". For "AB123456=21041..." the "=" is at 8, so idNumber
@@ -183,20 +183,20 @@ Public Class TCReader
                 idNumber = idNumber.Replace("^", "")
                 idNumber = idNumber.Replace("$", "")
                 trkTwo = trkTwo.Replace("=", "")
-                returnStructure.IDNumber = str_idPostfix & idNumber
+                returnStructure.IDNumber = str_idPrefix & idNumber
 
-                Dim DOBCompleteMonth As String
+                Dim ExpCompleteMonth As String
                 ' The four characters after the ID are the expiration as YYMM, so "2104" is tried
                 ' as "04/1/21".
-                DOBCompleteMonth = trkTwo.Substring(0, 4)
-                intPad = 4 - (DOBCompleteMonth.IndexOf("^", 1))
-                trkTwo = trkTwo.Substring(DOBCompleteMonth.Length)
-                DOBCompleteMonth = DOBCompleteMonth.Replace("^", "")
-                DOBCompleteMonth = DOBCompleteMonth.Replace("$", "")
-                DOBCompleteMonth = DOBCompleteMonth.Replace("=", "")
+                ExpCompleteMonth = trkTwo.Substring(0, 4)
+                intPad = 4 - (ExpCompleteMonth.IndexOf("^", 1))
+                trkTwo = trkTwo.Substring(ExpCompleteMonth.Length)
+                ExpCompleteMonth = ExpCompleteMonth.Replace("^", "")
+                ExpCompleteMonth = ExpCompleteMonth.Replace("$", "")
+                ExpCompleteMonth = ExpCompleteMonth.Replace("=", "")
 
-                str_expMonth = DOBCompleteMonth.Substring(2)
-                str_expYear = DOBCompleteMonth.Substring(0, 2)
+                str_expMonth = ExpCompleteMonth.Substring(2)
+                str_expYear = ExpCompleteMonth.Substring(0, 2)
                 ' IsDate and Convert.ToDateTime both parse with the current culture, so the
                 ' month/day/year order of this text depends on it.
                 If (IsDate(str_expMonth & "/1" & "/" & str_expYear)) Then
@@ -367,8 +367,8 @@ Public Class TCReader
     ''' <summary>
     ''' Values outside 1 to 26 give a character that is not a letter.
     ''' </summary>
-    Private Function ConvertNumberToLetter(ByVal strNumber As Integer) As String
-        Return Chr(65 + strNumber - 1) '1 = A, 2 = B... 
+    Private Function ConvertNumberToLetter(ByVal intNumber As Integer) As String
+        Return Chr(65 + intNumber - 1) '1 = A, 2 = B... 
     End Function
     ''' <summary>
     ''' Weights 3,7,1 repeat over the first nine digits, and the sum must be a multiple of 10.
@@ -377,10 +377,10 @@ Public Class TCReader
     ''' </summary>
     Public Function CheckDigit(ByVal strRoutingNumber As String) As Boolean
         Dim x As Integer
-        Dim dblCheckDigit As Long
+        Dim lngCheckDigit As Long
 
         Try
-            dblCheckDigit = 0
+            lngCheckDigit = 0
             x = 0
 
             For x = 1 To strRoutingNumber.Length
@@ -389,15 +389,15 @@ Public Class TCReader
                 End If
                 Select Case x - 1
                     Case 0, 3, 6
-                        dblCheckDigit = dblCheckDigit + (CLng(strRoutingNumber.Substring(x - 1, 1)) * 3)
+                        lngCheckDigit = lngCheckDigit + (CLng(strRoutingNumber.Substring(x - 1, 1)) * 3)
                     Case 1, 4, 7
-                        dblCheckDigit = dblCheckDigit + (CLng(strRoutingNumber.Substring(x - 1, 1)) * 7)
+                        lngCheckDigit = lngCheckDigit + (CLng(strRoutingNumber.Substring(x - 1, 1)) * 7)
                     Case 2, 5, 8
-                        dblCheckDigit = dblCheckDigit + (CLng(strRoutingNumber.Substring(x - 1, 1)) * 1)
+                        lngCheckDigit = lngCheckDigit + (CLng(strRoutingNumber.Substring(x - 1, 1)) * 1)
                 End Select
             Next
 
-            If dblCheckDigit Mod 10 = 0 Then
+            If lngCheckDigit Mod 10 = 0 Then
                 Return True
             Else
                 Return False
