@@ -269,7 +269,7 @@ Public Class NorveRia
     Private Function GetValue(ByVal tcpConn As Socket, ByVal strToSend As String) As String
 
         Dim bytesToSend() As Byte
-        Dim bytesRerc(8196) As Byte
+        Dim bytesRec(8196) As Byte
         Dim strRecv As String = ""
         Dim i As Integer
 
@@ -280,13 +280,13 @@ Public Class NorveRia
                 bytesToSend = ConvertStringToByteArray(strToSend)
                 tcpS.Send(bytesToSend, 0, bytesToSend.Length, SocketFlags.None)
                 tcpS.Poll(-1, SelectMode.SelectRead)
-                i = tcpS.Receive(bytesRerc, 0, tcpS.Available, SocketFlags.None)
+                i = tcpS.Receive(bytesRec, 0, tcpS.Available, SocketFlags.None)
 
                 While tcpS.Poll(100, SelectMode.SelectRead)
-                    strRecv &= System.Text.Encoding.ASCII.GetString(bytesRerc, 0, i)
-                    i = tcpS.Receive(bytesRerc, 0, tcpS.Available, SocketFlags.None)
+                    strRecv &= System.Text.Encoding.ASCII.GetString(bytesRec, 0, i)
+                    i = tcpS.Receive(bytesRec, 0, tcpS.Available, SocketFlags.None)
                 End While
-                strRecv &= System.Text.Encoding.ASCII.GetString(bytesRerc, 0, i)
+                strRecv &= System.Text.Encoding.ASCII.GetString(bytesRec, 0, i)
 
                 Return strRecv
             Else
