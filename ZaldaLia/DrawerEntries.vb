@@ -90,7 +90,7 @@ Public Class DrawerEntries
         ' two rows, and UID keeps the last one.
         m_UID = Guid.NewGuid.ToString
         s = "INSERT INTO DrawerEntries (UID, DrawerID, EntryDate, EntryAmount, EntryType, TransactionID, Memo)"
-        s &= " VALUES('" & m_UID & "','" & SqlQuote(m_DrawerID) & "','" & CDate(m_EntryDate) & "'," & CDbl(m_EntryAmount) & "," & CInt(m_EntryType) & ",'" & SqlQuote(m_TransactionID) & "','" & SqlQuote(m_Memo) & "')"
+        s &= " VALUES('" & m_UID & "','" & SqlQuote(m_DrawerID) & "','" & m_EntryDate & "'," & m_EntryAmount & "," & m_EntryType & ",'" & SqlQuote(m_TransactionID) & "','" & SqlQuote(m_Memo) & "')"
         data.ExecuteNonQuery(data.GetConnectionString, s)
     End Sub
 
