@@ -113,7 +113,7 @@ Public Class DrawerEntries
     ''' Returns Nothing, not an empty array, when the drawer has no entries.
     ''' </summary>
     Public Function GetDrawerEntries(ByVal DrawerID As String) As DrawerEntries()
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim i As Integer
         Dim DrawerEntries() As DrawerEntries = Nothing
         ' Filters on the DrawerID argument, not on this object's DrawerID.
