@@ -153,7 +153,6 @@ Public Class Drawer
         ' DrawerID on this object.
         m_UID = uid.NewGuid.ToString
 
-        ds = New DataSet
         ' A duplicate means the same DrawerNo with exactly the same DateOpened, time included.
         ' The date is turned into text in the current culture's format.
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT * FROM Drawer WHERE DateOpened = '" & m_DateOpened & "' AND DrawerNo = " & m_DrawerNo)
@@ -180,7 +179,7 @@ Public Class Drawer
     ''' </summary>
     Public Function GetUserDrawer(ByVal DateOpened As Date, ByVal UserID As String) As Drawer
 
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim drw As Drawer = Nothing
 
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT * FROM Drawer WHERE CurrentStatus = 1 AND DateOpened BETWEEN '" & DateOpened & " 12:00:00 AM' AND '" & DateOpened & " 11:59:59 PM' AND UserID = '" & Replace(UserID, "'", "''") & "'")
@@ -196,7 +195,7 @@ Public Class Drawer
 
     Public Function GetDrawer(ByVal DateOpened As Date, ByVal DrawerNumber As Integer) As Drawer
 
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim drw As Drawer = Nothing
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT * FROM Drawer WHERE DateOpened = '" & DateOpened & "' AND DrawerNo = " & DrawerNumber)
 
@@ -215,7 +214,7 @@ Public Class Drawer
     ''' </summary>
     Public Function GetDrawer(ByVal DrawerID As String) As Drawer
 
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim drw As Drawer = Nothing
         Dim drwentries As DrawerEntries
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT * FROM Drawer WHERE UID = '" & Replace(DrawerID, "'", "''") & "'")
@@ -294,7 +293,7 @@ Public Class Drawer
     ''' </summary>
     Public Function GetDrawerOpeningBalance() As Double
 
-        Dim ds As New DataSet
+        Dim ds As DataSet
 
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT SUM(EntryAmount) FROM DrawerEntries WHERE DrawerID = '" & m_UID & "' AND EntryType = 1")
 
@@ -312,7 +311,7 @@ Public Class Drawer
     ''' </summary>
     Public Function GetDrawerBalance() As Double
 
-        Dim ds As New DataSet
+        Dim ds As DataSet
 
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT SUM(EntryAmount) FROM DrawerEntries WHERE DrawerID = '" & m_UID & "'")
 
@@ -340,7 +339,6 @@ Public Class Drawer
         Dim cntr As Integer
         Dim drw() As Drawer = Nothing
 
-        ds = New DataSet
         cntr = 0
 
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT * FROM Drawer WHERE DateOpened >= '" & Today & " 12:00:00 AM'")
@@ -349,7 +347,6 @@ Public Class Drawer
 
             ReDim Preserve drw(cntr)
 
-            drw(cntr) = New Drawer(data)
             ' cntr advances together with i, so it indexes the same row.
             drw(cntr) = GetDrawer(ds.Tables(0).Rows(cntr).Item("UID"))
 
@@ -362,7 +359,7 @@ Public Class Drawer
 
     Private Function GetDrawerID(ByVal DateOpened As Date, ByVal DrawerNumber As Integer) As String
 
-        Dim ds As New DataSet
+        Dim ds As DataSet
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT * FROM Drawer WHERE DateOpened = '" & DateOpened & "' AND DrawerNo = " & DrawerNumber)
 
         If ds.Tables(0).Rows.Count > 0 Then
