@@ -20,7 +20,7 @@ Public Class Drawer
     m_CurrentFunds As Double = 0, _
     m_DateClosed As Date, _
     m_LocationID As String = "", _
-    m_DrawerStatus As Integer = 1
+    m_DrawerStatus As Integer = eDrawerStatus.Opened
 
     Private m_DrawerEntries() As DrawerEntries = Nothing
 
