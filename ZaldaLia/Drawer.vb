@@ -261,14 +261,14 @@ Public Class Drawer
 
     Public Sub AddToDrawer(ByVal amount As Double, ByVal EntryType As eEntryType, ByVal Memo As String)
 
-        Dim drawer As New DrawerEntries(data)
+        Dim entry As New DrawerEntries(data)
 
-        drawer.DrawerID = m_UID
-        drawer.EntryAmount = amount
-        drawer.EntryType = EntryType
-        drawer.TransactionID = m_TransactionID
-        drawer.Memo = Memo
-        drawer.AddNew()
+        entry.DrawerID = m_UID
+        entry.EntryAmount = amount
+        entry.EntryType = EntryType
+        entry.TransactionID = m_TransactionID
+        entry.Memo = Memo
+        entry.AddNew()
 
     End Sub
 
@@ -277,14 +277,14 @@ Public Class Drawer
     ''' </summary>
     Public Sub DeductFromDrawer(ByVal amount As Double, ByVal EntryType As eEntryType, ByVal Memo As String)
 
-        Dim drawer As New DrawerEntries(data)
+        Dim entry As New DrawerEntries(data)
 
-        drawer.DrawerID = m_UID
-        drawer.EntryAmount = -amount
-        drawer.EntryType = EntryType
-        drawer.TransactionID = m_TransactionID
-        drawer.Memo = Memo
-        drawer.AddNew()
+        entry.DrawerID = m_UID
+        entry.EntryAmount = -amount
+        entry.EntryType = EntryType
+        entry.TransactionID = m_TransactionID
+        entry.Memo = Memo
+        entry.AddNew()
 
     End Sub
 
