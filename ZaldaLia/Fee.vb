@@ -146,11 +146,10 @@ Imports System.Data.SqlClient
     ''' Only tables with Active = 1. Returns an empty array, not Nothing, when none match.
     ''' </summary>
     Public Function EnumerateFeeTables() As FeeTable()
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim x As Integer
         Dim strSQL As String
         Try
-            ds = New DataSet
             strSQL = "SELECT * FROM FeeTable WHERE Active = 1"
             ds = data.ExecuteDataset(data.GetConnectionString(), strSQL)
             Dim FeeTables() As FeeTable = New FeeTable() {}
@@ -175,7 +174,7 @@ Imports System.Data.SqlClient
     ''' </summary>
     Private Function GetFeeTableID(ByVal TableName As String) As String
         Try
-            Dim ds As New DataSet
+            Dim ds As DataSet
             Dim strSQL As String
             strSQL = "SELECT * FROM FeeTable WHERE TableName = '" & SqlQuote(TableName) & "'"
             ds = data.ExecuteDataset(data.GetConnectionString(), strSQL)
@@ -193,7 +192,7 @@ Imports System.Data.SqlClient
     ''' </summary>
     Private Function GetFeeTableName(ByVal TableID As String) As String
         Try
-            Dim ds As New DataSet
+            Dim ds As DataSet
             Dim strSQL As String
             strSQL = "SELECT * FROM FeeTable WHERE UID = '" & SqlQuote(TableID) & "'"
             ds = data.ExecuteDataset(data.GetConnectionString(), strSQL)
@@ -209,7 +208,7 @@ Imports System.Data.SqlClient
 
     Private Function GetFeeTableRestriction(ByVal TableID As String) As Boolean
         Try
-            Dim ds As New DataSet
+            Dim ds As DataSet
             Dim strSQL As String
             strSQL = "SELECT * FROM FeeTable WHERE UID = '" & SqlQuote(TableID) & "'"
             ds = data.ExecuteDataset(data.GetConnectionString(), strSQL)
@@ -227,7 +226,7 @@ Imports System.Data.SqlClient
     ''' </summary>
     Private Function GetFeeTableDefault(ByVal TableID As String) As Boolean
         Try
-            Dim ds As New DataSet
+            Dim ds As DataSet
             Dim strSQL As String
             strSQL = "SELECT * FROM FeeTable WHERE UID = '" & SqlQuote(TableID) & "'"
             ds = data.ExecuteDataset(data.GetConnectionString(), strSQL)
@@ -246,7 +245,7 @@ Imports System.Data.SqlClient
     ''' </summary>
     Public Function GetDefaultFeeTableName() As String
         Try
-            Dim ds As New DataSet
+            Dim ds As DataSet
             Dim strSQL As String
             strSQL = "SELECT * FROM FeeTable WHERE IsDefault = 1"
             ds = data.ExecuteDataset(data.GetConnectionString(), strSQL)
