@@ -59,7 +59,7 @@ Imports System.Data.SqlClient
         End Get
         Set(ByVal Value As Long)
             Try
-                lngCheckNo = Convert.ToInt64(Value)
+                lngCheckNo = Value
             Catch ex As Exception
                 Throw ex
             End Try
