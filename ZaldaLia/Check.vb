@@ -424,14 +424,14 @@ Imports System.Data.SqlClient
     Public Function GetCheck(ByVal UID As String) As Check
 
         Dim ds As DataSet
-        Dim App As Check
+        Dim oCheck As Check
         Dim strSQL As String
 
         Try
 
             ' Build SQL statement
             '
-            App = New Check(data)
+            oCheck = New Check(data)
             strSQL = "SELECT * FROM Checks WHERE CheckID = '" & Replace(UID, "'", "''") & "'"
             ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
 
@@ -447,22 +447,22 @@ Imports System.Data.SqlClient
 
                 ' Check exists, so populate object
                 '
-                App.strUID = ds.Tables(0).Rows(0)("CheckID")
-                If Not IsDBNull(ds.Tables(0).Rows(0)("TransID")) Then App.TransID = ds.Tables(0).Rows(0)("TransID")
-                App.CheckNo = ds.Tables(0).Rows(0)("CheckNo")
-                App.TransDate = ds.Tables(0).Rows(0)("TransDate")
-                App.TransAmount = ds.Tables(0).Rows(0)("TransAmount")
-                App.FeeExpected = ds.Tables(0).Rows(0)("FeeExpected")
-                App.FeeCharged = ds.Tables(0).Rows(0)("FeeCharged")
-                App.TransFee = ds.Tables(0).Rows(0)("TransFee")
-                App.TotalAmount = ds.Tables(0).Rows(0)("TotalAmount")
-                App.RawMICR = ds.Tables(0).Rows(0)("RawMICR")
-                App.Memo = ds.Tables(0).Rows(0)("Memo")
-                App.binPicArray = ds.Tables(0).Rows(0)("CheckImageS1")
-                App.binPicArray2 = ds.Tables(0).Rows(0)("CheckImageS2")
-                App.LocationID = ds.Tables(0).Rows(0)("LocationID")
-                App.LoadDetails(ds.Tables(0).Rows(0))
-                GetCheck = App
+                oCheck.strUID = ds.Tables(0).Rows(0)("CheckID")
+                If Not IsDBNull(ds.Tables(0).Rows(0)("TransID")) Then oCheck.TransID = ds.Tables(0).Rows(0)("TransID")
+                oCheck.CheckNo = ds.Tables(0).Rows(0)("CheckNo")
+                oCheck.TransDate = ds.Tables(0).Rows(0)("TransDate")
+                oCheck.TransAmount = ds.Tables(0).Rows(0)("TransAmount")
+                oCheck.FeeExpected = ds.Tables(0).Rows(0)("FeeExpected")
+                oCheck.FeeCharged = ds.Tables(0).Rows(0)("FeeCharged")
+                oCheck.TransFee = ds.Tables(0).Rows(0)("TransFee")
+                oCheck.TotalAmount = ds.Tables(0).Rows(0)("TotalAmount")
+                oCheck.RawMICR = ds.Tables(0).Rows(0)("RawMICR")
+                oCheck.Memo = ds.Tables(0).Rows(0)("Memo")
+                oCheck.binPicArray = ds.Tables(0).Rows(0)("CheckImageS1")
+                oCheck.binPicArray2 = ds.Tables(0).Rows(0)("CheckImageS2")
+                oCheck.LocationID = ds.Tables(0).Rows(0)("LocationID")
+                oCheck.LoadDetails(ds.Tables(0).Rows(0))
+                GetCheck = oCheck
 
             End If
 
