@@ -606,7 +606,7 @@ Public Class Customer
     ''' Returns false if no bad checks were found.
     ''' </returns>
     Public Function HasBadChecks() As Boolean
-        Dim ds As New DataSet
+        Dim ds As DataSet
 
         Dim sql As String = "SELECT TOP 1 * FROM Transactions " & _
                             "WHERE CustomerID = '" & SqlText(strUID) & "' " & _
