@@ -126,7 +126,7 @@ Public Class SystemOptions
     End Sub
 
     Public Sub New(ByVal DataObject As PeldaLin.PeldaLinHelper)
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim strSQL As String
 
         Try
