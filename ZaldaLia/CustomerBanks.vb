@@ -19,7 +19,7 @@ Partial Public Class CustomerBanks
     ''' Starts at 1 (ActiveOnly), so Find filters to active accounts unless BankType is changed
     ''' first.
     ''' </summary>
-    Private intBankType As Integer = 1
+    Private intBankType As Integer = BankTypes.ActiveOnly
     Private strMemo As String
 
     Private bDummyMode As Integer
