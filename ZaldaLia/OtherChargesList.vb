@@ -53,7 +53,6 @@ Public Class OtherChargesList
             ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
 
             If ds.Tables(0).Rows.Count > 0 Then
-                OtherCharge = New OtherChargesList(data)
                 OtherCharge.strUID = ds.Tables(0).Rows(0)("UID")
                 OtherCharge.ItemName = ds.Tables(0).Rows(0)("ItemName")
                 OtherCharge.ItemDescription = ds.Tables(0).Rows(0)("ItemDescription")
