@@ -29,8 +29,8 @@ Public Class CTR
     ''' </summary>
     Public Function CreateElectronicCTR(ByVal CTRMinimumAmount As Double, ByVal StartDate As Date, ByVal EndDate As Date) As Boolean
         Try
-            Dim DV As New DataSet
-            Dim UID As String
+            Dim DV As DataSet
+            Dim SQL As String
             Dim CTRThreshold As Double
             Dim FileContents As String = ""
             Dim FileHeader As String = ""
@@ -65,7 +65,7 @@ Public Class CTR
             Dim CheckDate As Date
 
             Dim CurrentUID As Integer = 0
-            UID = ""
+            SQL = ""
             CTRThreshold = CTRMinimumAmount
             FileContents = ""
             FileHeaderDate = ""
@@ -95,8 +95,8 @@ Public Class CTR
                 ' day meet the threshold. Status 99 transactions are excluded. The date is joined
                 ' in through its default string form, so the day bounds follow the current
                 ' culture's date format.
-                UID = "SELECT Transactions.CustomerID + '/' + Transactions.CompanyID AS UID FROM Transactions INNER JOIN Checks ON Transactions.CheckID = Checks.CheckID INNER JOIN Company ON Transactions.CompanyID = Company.CompanyID WHERE (Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & dtRunDate & " 12:00:00 AM' AND '" & dtRunDate & " 11:59:59 PM') GROUP BY Transactions.CustomerID + '/' + Transactions.CompanyID HAVING (SUM(Checks.TotalAmount) >= " & CTRThreshold & ")"
-                DV = data.ExecuteDataset(data.GetConnectionString, UID)
+                SQL = "SELECT Transactions.CustomerID + '/' + Transactions.CompanyID AS UID FROM Transactions INNER JOIN Checks ON Transactions.CheckID = Checks.CheckID INNER JOIN Company ON Transactions.CompanyID = Company.CompanyID WHERE (Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & dtRunDate & " 12:00:00 AM' AND '" & dtRunDate & " 11:59:59 PM') GROUP BY Transactions.CustomerID + '/' + Transactions.CompanyID HAVING (SUM(Checks.TotalAmount) >= " & CTRThreshold & ")"
+                DV = data.ExecuteDataset(data.GetConnectionString, SQL)
                 If DV.Tables(0).Rows.Count > 0 Then
                     ' The header start date is the first day that returned any rows, and the end
                     ' date is the last such day. These can be narrower than StartDate and EndDate.
@@ -458,7 +458,6 @@ Public Class CTR
             'Output
 
             If FileHeaderDate <> "" Then
-                FileHeader = ""
                 FileHeader = PrepareText("1A", 2) 'RecordType
                 FileHeader += PrepareText(StoreLocation.CompanyName, 150) 'FinConnectUsers or Store we write for
                 FileHeader += PrepareText(StoreLocation.Address1, 100) 'FinConnectUserssAddress
@@ -606,7 +605,7 @@ Public Class CTR
             If Input.Length > Padding Then
                 Input = Input.Substring(0, Padding)
             End If
-            Return Input.ToString.PadRight(Padding)
+            Return Input.PadRight(Padding)
         Catch ex As Exception
             Return ""
         End Try
@@ -624,7 +623,7 @@ Public Class CTR
             If Input.Length > Padding Then
                 Input = Input.Substring(0, Padding)
             End If
-            Return Input.ToString.PadRight(Padding, PaddingChar)
+            Return Input.PadRight(Padding, PaddingChar)
         Catch ex As Exception
             Return ""
         End Try
@@ -645,9 +644,9 @@ Public Class CTR
             End If
             Select Case Justify
                 Case HorizontalAlignment.Right
-                    Return Input.ToString.PadLeft(Padding, PaddingChar)
+                    Return Input.PadLeft(Padding, PaddingChar)
                 Case HorizontalAlignment.Left
-                    Return Input.ToString.PadRight(Padding, PaddingChar)
+                    Return Input.PadRight(Padding, PaddingChar)
             End Select
         Catch ex As Exception
             Return ""

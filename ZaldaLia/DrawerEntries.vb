@@ -90,7 +90,7 @@ Public Class DrawerEntries
         ' two rows, and UID keeps the last one.
         m_UID = Guid.NewGuid.ToString
         s = "INSERT INTO DrawerEntries (UID, DrawerID, EntryDate, EntryAmount, EntryType, TransactionID, Memo)"
-        s &= " VALUES('" & m_UID & "','" & SqlQuote(m_DrawerID) & "','" & CDate(m_EntryDate) & "'," & CDbl(m_EntryAmount) & "," & CInt(m_EntryType) & ",'" & SqlQuote(m_TransactionID) & "','" & SqlQuote(m_Memo) & "')"
+        s &= " VALUES('" & m_UID & "','" & SqlQuote(m_DrawerID) & "','" & m_EntryDate & "'," & m_EntryAmount & "," & m_EntryType & ",'" & SqlQuote(m_TransactionID) & "','" & SqlQuote(m_Memo) & "')"
         data.ExecuteNonQuery(data.GetConnectionString, s)
     End Sub
 
@@ -113,7 +113,7 @@ Public Class DrawerEntries
     ''' Returns Nothing, not an empty array, when the drawer has no entries.
     ''' </summary>
     Public Function GetDrawerEntries(ByVal DrawerID As String) As DrawerEntries()
-        Dim ds As New DataSet
+        Dim ds As DataSet
         Dim i As Integer
         Dim DrawerEntries() As DrawerEntries = Nothing
         ' Filters on the DrawerID argument, not on this object's DrawerID.
