@@ -464,7 +464,7 @@ Partial Public Class frmFastCash
                         Chg.Tag = Guid.NewGuid.ToString
                         Chg.SubItems.Add("Money Added to Customer Credit Account")
                         ' Columns are description, quantity, unit amount and total. SubItems(0) is
-                        ' the item Text, so index 3 is the unit amount.
+                        ' the item Text, so index 4 is the line total that the sum below adds.
                         Chg.SubItems.Add(1)
                         Chg.SubItems.Add(AddCreditWindow.txtCredit.Text)
                         Chg.SubItems.Add(AddCreditWindow.txtCredit.Text)
@@ -478,7 +478,7 @@ Partial Public Class frmFastCash
                     For i = 0 To OtherChargeList.Items.Count - 1
                         ' For example, a $5.00 charge plus $10.00 store credit gives an
                         ' other-charge total of $15.00.
-                        OtherChargeTotal += Unformat(OtherChargeList.Items(i).SubItems(3).Text)
+                        OtherChargeTotal += Unformat(OtherChargeList.Items(i).SubItems(4).Text)
                     Next i
 
                     txtOtherCharge.Text = OtherChargeTotal.ToString("C2")

@@ -222,6 +222,10 @@ Public Class CheckCashingTests
         OpenDrawer()
         Dim c As ZaldaLia.Customer = NewCustomer("Celia")
         EnterCheck(c, "88", "200")
+        Dim itm As New ListViewItem("MONEY ORDER")
+        itm.SubItems.AddRange(New String() {"MONEY ORDER", "2", "$1.50", "$3.00"})
+        Main.OtherChargeList.Items.Add(itm)
+        Main.txtOtherCharge.Text = "$3.00"
         ' The teller leaves the amount box, which works out the amount due.
         GetType(Control).GetMethod("OnLeave", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Main.txtCheckAmount, New Object() {EventArgs.Empty})
         Dim access As Long = NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access
@@ -234,6 +238,9 @@ Public Class CheckCashingTests
                        CType(f, MelvaLor.frmAddCredit).btnAdd.PerformClick()
                    End Sub
             Main.btnCredit.PerformClick()
+            ' Each other charge counts at its line total, quantity times unit amount.
+            Assert.Equal(43.0.ToString("C2"), Main.txtOtherCharge.Text)
+            Assert.Equal((200 - 2 - 43).ToString("C2"), Main.txtAmountDue.Text)
             Main.btnSaveNew.PerformClick()
         Finally
             NortaVia.NortaViaHelper.FCSecurity.SYSTEM_Access = access
@@ -243,8 +250,8 @@ Public Class CheckCashingTests
         Dim rows As DataRowCollection = Transactions(c)
         Assert.Equal(1, rows.Count)
         Dim net As Double = DrawerEntries(rows(0)("TransID").ToString).Cast(Of DataRow).Sum(Function(r) CDbl(r("EntryAmount")))
-        Assert.Equal(-(200 - 2 - 40), net)
-        Assert.Equal("STORE CREDIT", New ZaldaLia.OtherCharges(Db).GetOtherCharges(rows(0)("TransID").ToString).Single.ItemName)
+        Assert.Equal(-(200 - 2 - 3 - 40), net)
+        Assert.Contains("STORE CREDIT", New ZaldaLia.OtherCharges(Db).GetOtherCharges(rows(0)("TransID").ToString).Select(Function(o) o.ItemName))
         Assert.Equal(40.0, New ZaldaLia.Customer(Db).GetCustomer(c.UID).Credit)
     End Sub
 
