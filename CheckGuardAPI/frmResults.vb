@@ -8,8 +8,9 @@ Public Class frmResults
             Dim str As String
             ' The template has to exist in the shared data folder. A missing file throws here,
             ' before anything is written or shown.
-            Dim file As New IO.StreamReader(IO.Path.Combine(CommonDataPath, "idverifytemplate.htm"))
-            str = file.ReadToEnd()
+            Using file As New IO.StreamReader(IO.Path.Combine(CommonDataPath, "idverifytemplate.htm"))
+                str = file.ReadToEnd()
+            End Using
 
             str = ReplaceVars(str, results)
 
