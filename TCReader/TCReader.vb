@@ -75,7 +75,7 @@ Public Class TCReader
             strMAG = strMAG.Substring(strMAG.IndexOf("?") + 1)
             ' Padding to fixed widths keeps the fixed-offset Substring calls below inside the
             ' string when a track is short.
-            trkOne = trkOne.PadRight(82)
+            If trkOne <> "" Then trkOne = trkOne.PadRight(82)
             trkTwo = ""
             If strMAG.Contains("?") Then
                 trkTwo = strMAG.Substring(0, strMAG.IndexOf("?"))
@@ -272,6 +272,7 @@ Public Class TCReader
         Dim str_routing As String
         Dim str_account As String
         Dim str_check_num As String
+        Dim int_check_start As Integer
         Dim str_amount As String
         returnStructure.ReadStatus = ReadStatus.BadRead
         Try
@@ -300,6 +301,7 @@ Public Class TCReader
 
                 'Determine check number (if present)
                 str_check_num = ""
+                int_check_start = 0
                 ' When "U" ends the line, the check number leads and ends at the first "-" or
                 ' space. Otherwise it follows the first "U".
                 If strMICR.IndexOf("U") = strMICR.Length - 1 And strMICR.Contains("-") Then
@@ -307,6 +309,7 @@ Public Class TCReader
                 ElseIf strMICR.IndexOf("U") = strMICR.Length - 1 And strMICR.Contains(" ") Then
                     str_check_num = strMICR.Substring(0, strMICR.IndexOf(" "))
                 Else
+                    int_check_start = strMICR.IndexOf("U") + 1
                     str_check_num = strMICR.Substring(strMICR.IndexOf("U") + 1)
                 End If
                 If str_check_num.Contains("U") Then
@@ -315,7 +318,7 @@ Public Class TCReader
                     str_check_num = str_check_num.Substring(0, str_check_num.LastIndexOf(ControlChars.Cr) + 1)
                 End If
 
-                If str_check_num <> "" Then strMICR = strMICR.Replace(str_check_num, "")
+                If str_check_num <> "" Then strMICR = strMICR.Remove(int_check_start, str_check_num.Length)
 
                 'Determine account number
                 str_account = strMICR
@@ -324,7 +327,7 @@ Public Class TCReader
                     returnStructure.RoutingNumber = RemoveInvalidChars(str_routing)
                     returnStructure.AccountNumber = RemoveInvalidChars(str_account)
                     returnStructure.CheckNumber = RemoveInvalidChars(str_check_num)
-                    returnStructure.CheckAmount = Convert.ToDouble(str_amount)
+                    returnStructure.CheckAmount = Convert.ToDouble(str_amount, System.Globalization.CultureInfo.InvariantCulture)
 
                     ' Fails when the routing checksum fails, the account has fewer than 5 digits
                     ' or the check number fewer than 3.
