@@ -146,7 +146,7 @@ Public Class NortaViaHelper
         Dim strDecrypt As String = ""
         Dim decryptedBArray() As Byte = rsa.Decrypt(CypherTextBArray, False)
         For i As Integer = 0 To decryptedBArray.Length - 1 Step 2
-            strDecrypt &= Chr(decryptedBArray(i))
+            strDecrypt &= ChrW(decryptedBArray(i) Or (CInt(decryptedBArray(i + 1)) << 8))
         Next
 
         Return strDecrypt
