@@ -32,9 +32,11 @@ Public Class TelvoMexHelper
 
         If (twain.SelectSource) Then
             strScanner = twain.GetSourceProductName(twain.sourceIndex)
+            twain.StopDevice()
             Return Me
         End If
 
+        twain.StopDevice()
         Return Nothing
     End Function
 
@@ -60,9 +62,10 @@ Public Class TelvoMexHelper
         ByVal DPI As Integer, _
         ByVal PixelType As Integer) As Image
 
+        Dim twain As New VSTwain
+
         Try
 
-            Dim twain As New VSTwain
             Dim iSource As Integer
 
             twain.Register( _
@@ -76,7 +79,7 @@ Public Class TelvoMexHelper
 
                 ' Passing "None" shows the driver's source selection dialog instead of matching by
                 ' name; Nothing is returned if that dialog returns False.
-                If sScanner = "None" Or twain.sourcesCount < 0 Then
+                If sScanner = "None" Or twain.sourcesCount <= 0 Then
 
                     ' No Scanner is Selected
 
@@ -100,6 +103,12 @@ Public Class TelvoMexHelper
                         End If
 
                     Next iSource
+
+                    If iSource = twain.sourcesCount Then
+                        If twain.SelectSource = False Then
+                            Return Nothing
+                        End If
+                    End If
 
                 End If
 
@@ -157,6 +166,8 @@ Public Class TelvoMexHelper
 
         Catch ex As Exception
             Throw ex
+        Finally
+            twain.StopDevice()
         End Try
 
     End Function
