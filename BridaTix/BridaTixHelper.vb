@@ -133,7 +133,7 @@ Public Class BridaTixHelper
             End Try
 
             ' ErrorThread is shared with SendMICRErrorToHost and holds only the most recently
-            ' started thread; the worker calls Abort through this field.
+            ' started thread; the worker aborts itself through Thread.CurrentThread.
             ErrorThread = New Thread(New ParameterizedThreadStart(AddressOf SendErrorThread))
             ' Thread.Start boxes a copy of the structure, so the worker reads its own snapshot of
             ' td. Errors from the web call occur on that thread and never reach the Catch below.
@@ -144,7 +144,7 @@ Public Class BridaTixHelper
     End Sub
     ''' <summary>
     ''' Builds a fresh service proxy for each report, points it at the caller's URL, and ends this
-    ''' worker through ErrorThread once the call returns.
+    ''' worker once the call returns.
     ''' </summary>
     Private Sub SendErrorThread(ByVal data As Object)
         Try
@@ -157,9 +157,9 @@ Public Class BridaTixHelper
             ep.NewReportError3(td.UID, td.AccountNumber, td.Product, td.Version, td.TimeDate, td.Message, td.OSVersion, td.UACEnabled, td.IsAdmin, td.exMessage)
             ep.Dispose()
 
-            ErrorThread.Abort()
+            Thread.CurrentThread.Abort()
         Catch ex As Exception
-            ErrorThread.Abort()
+            Thread.CurrentThread.Abort()
             Throw ex
 
         End Try
@@ -221,9 +221,9 @@ Public Class BridaTixHelper
             ep.ReportMICRError(td.UID, td.AccountNumber, td.Product, td.Version, td.TimeDate, td.Message, td.OSVersion, td.UACEnabled, td.IsAdmin, ImageArray)
             ep.Dispose()
 
-            ErrorThread.Abort()
+            Thread.CurrentThread.Abort()
         Catch ex As Exception
-            ErrorThread.Abort()
+            Thread.CurrentThread.Abort()
             Throw ex
         End Try
     End Sub
@@ -290,9 +290,9 @@ Public Class BridaTixHelper
             ep.LogMICR(td.UID, td.AccountNumber, td.Product, td.Version, td.TimeDate, td.Message)
             ep.Dispose()
 
-            MICRThread.Abort()
+            Thread.CurrentThread.Abort()
         Catch ex As Exception
-            MICRThread.Abort()
+            Thread.CurrentThread.Abort()
             Throw ex
         End Try
     End Sub
@@ -308,9 +308,9 @@ Public Class BridaTixHelper
             ep.LogMSR(td.UID, td.AccountNumber, td.Product, td.Version, td.TimeDate, td.Message, td.State)
             ep.Dispose()
 
-            MSRThread.Abort()
+            Thread.CurrentThread.Abort()
         Catch ex As Exception
-            MSRThread.Abort()
+            Thread.CurrentThread.Abort()
             Throw ex
         End Try
     End Sub
@@ -333,7 +333,7 @@ Public Class BridaTixHelper
                             OS_Version = "Microsoft Windows 95"
 
                         Case 10
-                            If .Version.Revision.ToString() = "2222A" Then
+                            If .Version.Build = 2222 Then
                                 OS_Version = "Microsoft Windows 98 Second Edition"
                             Else
                                 OS_Version = "Microsoft Windows 98"
