@@ -17,7 +17,7 @@ Partial Public Class CustomerBanks
     Private strAcctNo As String
     ''' <summary>
     ''' Starts at 1 (ActiveOnly), so Find filters to active accounts unless BankType is changed
-    ''' first.
+    ''' first or IncludeInactive is True.
     ''' </summary>
     Private intBankType As Integer = BankTypes.ActiveOnly
     Private strMemo As String
@@ -139,7 +139,7 @@ Partial Public Class CustomerBanks
         Select Case BankType
 
             Case BankTypes.ActiveOnly
-                strSQL &= Main.BuildSQLStatement("Active", CInt(BankTypes.ActiveOnly), Main.DataType.oNumber)
+                If Not IncludeInactive Then strSQL &= Main.BuildSQLStatement("Active", CInt(BankTypes.ActiveOnly), Main.DataType.oNumber)
 
             Case BankTypes.InactiveOnly
                 strSQL &= Main.BuildSQLStatement("Active", CInt(BankTypes.InactiveOnly), Main.DataType.oNumber)
