@@ -297,7 +297,7 @@ Public Class Drawer
 
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT SUM(EntryAmount) FROM DrawerEntries WHERE DrawerID = '" & m_UID & "' AND EntryType = 1")
 
-        If ds.Tables(0).Rows.Count > 0 Then
+        If ds.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(0).Rows(0).Item(0)) Then
             Return ds.Tables(0).Rows(0).Item(0)
         Else
             Return -1
@@ -315,7 +315,7 @@ Public Class Drawer
 
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT SUM(EntryAmount) FROM DrawerEntries WHERE DrawerID = '" & m_UID & "'")
 
-        If ds.Tables(0).Rows.Count > 0 Then
+        If ds.Tables(0).Rows.Count > 0 AndAlso Not IsDBNull(ds.Tables(0).Rows(0).Item(0)) Then
             Return ds.Tables(0).Rows(0).Item(0)
         Else
             Return -1
