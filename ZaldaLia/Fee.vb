@@ -300,6 +300,9 @@ Imports System.Data.SqlClient
             strFeeTableID = GetFeeTableID(strFeeTable)
             If strFeeTableID = "Nothing" Then
                 strFeeTableID = AddNewTable(strFeeTable)
+            Else
+                strSQL = "UPDATE FeeTable SET Active = 1 WHERE UID = '" & strFeeTableID & "'"
+                data.ExecuteNonQuery(data.GetConnectionString(), strSQL)
             End If
             strFeeID = Guid.NewGuid.ToString
             strSQL = "INSERT INTO Fees (FeeID, FeeTableUID, StartAmount, EndAmount, FeeAmount, AutoRound, RoundType )"
@@ -402,7 +405,7 @@ Imports System.Data.SqlClient
         Try
             strSQL = ""
             If dblEndAmount <> 0 Then
-                strSQL = "StartAmount >= " & dblStartAmount & " AND EndAmount <= " & dblEndAmount
+                strSQL = "StartAmount >= " & dblStartAmount & " AND EndAmount <= " & dblEndAmount & " AND "
             End If
             strSQL += Main.BuildSQLStatement("FeeTableUID", GetFeeTableID(strFeeTable), Main.DataType.oString)
             ' Drops the last "AND", everything after it and the character before it.
