@@ -64,7 +64,7 @@ Imports System.Data.SqlClient
 
         ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
 
-        ReDim bk(ds.Tables(0).Rows.Count - 1)
+        ReDim bk(ds.Tables(0).Rows.Count - 1), trans(ds.Tables(0).Rows.Count - 1), cust(ds.Tables(0).Rows.Count - 1), comp(ds.Tables(0).Rows.Count - 1), check(ds.Tables(0).Rows.Count - 1)
         For x = 0 To ds.Tables(0).Rows.Count - 1
             trans(x) = New Transaction(data)
             cust(x) = New Customer(data)
