@@ -299,7 +299,7 @@ Imports PeldaLin
         Catch ex As Exception When Err.Number <> 5
             Throw ex
         Catch ex As Exception
-            Return False
+            Throw ex
         End Try
     End Function
     ''' <summary>
