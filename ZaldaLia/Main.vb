@@ -60,11 +60,19 @@ Module Main
             Case Main.DataType.oDateTime
                 If oProperty <> "" AndAlso CDate(oProperty) <> Nothing Then
                     'Date is set and not default
-                    oSQL = FieldName & " BETWEEN '" & oProperty & " 12:00:00 AM' AND '" & oProperty & " 11:59:59 PM' AND "
+                    If strCompare = "<>" Then
+                        oSQL = FieldName & " NOT BETWEEN '" & oProperty & " 12:00:00 AM' AND '" & oProperty & " 11:59:59 PM' AND "
+                    ElseIf strCompare = "<" Then
+                        oSQL = FieldName & " < '" & oProperty & " 12:00:00 AM' AND "
+                    ElseIf strCompare = ">" Then
+                        oSQL = FieldName & " > '" & oProperty & " 11:59:59 PM' AND "
+                    Else
+                        oSQL = FieldName & " BETWEEN '" & oProperty & " 12:00:00 AM' AND '" & oProperty & " 11:59:59 PM' AND "
+                    End If
                 End If
 
             Case Main.DataType.oNumber
-                If CDbl(oProperty) <> 0 Then
+                If oProperty <> "" AndAlso CDbl(oProperty) <> 0 Then
 
                     oSQL = FieldName & " " & strCompare & " " & oProperty & " AND "
 
