@@ -134,7 +134,7 @@ Public Class OtherCharges
 
         newUID = System.Guid.NewGuid.ToString
         strSQL = "INSERT INTO OtherCharges (UID, TransactionID, ItemName, ItemDescription, Quantity, PriceEa)"
-        strSQL = strSQL & " VALUES('" & newUID & "','" & rq(strTransID) & "','" & rq(strItemName) & "','" & rq(strItemDescription) & "'," & intQuantity & "," & dblPriceEach & ")"
+        strSQL = strSQL & " VALUES('" & newUID & "','" & rq(strTransID) & "','" & rq(strItemName) & "','" & rq(strItemDescription) & "'," & intQuantity & "," & dblPriceEach.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
 
         data.ExecuteNonQuery(data.GetConnectionString, strSQL)
 
@@ -156,7 +156,7 @@ Public Class OtherCharges
 
         Try
 
-            strSQL = "DELETE FROM OtherCharges WHERE UID = '" & rq(strUID) & "'"
+            strSQL = "DELETE FROM OtherCharges WHERE UID = '" & rq(OtherCharges.UID) & "'"
             data.ExecuteNonQuery(data.GetConnectionString, strSQL)
 
         Catch ex As Exception
