@@ -116,7 +116,7 @@ Public Class OtherChargesList
             newUID = System.Guid.NewGuid.ToString
 
             strSQL = "INSERT INTO OtherChargesList (UID, ItemName, ItemDescription, DefaultPrice)"
-            strSQL = strSQL & " VALUES('" & newUID & "','" & rq(strItemName) & "','" & rq(strItemDescription) & "'," & dblDefaultPrice & ")"
+            strSQL = strSQL & " VALUES('" & newUID & "','" & rq(strItemName) & "','" & rq(strItemDescription) & "'," & dblDefaultPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & ")"
 
             data.ExecuteNonQuery(data.GetConnectionString, strSQL)
 
@@ -131,7 +131,7 @@ Public Class OtherChargesList
         Dim strSQL As String
 
         Try
-            strSQL = "UPDATE OtherChargesList SET ItemName = '" & rq(strItemName) & "', ItemDescription = '" & rq(strItemDescription) & "', DefaultPrice = " & dblDefaultPrice & " WHERE UID = '" & rq(OtherChargesList.UID) & "'"
+            strSQL = "UPDATE OtherChargesList SET ItemName = '" & rq(OtherChargesList.ItemName) & "', ItemDescription = '" & rq(OtherChargesList.ItemDescription) & "', DefaultPrice = " & OtherChargesList.DefaultPrice.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE UID = '" & rq(OtherChargesList.UID) & "'"
             data.ExecuteNonQuery(data.GetConnectionString, strSQL)
         Catch ex As Exception
             Throw ex
