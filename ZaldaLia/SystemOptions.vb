@@ -118,7 +118,7 @@ Public Class SystemOptions
 
     Public Sub Update()
         Try
-            data.ExecuteNonQuery(data.GetConnectionString, "UPDATE SystemOptions SET ResetTransactions = " & Convert.ToInt16(bResetTransactions) & ", AutoClearDays = " & intAutoClearDays & ", MaxAmount=" & dblMaxAmount & ", CTRMinimum=" & dblCTRMin & ", IRSMinimum=" & dblIRSMin & ", WarnOnSEQ=" & Convert.ToInt16(bWarnOnSEQ) & ", WarnOnDUP=" & Convert.ToInt16(bWarnOnDUP) & ", SEQCount=" & Convert.ToInt16(intSEQCount) & ", ReceiptNote='" & rq(strReceiptNote) & "', AutoDetectMultiChecks= " & Convert.ToInt16(bAutoDetectMultiChecks) & ", AutoDetectMultiCheckDays =" & Convert.ToInt16(intAutoDetectMultiCheckDays))
+            data.ExecuteNonQuery(data.GetConnectionString, "UPDATE SystemOptions SET ResetTransactions = " & Convert.ToInt16(bResetTransactions) & ", AutoClearDays = " & intAutoClearDays & ", MaxAmount=" & dblMaxAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", CTRMinimum=" & dblCTRMin.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", IRSMinimum=" & dblIRSMin.ToString(System.Globalization.CultureInfo.InvariantCulture) & ", WarnOnSEQ=" & Convert.ToInt16(bWarnOnSEQ) & ", WarnOnDUP=" & Convert.ToInt16(bWarnOnDUP) & ", SEQCount=" & Convert.ToInt16(intSEQCount) & ", ReceiptNote='" & rq(strReceiptNote) & "', AutoDetectMultiChecks= " & Convert.ToInt16(bAutoDetectMultiChecks) & ", AutoDetectMultiCheckDays =" & Convert.ToInt16(intAutoDetectMultiCheckDays))
             UpdateOptions()
         Catch ex As Exception
             Throw ex
