@@ -77,6 +77,7 @@ Public Class Location
     Public Property RentalCode As String
     Public Property MelvaLorVersion As MelvaLorVersions
     Public Property AddParams As String
+    <System.Xml.Serialization.XmlIgnore()> _
     Public Property CompanyLogo As Image
 End Class
 
