@@ -4,10 +4,12 @@ Public Class ctlKeyboard
     Private WithEvents tmrShow As New Timer
 
     Public Sub HideKeyboard()
+        tmrShow.Stop()
         tmrHide.Start()
     End Sub
     Public Sub ShowKeyboard()
         ' Starts collapsed so the panel always grows from zero.
+        tmrHide.Stop()
         Me.Height = 0
         Me.Visible = True
 
