@@ -2,6 +2,8 @@ Imports ZaldaLia
 Public Class ctlLoan
 
     Private bNameChanged As Boolean = False
+    Private imgFrontFile As Image = Nothing
+    Private imgBackFile As Image = Nothing
 
     Public Sub New()
         InitializeComponent()
@@ -76,7 +78,7 @@ Public Class ctlLoan
         lblLateBalance.Text = "(Late Balance: $0.00)"
 
         If Not IsNothing(Loan.CheckImageS1) Then
-            picFront.Image = Loan.CheckImageS1
+            ReplaceImage(picFront, imgFrontFile, Loan.CheckImageS1, False)
             lblImageFrontNone.Visible = False
         Else
             lblImageFrontNone.Visible = True
@@ -86,14 +88,14 @@ Public Class ctlLoan
         If My.Settings.ImageStoringType = 1 And My.Settings.BackupFSIncludeCheckRecords Then
             If Loan.CheckImageS1Path <> "" Then
                 If IO.File.Exists(Loan.CheckImageS1Path) Then
-                    picFront.Image = Image.FromFile(Loan.CheckImageS1Path)
+                    ReplaceImage(picFront, imgFrontFile, LoadImageFile(Loan.CheckImageS1Path), True)
                     lblImageFrontNone.Visible = False
                 End If
             End If
         End If
 
         If Not IsNothing(Loan.CheckImageS2) Then
-            picBack.Image = Loan.CheckImageS2
+            ReplaceImage(picBack, imgBackFile, Loan.CheckImageS2, False)
             lblImageBackNone.Visible = False
         Else
             lblImageBackNone.Visible = True
@@ -101,7 +103,7 @@ Public Class ctlLoan
         If My.Settings.ImageStoringType = 1 And My.Settings.BackupFSIncludeCheckRecords Then
             If Loan.CheckImageS2Path <> "" Then
                 If IO.File.Exists(Loan.CheckImageS2Path) Then
-                    picBack.Image = Image.FromFile(Loan.CheckImageS2Path)
+                    ReplaceImage(picBack, imgBackFile, LoadImageFile(Loan.CheckImageS2Path), True)
                     lblImageBackNone.Visible = False
                 End If
             End If
@@ -109,6 +111,21 @@ Public Class ctlLoan
         bNameChanged = False
 
         txtFirstName.Focus()
+    End Sub
+
+    Private Function LoadImageFile(ByVal sPath As String) As Image
+        Using fs As New IO.FileStream(sPath, IO.FileMode.Open, IO.FileAccess.Read, IO.FileShare.Read)
+            Using img As Image = Image.FromStream(fs)
+                Return New Bitmap(img)
+            End Using
+        End Using
+    End Function
+
+    Private Sub ReplaceImage(ByVal pic As PictureBox, ByRef imgFile As Image, ByVal img As Image, ByVal bFromFile As Boolean)
+        Dim imgOld As Image = imgFile
+        pic.Image = img
+        imgFile = If(bFromFile, img, Nothing)
+        If imgOld IsNot Nothing AndAlso imgOld IsNot img Then imgOld.Dispose()
     End Sub
 
     Private Sub txtFirstName_Leave(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtFirstName.Leave, txtLastName.Leave
