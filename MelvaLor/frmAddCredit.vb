@@ -13,7 +13,7 @@ Public Class frmAddCredit
     End Sub
 
     Private Sub txtCredit_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCredit.LostFocus
-        txtCredit.Text = FormatCurrency(txtCredit.Text, 2)
+        txtCredit.Text = FormatCurrency(Unformat(txtCredit.Text), 2)
     End Sub
 
     Private Sub txtCredit_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles txtCredit.TextChanged
