@@ -65,13 +65,14 @@ Public Class frmAddDocument
                                         MessageBoxIcon.Information)
                         Return
                     End If
-                    Dim oPictureForm As New frmPicture
-                    oPictureForm.ShowPreview()
-                    oPictureForm.ShowDialog(Me)
-                    Dim image As Image = oPictureForm.picPicture.Image
-                    If Not IsNothing(image) Then
-                        picImage.Image = image
-                    End If
+                    Using oPictureForm As New frmPicture
+                        oPictureForm.ShowPreview()
+                        oPictureForm.ShowDialog(Me)
+                        Dim image As Image = oPictureForm.picPicture.Image
+                        If Not IsNothing(image) Then
+                            picImage.Image = image
+                        End If
+                    End Using
                 Case ScanTypes.CheckScanner
                     If My.Settings.CheckImageScanner = "None" Then
                         MessageBox.Show(TranslateText("You have not chosen a check scanner.") & vbCrLf & vbCrLf & _
