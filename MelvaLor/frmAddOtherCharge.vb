@@ -389,7 +389,7 @@ Public Class frmAddOtherCharge
 
     ''' <summary>
     ''' Needs a selected row; with none, SelectedItems(0) throws and the error is logged with no
-    ''' change. The tag is not rewritten here.
+    ''' change. The tag is rewritten with the chosen drop-down item's ID.
     ''' </summary>
     Private Sub btnUpdate_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnUpdate.Click
         Try
@@ -400,6 +400,7 @@ Public Class frmAddOtherCharge
 
             ' UPDATE SELECTED ITEMS
             lvOtherCharges.SelectedItems(0).Text = cboItem.Text
+            lvOtherCharges.SelectedItems(0).Tag = ItemArray.Item(cboItem.SelectedIndex)
             lvOtherCharges.SelectedItems(0).SubItems(1).Text = txtDescription.Text
             lvOtherCharges.SelectedItems(0).SubItems(2).Text = txtQty.Value
             lvOtherCharges.SelectedItems(0).SubItems(3).Text = Unformat(txtPrice.Text).ToString("C2")
