@@ -24,9 +24,12 @@ Public Class frmCDBurn
             recorder = cboDrives.SelectedItem.DiscRecorder
             ' The drive is held exclusively only while the media details are read.
             recorder.OpenExclusive()
-            mDetails = recorder.GetMediaDetails()
-            recorder.CloseExclusive()
-            Cursor = Cursors.Default
+            Try
+                mDetails = recorder.GetMediaDetails()
+            Finally
+                recorder.CloseExclusive()
+                Cursor = Cursors.Default
+            End Try
 
             If mDetails.MediaPresent = True Then
                 ' Writable is one bit among the media flags, so it is masked out rather than
@@ -74,6 +77,10 @@ Public Class frmCDBurn
     End Sub
 
     Private Sub createCD_Complete(ByVal ar As IAsyncResult)
+        If InvokeRequired Then
+            BeginInvoke(New AsyncCallback(AddressOf createCD_Complete), ar)
+            Return
+        End If
         Try
 
             ' EndInvoke must be called on the same delegate instance that started the burn. It
@@ -86,6 +93,8 @@ Public Class frmCDBurn
 
         Catch ex As Exception
             LogError(ex)
+            SetApplicationMode(False)
+            sbrMain.Text = "Burn failed."
         End Try
     End Sub
 
