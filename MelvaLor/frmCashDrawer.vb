@@ -27,7 +27,7 @@ Public Class frmCashDrawer
   ''' <summary>
   ''' Note boxes hold counts multiplied by face value, while coin boxes hold dollar amounts. For
   ''' example, 3 in txt20 adds 60, and $0.75 in txt25c adds 0.75. A fractional note count such as
-  ''' 2.5 passes IsNumeric but makes Convert.ToInt32 throw, so the total keeps its last value.
+  ''' 2.5 passes IsNumeric but makes Convert.ToInt32 throw, so the total is set to zero.
   ''' </summary>
   Private Sub Calculate(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txt100.TextChanged, txt50.TextChanged, txt20.TextChanged, txt10.TextChanged, txt5.TextChanged, txt1.TextChanged, txt50c.TextChanged, txt25c.TextChanged, txt10c.TextChanged, txt5c.TextChanged, txt1c.TextChanged
     Try
@@ -69,6 +69,7 @@ Public Class frmCashDrawer
       End If
       txtTotal.Text = dblTotal.ToString("C2")
     Catch ex As Exception
+      txtTotal.Text = CDbl(0).ToString("C2")
       LogError(ex)
     End Try
   End Sub
@@ -89,7 +90,7 @@ Public Class frmCashDrawer
         Dim obj As Integer = 0
         If Not IsNothing(drawers) Then
           For obj = 0 To drawers.GetUpperBound(0)
-            If drawers(obj).DrawerNumber = n Then
+            If drawers(obj).LocationID = StoreLocation.UID And drawers(obj).DateOpened >= CDate(GetToday & " 12:00:00 AM") And drawers(obj).DrawerNumber = n Then
               blnAvailable = False
               Select Case drawers(obj).DrawerStatus
                 Case ZaldaLia.Drawer.eDrawerStatus.Open
@@ -105,7 +106,7 @@ Public Class frmCashDrawer
           cboDrawer.Items.Add("Drawer " & n)
         End If
 
-        If My.Settings.TouchScreen Then
+        If My.Settings.TouchScreen AndAlso virtualNumPad Is Nothing Then
           Me.Size = New Point(540, 345)
           Me.Left = ((Screen.PrimaryScreen.WorkingArea.Width / 2) - (Me.Width / 2))
           Me.Top = ((Screen.PrimaryScreen.WorkingArea.Height / 2) - (Me.Height / 2))
