@@ -147,8 +147,8 @@ Public Class frmCashRegister
             tmpButton.Text = "8"
         ElseIf e.KeyCode = Keys.NumPad9 Then
             tmpButton.Text = "9"
-        Else
-            ' Other keys pass their key code as a character, so top-row digits arrive as "0" to
+        ElseIf e.KeyCode >= Keys.D0 Then
+            ' Other character keys pass their key code as a character, so top-row digits arrive as "0" to
             ' "9" and the C key arrives as "c" and clears everything.
             tmpButton.Text = Chr(e.KeyCode)
         End If
@@ -219,8 +219,10 @@ Public Class frmCashRegister
                             CurrentType = CreditAmountUsed.ToString("C2")
                             lblCalculator.Text = CurrentType
                         End If
+                        CreditForm.Dispose()
                     End If
                 End If
+                SearchForm.Dispose()
             Else
                 ' A customer is already chosen, so only the amount is edited and the customer
                 ' stays the same.
@@ -251,6 +253,7 @@ Public Class frmCashRegister
                         CurrentType = CreditAmountUsed.ToString("C2")
                         lblCalculator.Text = CurrentType
                     End If
+                    CreditForm.Dispose()
                 End If
             End If
         Catch ex As Exception
