@@ -10,7 +10,7 @@ Public Class frmCustomerDocsManager
   ''' Last column sorted. A second click on the same column sorts with AltSort and resets this to
   ''' -1, so a third click sorts that column plainly again.
   ''' </summary>
-  Private mIntSelectedCol As Integer
+  Private mIntSelectedCol As Integer = -1
 
   ''' <summary>
   ''' Adds the customer's documents to the list without clearing it first, and keeps the UID used by
