@@ -56,6 +56,7 @@ Partial Public Class frmCustomerWizard
                         bInternal = True
                         txtCustMI.ResetText()
                         bInternal = False
+                        Cursor = Cursors.Default
                     End If
                 End If
             End If
@@ -308,8 +309,10 @@ Partial Public Class frmCustomerWizard
     Private Sub frmCustomerWizard_Paint(ByVal sender As System.Object, ByVal e As System.Windows.Forms.PaintEventArgs) Handles MyBase.Paint
         ' Two lines, black and then dim gray one pixel lower, run from the bottom-right corner of
         ' PictureBox1 to the right edge of the form.
-        Me.CreateGraphics.DrawLine(New Pen(Color.Black, 1), PictureBox1.Width, PictureBox1.Height, Me.Width, PictureBox1.Height)
-        Me.CreateGraphics.DrawLine(New Pen(Color.DimGray, 1), PictureBox1.Width, PictureBox1.Height + 1, Me.Width, PictureBox1.Height + 1)
+        Using blackPen As New Pen(Color.Black, 1), grayPen As New Pen(Color.DimGray, 1)
+            e.Graphics.DrawLine(blackPen, PictureBox1.Width, PictureBox1.Height, Me.Width, PictureBox1.Height)
+            e.Graphics.DrawLine(grayPen, PictureBox1.Width, PictureBox1.Height + 1, Me.Width, PictureBox1.Height + 1)
+        End Using
     End Sub
 
     Private Sub txtCompanyAccountNo_Leave(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles txtCompanyAccountNo.Leave
