@@ -237,6 +237,7 @@ Partial Public Class frmCustomerWizard
                 frm.ShowDialog(Me)
                 sender.Refresh()
             End If
+            frm.Dispose()
         Catch ex As Exception
             LogError(ex)
         End Try
@@ -256,6 +257,7 @@ Partial Public Class frmCustomerWizard
             Else
                 txtCustFirst.Focus()
             End If
+            frm.Dispose()
         Catch ex As Exception
             LogError(ex)
         End Try
