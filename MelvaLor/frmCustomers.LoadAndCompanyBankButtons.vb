@@ -347,7 +347,7 @@ Partial Public Class frmCustomers
                 xBank.CaptionText = "Bank Information"
             End If
         Else
-            If txtCompanyName.Text.Trim <> "" Then
+            If txtMakerName.Text.Trim <> "" Then
                 xBank.CaptionText = "Bank Information (for " & txtMakerName.Text & ")"
             Else
                 xBank.CaptionText = "Bank Information"
@@ -415,7 +415,7 @@ Partial Public Class frmCustomers
 
     Private Sub mnuFind_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles mnuFind.Click
         Try
-            Dim frmTemp = New frmSearch
+            Using frmTemp As New frmSearch
             Dim sCustID As String
 
             'Search for customers
@@ -433,6 +433,7 @@ Partial Public Class frmCustomers
             Else
                 'Leave the form the way it is
             End If
+            End Using
         Catch ex As Exception
             LogError(ex)
         End Try
