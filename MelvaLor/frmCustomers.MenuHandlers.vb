@@ -526,12 +526,20 @@ Partial Public Class frmCustomers
     End Sub
 
     Private Sub mnuManageDocuments_Click(sender As Object, e As EventArgs) Handles mnuManageDocuments.Click
+        If IsNothing(Customer) Then
+            MessageBox.Show("You must first select a customer.", "View Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim docManager As New frmCustomerDocsManager
         docManager.SetDocuments(Customer.UID)
         docManager.ShowDialog(Me)
     End Sub
 
     Private Sub mnuViewCustomerDocuments_Click(sender As Object, e As EventArgs) Handles mnuViewCustomerDocuments.Click
+        If IsNothing(Customer) Then
+            MessageBox.Show("You must first select a customer.", "View Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
+        End If
         Dim docViewer As New frmDocumentViewer
         docViewer.LoadDocuments(Customer.UID)
         docViewer.ShowDialog(Me)
