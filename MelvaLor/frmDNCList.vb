@@ -21,7 +21,7 @@ Public Class frmDNCList
         Me.chkPrevent.Checked = False
     End Sub
 
-    Private Function Validation() As Boolean
+    Private Function Validation(Optional ByVal ForUpdate As Boolean = False) As Boolean
         Try
             If Me.txtMatch.Text.Trim() = "" Then
                 Return False
@@ -32,11 +32,16 @@ Public Class frmDNCList
             Dim dnc As New ZaldaLia.DNCList(DataObject)
             dnc.MatchText = Me.txtMatch.Text
             Dim lstDNC() As ZaldaLia.DNCList = dnc.Find()
-            ' If Find returns any entry for this text, the input is rejected as a duplicate.
+            ' If Find returns any entry for this text other than the row being updated, the input is
+            ' rejected as a duplicate.
             If lstDNC.Count > 0 Then
-                If lstDNC.Length > 0 Then
-                    Return False
-                End If
+                Dim strSelUID As String = ""
+                If ForUpdate AndAlso Me.lvDNC.SelectedItems.Count > 0 Then strSelUID = CStr(Me.lvDNC.SelectedItems(0).Tag)
+                For Each found As ZaldaLia.DNCList In lstDNC
+                    If CStr(found.UID) <> strSelUID Then
+                        Return False
+                    End If
+                Next
             End If
             '#############################################################
 
@@ -136,9 +141,8 @@ Public Class frmDNCList
     Private Sub btnAdd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnAdd.Click
         Try
             If Validation() = True Then
-                ' The result is not checked, so the fields are cleared even when saving failed.
+                ' SaveChanges clears the fields itself, and only when saving succeeded.
                 SaveChanges()
-                ClearAll()
             End If
         Catch ex As Exception
             LogError(ex)
@@ -277,7 +281,7 @@ Public Class frmDNCList
     End Sub
 
     Private Sub btnOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnOK.Click
-        If Validation() = True Then
+        If Validation(True) = True Then
             ' Both OK and Apply save only into the selected row, and only when Validation passes.
             Me.btnUpdate_Click(sender, e)
         End If
@@ -291,10 +295,9 @@ Public Class frmDNCList
     End Sub
 
     Private Sub btnApply_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnApply.Click
-        If Validation() = True Then
+        If Validation(True) = True Then
             Me.btnUpdate_Click(sender, e)
         End If
-        Me.Close()
     End Sub
 
     Private Sub lvDNC_SelectedIndexChanged(sender As System.Object, e As System.EventArgs) Handles lvDNC.SelectedIndexChanged
