@@ -30,7 +30,7 @@ Public Class frmDepositSlipSelector
 
           Me.lvItems.Items.Add(lItem)
         Else
-          Exit For
+          Continue For
         End If
       Next
     Catch ex As Exception
@@ -40,7 +40,7 @@ Public Class frmDepositSlipSelector
     Me.Cursor = Cursors.Default
   End Sub
 
-  Private mIntSelectedCol As Integer
+  Private mIntSelectedCol As Integer = -1
 
   Private Sub lvItems_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvItems.ColumnClick
 
