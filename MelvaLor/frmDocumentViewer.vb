@@ -26,11 +26,17 @@ Public Class frmDocumentViewer
         intLastLeft = 3
 
         picImage.Image = Nothing
+        txtDocumentName.Text = ""
+        txtDateAdded.Text = ""
+        txtDescription.Text = ""
 
         ' Walks backwards so removing an item does not shift the items still to be visited.
         For x As Integer = p1.Controls.Count - 1 To 0 Step -1
             If TypeOf p1.Controls.Item(x) Is PictureBox Then
-                p1.Controls.Remove(p1.Controls.Item(x))
+                Dim img As PictureBox = DirectCast(p1.Controls.Item(x), PictureBox)
+                p1.Controls.Remove(img)
+                If Not IsNothing(img.Image) Then img.Image.Dispose()
+                img.Dispose()
             End If
         Next
     End Sub
@@ -182,6 +188,8 @@ Public Class frmDocumentViewer
             End If
         Catch ex As Exception
             LogError(ex)
+        Finally
+            If Not IsNothing(frmPic) Then frmPic.Dispose()
         End Try
     End Sub
 
@@ -234,6 +242,8 @@ Public Class frmDocumentViewer
             End If
         Catch ex As Exception
             LogError(ex)
+        Finally
+            If Not IsNothing(frmPic) Then frmPic.Dispose()
         End Try
     End Sub
 
@@ -241,6 +251,7 @@ Public Class frmDocumentViewer
         Dim frm As New frmCustomerDocsManager
         frm.SetDocuments(strCustomerUID)
         frm.ShowDialog(Me)
+        frm.Dispose()
 
         ' Clears first so the reload does not add a second set of thumbnails after the old ones,
         ' and placement restarts at the left edge.
