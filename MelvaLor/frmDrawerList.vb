@@ -49,6 +49,7 @@ Public Class frmDrawerList
                 li.SubItems.Add(i)
                 li.SubItems.Add("N/A")
                 li.SubItems.Add(FormatCurrency(0, 2))
+                li.SubItems.Add(FormatCurrency(0, 2))
                 li.SubItems.Add("Opened")
                 lvDrawers.Items.Add(li)
 
@@ -125,7 +126,7 @@ Public Class frmDrawerList
             Dim strForName As String
 
             If Not IsNothing(objDrawer) Then
-                Dim frmF As New frmFunds
+                Using frmF As New frmFunds
 
                 If sender.name = "ctxmnuAddFundsToDrawer" Then
 
@@ -142,7 +143,7 @@ Public Class frmDrawerList
                 Else
 
                     frmF.Text = TranslateText("Withdrawl From Drawer")
-                    frmF.lblHelp.Text = TranslateText("Enter the amount you wish to withdrawl") & vbNewLine & "(" & TranslateText("max") & ": " & GetDrawerBalance.ToString("C2") & ")"
+                    frmF.lblHelp.Text = TranslateText("Enter the amount you wish to withdrawl") & vbNewLine & "(" & TranslateText("max") & ": " & objDrawer.GetDrawerBalance.ToString("C2") & ")"
 
                     frmF.ShowDialog(Me)
 
@@ -208,6 +209,7 @@ Public Class frmDrawerList
                     Throw New Exception(TranslateText("You have entered an invalid amount") & vbNewLine & TranslateText("Enter a valid amount greater than zero"))
                 End If
 
+                End Using
             End If
 
         Catch ex As Exception
