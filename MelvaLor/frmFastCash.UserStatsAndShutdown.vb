@@ -37,11 +37,11 @@ Partial Public Class frmFastCash
 
             If UserSecurity.UserType = ZaldaLia.UserSecurity.UserTypes.Admin Then
                 If (Not SystemOptions.ResetTransactionsAfterDeposit) Then
-                    ' The day window is built as text from the current culture's short date plus
-                    ' fixed 12-hour times, and SQL Server parses it. For example, 3/5/2024 gives
-                    ' '3/5/2024 12:00:00 AM' to '3/5/2024 11:59:59 PM', which covers the whole day
+                    ' The day window is built as text from a culture-independent yyyyMMdd date plus
+                    ' fixed 24-hour times, and SQL Server parses it. For example, March 5, 2024 gives
+                    ' '20240305 00:00:00' to '20240305 23:59:59', which covers the whole day
                     ' to the second.
-                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToShortDateString & " 12:00:00 AM' AND '" & Now().Date.ToShortDateString & " 11:59:59 PM'"
+                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
                 Else
                     ' With ResetTransactionsAfterDeposit on, only rows with Printed = 1 are
                     ' counted. This holds for every check figure in both branches.
@@ -69,7 +69,7 @@ Partial Public Class frmFastCash
                 txtFees.Text = ConvertCurrencyHelper(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
 
                 'To show whats its date ( day)
-                sSQL = "SELECT TOP 1 Transactions.TransDate FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToShortDateString & " 12:00:00 AM' AND '" & Now().Date.ToShortDateString & " 11:59:59 PM'"
+                sSQL = "SELECT TOP 1 Transactions.TransDate FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToShortDateString & " 12:00:00 AM' AND '" & Now().Date.ToShortDateString & " 11:59:59 PM' ORDER BY Transactions.TransDate"
                 ' If nothing matches, the result is empty and the field falls back to today's date
                 ' further down.
                 txtSince.Text = PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString
@@ -112,7 +112,7 @@ Partial Public Class frmFastCash
                 txtFees.Text = ConvertCurrencyHelper(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
 
                 'To show whats its date ( day)
-                sSQL = "SELECT TOP 1 Transactions.TransDate FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToShortDateString & " 12:00:00 AM' AND '" & Now().Date.ToShortDateString & " 11:59:59 PM'"
+                sSQL = "SELECT TOP 1 Transactions.TransDate FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToShortDateString & " 12:00:00 AM' AND '" & Now().Date.ToShortDateString & " 11:59:59 PM' ORDER BY Transactions.TransDate"
                 txtSince.Text = PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString
 
                 ' Sales figures are for the whole store in both branches, because the invoice
