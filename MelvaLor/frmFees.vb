@@ -34,6 +34,8 @@ Public Class frmFees
     Private Sub SaveChanges()
         Try
             'Save Changes
+            Dim bRestricted As Boolean = chkRestricted.Checked
+            Dim bDefault As Boolean = chkDefault.Checked
             btnUpdate_Click(Nothing, Nothing)
 
             Dim iniFee As New Fee(DataObject)
@@ -45,8 +47,8 @@ Public Class frmFees
                 Fees(0).TableName = cboTable.Text
 
                 'Read restriction status
-                Fees(0).Restricted = chkRestricted.Checked
-                Fees(0).IsDefault = chkDefault.Checked
+                Fees(0).Restricted = bRestricted
+                Fees(0).IsDefault = bDefault
                 Fees(0).Update(Fees(0))
             End If
         Catch ex As Exception
@@ -549,7 +551,7 @@ Public Class frmFees
 
     Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Try
-            If IsNothing(Fee) = True Then Exit Sub
+            If IsNothing(Fee) = True OrElse lvFees.SelectedItems.Count = 0 Then Exit Sub
 
             'Auto-save changes
             Fee.Delete(Fee)
