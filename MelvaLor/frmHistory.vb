@@ -158,7 +158,7 @@ Partial Public Class frmHistory
                         Dim result As MsgBoxResult = MessageBox.Show("Are you sure you want to transfer the selected check(s) from " & oname & " to " & nname & "?", "Confirm Transfer", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
                         If result = MsgBoxResult.Yes Then
                             For I As Integer = lvHistory.SelectedItems.Count - 1 To 0 Step -1
-                                t = t.GetTransaction(lvHistory.SelectedItems(I).Tag.ToString)
+                                t = (New ZaldaLia.Transaction(DataObject)).GetTransaction(lvHistory.SelectedItems(I).Tag.ToString)
                                 If Not IsNothing(t) Then
                                     If Not IsNothing(t.Check) Then
                                         c = c.GetCheck(t.Check.UID)
@@ -226,8 +226,10 @@ Partial Public Class frmHistory
                             If lvHistory.SelectedItems(I).Tag.ToString.Contains("[CheckRecord]") = False Then
                                 Dim t As New ZaldaLia.Transaction(DataObject)
                                 t = t.GetTransaction(lvHistory.SelectedItems(I).Tag.ToString)
-                                t.Check.CheckType = sender.text
-                                t.Check.Update()
+                                If Not IsNothing(t) AndAlso Not IsNothing(t.Check) Then
+                                    t.Check.CheckType = sender.text
+                                    t.Check.Update()
+                                End If
                                 lvHistory_SelectedIndexChanged(sender, e)
                             End If
                         End If
@@ -241,7 +243,7 @@ Partial Public Class frmHistory
 
     Private Sub mnuPrintReceipt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles mnuPrintReceipt.Click
         Try
-            If lvHistory.Items.Count > 0 Then
+            If lvHistory.SelectedItems.Count > 0 Then
                 PrintReceipt(lvHistory.SelectedItems(0).Tag)
             End If
         Catch ex As Exception
