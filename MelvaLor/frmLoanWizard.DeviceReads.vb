@@ -51,8 +51,8 @@ Partial Public Class frmLoanWizard
 																				"Do you want to remove this RFID card from " & customers(0).FirstName & _
 																				 " " & customers(0).LastName & "?", "Duplicate RFID Card", MessageBoxButtons.YesNo, MessageBoxIcon.Exclamation, MessageBoxDefaultButton.Button2), MsgBoxResult)
 				If result = MsgBoxResult.No Then Return
-				objNewCustomer.RFID = ""
-				objNewCustomer.Update()
+				customers(0).RFID = ""
+				customers(0).Update()
 			End If
 			' strRFID is set only after every prompt is accepted; declining at either prompt keeps
 			' the previous value.
