@@ -14,7 +14,7 @@ Partial Public Class frmLoanWizard
 
     Private Sub btnImportPicture_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnImportPicture.Click
         Try
-            Dim Form As New MelvaLor.frmPicture
+            Using Form As New MelvaLor.frmPicture
             ' When ShowPictureDialog returns False, the handler exits before assigning, so an
             ' earlier vehicle picture stays.
             If Form.ShowPictureDialog = False Then Exit Sub
@@ -27,6 +27,7 @@ Partial Public Class frmLoanWizard
                 ' Cancelling the dialog discards any earlier vehicle picture.
                 picVehiclePicture = Nothing
             End If
+            End Using
         Catch ex As Exception
             picVehiclePicture = Nothing
             LogError(ex)
