@@ -417,7 +417,7 @@ Partial Class frmLoanWizard
         txtVehicleVIN.ForeColor = System.Drawing.Color.Black
         txtVehicleVIN.Location = New System.Drawing.Point(130, 45)
         txtVehicleVIN.Margin = New System.Windows.Forms.Padding(4)
-        txtVehicleVIN.MaxLength = 9
+        txtVehicleVIN.MaxLength = 17
         txtVehicleVIN.Name = "txtVehicleVIN"
         txtVehicleVIN.Size = New System.Drawing.Size(498, 26)
         txtVehicleVIN.TabIndex = 1
