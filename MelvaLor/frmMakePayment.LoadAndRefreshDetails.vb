@@ -376,7 +376,7 @@ Partial Public Class frmMakePayment
                 sPayTo = sPaymentAddress
             End If
             lblPayTo.Text = sPayTo
-            lblMakeCheckOut.Text = "Make the check out in the amount of: " & txtPayAmount.Text
+            lblMakeCheckOut.Text = "Make the check out in the amount of: " & txtPayment.Text
             lblWarning.Text = "*** NOTE: Be sure to include your account number (" & _
                 StoreLocation.AccountNumber & ") and your phone number on your check or money order!"
 
