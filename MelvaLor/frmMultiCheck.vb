@@ -375,11 +375,10 @@ Public Class frmMultiCheck
             Dim FullAmount As Double = CheckAmount + FeePercent
             Dim FeeDecimals As Double = 0
             Dim FeeDue As Double
-            ' The fractional part is found by searching for "." in Double.ToString. Under a
-            ' culture whose decimal separator is not ".", this is always -1 and the else branch
-            ' runs.
-            If FullAmount.ToString.IndexOf(".") > -1 Then
-                FeeDecimals = CDbl(0 & FullAmount.ToString.Substring(FullAmount.ToString.IndexOf(".")))
+            ' The fractional part is found numerically, so it does not depend on the culture's
+            ' decimal separator.
+            If FullAmount <> Math.Truncate(FullAmount) Then
+                FeeDecimals = FullAmount - Math.Truncate(FullAmount)
             Else
                 FeeDecimals = 0
             End If
@@ -555,9 +554,9 @@ Public Class frmMultiCheck
                 strActualFee = lvChecks.SelectedItems(0).SubItems(ActualFee.Index).Text
                 picCheckImageS1 = lvChecks.SelectedItems(0).SubItems(Pic1.Index).Tag
                 picCheckImageS2 = lvChecks.SelectedItems(0).SubItems(Pic2.Index).Tag
-                lvChecks.SelectedItems(0).SubItems(10).Text = strBankUID
-                lvChecks.SelectedItems(0).SubItems(11).Text = strCompanyUID
-                lvChecks.SelectedItems(0).SubItems(14).Text = strMakerUID
+                strBankUID = lvChecks.SelectedItems(0).SubItems(10).Text
+                strCompanyUID = lvChecks.SelectedItems(0).SubItems(11).Text
+                strMakerUID = lvChecks.SelectedItems(0).SubItems(14).Text
                 If Not IsNothing(lvChecks.SelectedItems(0).SubItems(Pic1.Index).Tag) Then
                     picCheckS1.Image = lvChecks.SelectedItems(0).SubItems(Pic1.Index).Tag
                     picCheckS1.Cursor = Cursors.Help
@@ -877,7 +876,7 @@ Public Class frmMultiCheck
 
     Private Sub picCheckS1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles picCheckS1.Click
         Try
-            Dim frmPic As New frmPicture
+            Using frmPic As New frmPicture
             If Not IsNothing(picCheckS1.Image) Then
                 frmPic.picPicture.SizeMode = PictureBoxSizeMode.Zoom
                 frmPic.picPicture.Image = picCheckS1.Image
@@ -887,6 +886,7 @@ Public Class frmMultiCheck
                 picCheckS1.Refresh()
                 picCheckS1.Update()
             End If
+            End Using
         Catch ex As Exception
             LogError(ex)
         End Try
