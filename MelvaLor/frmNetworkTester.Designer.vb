@@ -79,7 +79,7 @@ Partial Class frmNetworkTester
         'txtServerPort
         '
         resources.ApplyResources(Me.txtServerPort, "txtServerPort")
-        Me.txtServerPort.Maximum = New Decimal(New Integer() {65553, 0, 0, 0})
+        Me.txtServerPort.Maximum = New Decimal(New Integer() {65535, 0, 0, 0})
         Me.txtServerPort.Name = "txtServerPort"
         '
         'optFirewallException
