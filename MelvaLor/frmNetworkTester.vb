@@ -25,7 +25,7 @@ Public Class frmNetworkTester
                 ' Port 0 is rejected with a message box, and no line is added to the log.
                 If txtServerPort.Value <> 0 Then
 
-                    Dim finaltcp As TcpClient
+                    Dim finaltcp As TcpClient = Nothing
                     Try
                         finaltcp = New TcpClient
 
@@ -41,6 +41,8 @@ Public Class frmNetworkTester
                         ' here as a failed test, not treated as an error.
                         txtResults.Text &= "Firewall test results for " & txtServerName.Text & " at port " & txtServerPort.Text & " failed." & vbCrLf
 
+                    Finally
+                        If finaltcp IsNot Nothing Then finaltcp.Close()
                     End Try
                 Else
                     MessageBox.Show("You must select a valid server port to test the firewall connection.", "Network Test", MessageBoxButtons.OK, MessageBoxIcon.Hand)
