@@ -1,6 +1,6 @@
 Imports MelvaLor.CheckGuard1
 Public Class frmOFACResults
-    Dim mIntSelectedCol As Integer
+    Dim mIntSelectedCol As Integer = -1
     Dim mOFACData() As sOFACData = Nothing
 
     Public Sub SetOFACData(ByVal results() As sOFACData)
