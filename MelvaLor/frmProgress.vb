@@ -81,7 +81,7 @@ Public Class frmProgress
                                                 "[Location].[AddParams]"}
 
                     'Test this for NTL clients
-                    If data.LoginInfo.DatabaseType = eDataBaseType.SQL2005 Or eDataBaseType.SQL2008 Then
+                    If data.LoginInfo.DatabaseType = eDataBaseType.SQL2005 Or data.LoginInfo.DatabaseType = eDataBaseType.SQL2008 Then
                         Backup.MaxRowsPerQuery = 0
                     Else
                         ' Other database types are exported in chunks of 500 rows per query.
@@ -108,6 +108,7 @@ Public Class frmProgress
 
                         Dim zip As New TCCompressionHelper
 
+                        Try
                         'Create the archive
                         zip.ArchiveName = TempDir & ".tcb"
                         ' The archive is built inside the same temp folder as the XML files it
@@ -123,8 +124,10 @@ Public Class frmProgress
                         'Start compressing
                         zip.Compress()
 
-                        frm.Cursor = Cursors.Default
-                        frm.Close()
+                        Finally
+                            frm.Cursor = Cursors.Default
+                            frm.Close()
+                        End Try
 
                         'Now that everything has been created and compressed, move the archive to the new location
                         Try
@@ -229,12 +232,14 @@ Public Class frmProgress
                             Result = masterData.ExecuteNonQuery(masterData.GetConnectionString, "Exec master.dbo.sp_detach_db @dbname='" & SqlLiteral(data.LoginInfo.Database) & "', @skipchecks='true'")
                             If Result = False Then Throw masterData.LastDataError.GetException
                         Catch ex As Exception
-                            ' Each failure path after the detach reattaches the database before
-                            ' leaving, so it is not left detached. Only the first listed file is
-                            ' passed to the attach.
-                            masterData.ExecuteNonQuery(masterData.GetConnectionString, "Exec master.dbo.sp_attach_db @filename1='" & SqlLiteral(databasePath(0)) & "', @dbName='" & SqlLiteral(data.LoginInfo.Database) & "'")
+                            ' A failed detach leaves the database attached but offline, so it is
+                            ' set online again here. Each failure path after the detach reattaches
+                            ' the database before leaving, so it is not left detached. Only the
+                            ' first listed file is passed to the attach.
+                            masterData.ExecuteNonQuery(masterData.GetConnectionString, "ALTER DATABASE " & SqlName(data.LoginInfo.Database) & " SET ONLINE")
                             Me.Cursor = Cursors.Default
                             LogError(ex)
+                            Me.Close()
                             Exit Sub
                         End Try
 
@@ -251,6 +256,7 @@ Public Class frmProgress
                             masterData.ExecuteNonQuery(masterData.GetConnectionString, "Exec master.dbo.sp_attach_db @filename1='" & SqlLiteral(databasePath(0)) & "', @dbName='" & SqlLiteral(data.LoginInfo.Database) & "'")
                             Me.Cursor = Cursors.Default
                             LogError(ex)
+                            Me.Close()
                             Exit Sub
 
                         End Try
@@ -267,6 +273,7 @@ Public Class frmProgress
                             masterData.ExecuteNonQuery(masterData.GetConnectionString, "Exec master.dbo.sp_attach_db @filename1='" & SqlLiteral(databasePath(0)) & "', @dbName='" & SqlLiteral(data.LoginInfo.Database) & "'")
                             Me.Cursor = Cursors.Default
                             LogError(ex)
+                            Me.Close()
                             Exit Sub
 
                         End Try
