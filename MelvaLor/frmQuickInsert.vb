@@ -157,8 +157,9 @@ Public Class frmQuickInsert
 
             If Validation() Then
                 ' SaveChanges shows its own error message.
-                SaveChanges()
-                ClearAll()
+                If SaveChanges() Then
+                    ClearAll()
+                End If
             End If
 
         Catch ex As System.Exception
