@@ -7,9 +7,12 @@ Partial Public Class frmSearch
 
   Public Sub HideAll()
     xMain.Visible = False
+    xCustomers.Visible = False
     xCompany.Visible = False
     xBanks.Visible = False
     xChecks.Visible = False
+    xVehicle.Visible = False
+    xLoans.Visible = False
   End Sub
 
   Public Sub SearchAll()
