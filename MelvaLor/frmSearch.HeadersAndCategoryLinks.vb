@@ -23,8 +23,8 @@ Partial Public Class frmSearch
                     ' The company, officer, maker and employer categories share the xCompany panel
                     ' and Label18. Both are rewritten on every switch so the previous category's
                     ' text does not remain.
-                    xCompany.CaptionText = TranslateText("Maker Name")
-                    Label18.Text = TranslateText("Maker Name") & ":"
+                    xCompany.CaptionText = TranslateText("Company")
+                    Label18.Text = TranslateText("Company Name") & ":"
 
                 Case XObjects.xObjOfficer
                     xCompany.CaptionText = TranslateText("Officer")
