@@ -21,8 +21,8 @@ Partial Public Class frmSetup
 
     ''' <summary>
     ''' Fills every list on the settings screen, then loads the saved values into them, then applies
-    ''' the access locks. The whole body is one Try, so the first exception skips every later step.
-    ''' The form then stays half loaded, and the error is logged at the end.
+    ''' the access locks. Loading, the access locks and the final locks each sit in their own Try, so
+    ''' an exception skips only the rest of its own part, the locks still run, and the error is logged.
     ''' </summary>
     Private Sub frmSetup_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
@@ -381,7 +381,13 @@ Partial Public Class frmSetup
             ' turn both off again.
             cboCOMPort.Enabled = chkScanner.Checked
             If IsNumeric(My.Settings.RS232Port) Then
-                cboCOMPort.SelectedItem = "COM: " & Convert.ToInt32(My.Settings.RS232Port)
+                Dim sNumPrefix As String = "COM: " & Convert.ToInt32(My.Settings.RS232Port) & " ["
+                For i As Integer = 0 To cboCOMPort.Items.Count - 1
+                    If cboCOMPort.Items(i).ToString().StartsWith(sNumPrefix, StringComparison.Ordinal) Then
+                        cboCOMPort.SelectedIndex = i
+                        Exit For
+                    End If
+                Next
             Else
                 Dim sPort As String = My.Settings.RS232Port.ToString()
                 Dim sSearch As String = ""
@@ -580,6 +586,11 @@ Partial Public Class frmSetup
             'make sure bump codes get reset
             '-------------------------------------------
             ResetBumpCodes()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+
+        Try
 
             'lock the Checks & CRM related items if the
             'user doesn't have access to one or both of them
@@ -650,6 +661,11 @@ Partial Public Class frmSetup
             'load any uploaded extensions
             '-------------------------------------------
             LoadExtensions()
+        Catch ex As Exception
+            LogError(ex)
+        End Try
+
+        Try
 
             ' The Lite locks run after every value is loaded, so they act on the final state of
             ' the screen.
