@@ -269,10 +269,9 @@ Partial Public Class frmSetup
                 UseDSN = True
             End If
             BioServer = txtBioServer.Text
-            ' Convert.ToInt16 throws on an empty or non-numeric port or one above 32767. The Catch
-            ' then skips ServiceURL, the reload and GetConfigSettings, while everything written
-            ' above stays saved.
-            BioPort = Convert.ToInt16(txtBioPort.Text)
+            ' Val reads an empty or non-numeric port as 0, so ServiceURL, the reload and
+            ' GetConfigSettings still run after it.
+            BioPort = Val(txtBioPort.Text)
 
             SaveConfig("ServiceURL", txtServiceURL.Text)
 
@@ -505,7 +504,7 @@ Partial Public Class frmSetup
                     With CType(e.ClickedItem.Tag, ExtensionAttributes)
                         sb.Append("ID: " & .ID & vbCrLf)
                         sb.Append("Name: " & .Name & vbCrLf)
-                        sb.Append("Version: " & .Version.ToString & vbCrLf)
+                        sb.Append("Version: " & If(IsNothing(.Version), "", .Version.ToString) & vbCrLf)
                         sb.Append("Development Cycle: " & [Enum].GetName(GetType(Cycles), .Cycle) & vbCrLf)
                         sb.Append("Description: " & .Description & vbCrLf)
                         sb.Append("Company: " & .Company & vbCrLf)
