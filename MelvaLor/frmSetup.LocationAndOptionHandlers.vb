@@ -12,6 +12,8 @@ Partial Public Class frmSetup
 
 #Region "Private Variables"
 
+    Private mPreviewToolTip As ToolTip
+
 
 #End Region
 
@@ -400,9 +402,10 @@ Partial Public Class frmSetup
                     strFile = txtFileNamingStructureCF.Text
             End Select
 
-            ' A new ToolTip is created on each click and shown as a balloon next to the clicked
+            ' A single ToolTip is reused on each click and shown as a balloon next to the clicked
             ' link.
-            Dim tooltip As New ToolTip
+            If mPreviewToolTip Is Nothing Then mPreviewToolTip = New ToolTip
+            Dim tooltip As ToolTip = mPreviewToolTip
             tooltip.RemoveAll()
             tooltip.ToolTipTitle = "Parsed Sample"
             tooltip.IsBalloon = True
@@ -416,6 +419,11 @@ Partial Public Class frmSetup
         Catch ex As Exception
             LogError(ex)
         End Try
+    End Sub
+
+    Private Sub DisposePreviewToolTip(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
+        If mPreviewToolTip IsNot Nothing Then mPreviewToolTip.Dispose()
+        mPreviewToolTip = Nothing
     End Sub
 
     Private Sub chkFSIncludeCheckRecords_CheckedChanged(ByVal sender As System.Object, _
@@ -437,7 +445,7 @@ Partial Public Class frmSetup
                     txtFileNamingStructureCP.Enabled = sender.checked
                     lblDirNamingStructureCP.Enabled = sender.checked
                     lblFileNamingStructureCP.Enabled = sender.checked
-                    lnkViewCP.Enabled = False
+                    lnkViewCP.Enabled = sender.checked
                 Case "chkFSIncludeIncludeCustomerIDs"
                     txtDirNamingStructureCI.Enabled = sender.checked
                     txtFileNamingStructureCI.Enabled = sender.checked
@@ -477,8 +485,9 @@ Partial Public Class frmSetup
 
     Private Sub btnTestNetwork_Click(ByVal sender As Object, ByVal e As EventArgs) Handles btnTestNetwork.Click
         Me.Cursor = Cursors.AppStarting
+        Dim frmNetworkTester As frmNetworkTester = Nothing
         Try
-            Dim frmNetworkTester As New frmNetworkTester
+            frmNetworkTester = New frmNetworkTester
             If txtDBName.Text.Contains("/") Then
                 txtDBName.Text.Replace("/", "\")
             End If
@@ -513,6 +522,8 @@ Partial Public Class frmSetup
             frmNetworkTester.ShowDialog(Me)
         Catch ex As Exception
             LogError(ex)
+        Finally
+            If frmNetworkTester IsNot Nothing Then frmNetworkTester.Dispose()
         End Try
         Me.Cursor = Cursors.Default
     End Sub
