@@ -110,7 +110,7 @@ Partial Public Class frmSetup
 
     Private Sub cboDataSources_SelectedIndexChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles cboDataSources.SelectedIndexChanged
         Try
-            If cboDataSources.Text <> " then" Then
+            If cboDataSources.Text <> "" Then
                 txtDBServer.Text = cboDataSources.Text
             End If
         Catch ex As Exception
@@ -470,6 +470,7 @@ Partial Public Class frmSetup
             ' The receipt notes are rendered as HTML in the preview.
             frm.SetHTML(txtReceiptNotes.Text)
             frm.ShowDialog(Me)
+            frm.Dispose()
         Catch ex As Exception
             mdlMain.LogError(ex)
         End Try
