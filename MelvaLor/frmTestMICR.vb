@@ -79,6 +79,7 @@ Public Class frmTestMICR
             Next
 
             strTemp = ""
+            Dim intCheckStart As Integer = 0
 
             '*********************************************************
             '** Grab the Check Number first because if you have one **
@@ -99,10 +100,12 @@ Public Class frmTestMICR
                 ' through the first marker.
                 strTemp = strCheck.Substring(0, strCheck.IndexOf(strMarker) + 1)
             ElseIf strCheck.Substring(1, 1) = "U" Then
-                strTemp = strCheck.Substring(strCheck.LastIndexOf(strMarker) + 1)
+                intCheckStart = strCheck.LastIndexOf(strMarker) + 1
+                strTemp = strCheck.Substring(intCheckStart)
             Else
                 ' With no marker, IndexOf gives -1, so the whole remaining string is taken.
-                strTemp = strCheck.Substring(strCheck.IndexOf(strMarker) + 1)
+                intCheckStart = strCheck.IndexOf(strMarker) + 1
+                strTemp = strCheck.Substring(intCheckStart)
             End If
             '*****************************************************
             '** check to see if the extra U's are messing things **
@@ -119,9 +122,9 @@ Public Class frmTestMICR
             strCheckNumber = strTemp
 
             If strCheckNumber <> "" Then
-                ' Replace removes every occurrence, including any copy of the same digits inside
-                ' the account field.
-                strCheck = strCheck.Replace(strCheckNumber, "")
+                ' The check number is cut out where it was taken, so a copy of the same digits
+                ' inside the account field is kept.
+                strCheck = strCheck.Remove(intCheckStart, strCheckNumber.Length)
             End If
 
             ' If any of the three fields contains "?", all cleanup and validation below are
@@ -149,7 +152,7 @@ Public Class frmTestMICR
                 strCheckNumber = RemoveInvalidChars(strCheckNumber)
                 ' The Double converts back to a String under the current culture, so "000012.50"
                 ' shows as "12.5".
-                strAmount = Convert.ToDouble(strAmount)
+                strAmount = Convert.ToDouble(strAmount, System.Globalization.CultureInfo.InvariantCulture)
 
                 '**************************************
                 '** Account and Check Number Reversed**
@@ -490,12 +493,13 @@ Public Class frmTestMICR
 
             strBirthDate = strDateOfBirth.Substring(0, 8)
             Dim strYear2 As String = strDateOfBirth.Substring(0, 4)
+            Dim strMonth2 As String = strDateOfBirth.Substring(4, 2)
             Dim strDay As String = strDateOfBirth.Substring(6, 2)
 
-            ' This reuses strYear from the four-char field above, with chars 6-7 and the first
-            ' four chars of the remaining date text.
-            If IsDate(strYear & "/" & strDay & "/" & strYear2) Then
-                strBirthDate = Convert.ToDateTime(strYear & "/" & strDay & "/" & strYear2)
+            ' This uses chars 4-5 as the month, with chars 6-7 and the first four chars of the
+            ' remaining date text.
+            If IsDate(strMonth2 & "/" & strDay & "/" & strYear2) Then
+                strBirthDate = Convert.ToDateTime(strMonth2 & "/" & strDay & "/" & strYear2)
             Else
                 strBirthDate = Convert.ToDateTime("1/1/9999")
             End If
