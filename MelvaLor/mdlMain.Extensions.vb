@@ -184,7 +184,7 @@ Partial Module mdlMain
             Path = System.IO.Path.Combine(CommonDataPath, "CustomExtensions")
             Path = System.IO.Path.Combine(Path, "CustomExtensions.xml")
             If File.Exists(Path) = False Then Return Nothing
-            Dim reader As XmlReader = XmlReader.Create(Path, settings)
+            Using reader As XmlReader = XmlReader.Create(Path, settings)
             Dim kk As Int32 = 0
             Dim ii As Int32 = 0
             Try
@@ -251,6 +251,7 @@ Partial Module mdlMain
             Next
             reader.Close()
             Return RetVal
+            End Using
         Catch ex As Exception
             LogError(ex)
         End Try
@@ -425,29 +426,30 @@ Partial Module mdlMain
         Try
             ' With check images turned off, the viewer is skipped and the caller sees Yes.
             If SystemOptions.DoNotDisplayCheckImage Then Return MsgBoxResult.Yes
-            Dim f As New frmCheckViewer
-            If Not IsNothing(ImageS1) Then
-                ' Each label is shown only when that side's image is absent.
-                f.lbl1.Visible = False
-                f.picCheckS1.Image = ImageS1
-            Else
-                f.lbl1.Visible = True
-            End If
-            If Not IsNothing(ImageS2) Then
-                f.lbl2.Visible = False
-                f.picCheckS2.Image = ImageS2
-            Else
-                f.lbl2.Visible = True
-            End If
-            f.ShowDialog(owner)
-            Dim result As MsgBoxResult = MsgBoxResult.Yes
-            If result = MsgBoxResult.Yes Then
-                Return MsgBoxResult.Yes
-            ElseIf result = MsgBoxResult.No Then
-                Return MsgBoxResult.No
-            Else
-                Return MsgBoxResult.Cancel
-            End If
+            Using f As New frmCheckViewer
+                If Not IsNothing(ImageS1) Then
+                    ' Each label is shown only when that side's image is absent.
+                    f.lbl1.Visible = False
+                    f.picCheckS1.Image = ImageS1
+                Else
+                    f.lbl1.Visible = True
+                End If
+                If Not IsNothing(ImageS2) Then
+                    f.lbl2.Visible = False
+                    f.picCheckS2.Image = ImageS2
+                Else
+                    f.lbl2.Visible = True
+                End If
+                f.ShowDialog(owner)
+                Dim result As MsgBoxResult = MsgBoxResult.Yes
+                If result = MsgBoxResult.Yes Then
+                    Return MsgBoxResult.Yes
+                ElseIf result = MsgBoxResult.No Then
+                    Return MsgBoxResult.No
+                Else
+                    Return MsgBoxResult.Cancel
+                End If
+            End Using
         Catch ex As Exception
             LogError(ex)
         End Try
