@@ -127,6 +127,8 @@ Partial Module mdlMain
             End If
         Catch ex As Exception
             LogError(ex)
+            'Unable to check the list, so stop further processing
+            Return True
         End Try
     End Function
 
