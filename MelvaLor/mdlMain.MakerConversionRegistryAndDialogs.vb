@@ -438,11 +438,12 @@ Partial Module mdlMain
         Try
             ' A missing subkey makes key Nothing. The resulting exception returns "" without
             ' logging, while a missing value returns Nothing.
-            Dim key As RegistryKey = RootKey.OpenSubKey(SubKey, False)
+            Using key As RegistryKey = RootKey.OpenSubKey(SubKey, False)
 
-            Dim val As Object = key.GetValue(KeyName)
+                Dim val As Object = key.GetValue(KeyName)
 
-            Return val
+                Return val
+            End Using
 
         Catch ex As Exception
             Return ""
@@ -462,9 +463,10 @@ Partial Module mdlMain
     Public Function WriteRegistryValue(ByVal RootKey As RegistryKey, ByVal SubKey As String, ByVal KeyName As String, ByVal Value As Object, ByVal ValueType As Microsoft.Win32.RegistryValueKind) As Boolean
         Try
             ' CreateSubKey opens the key writable, or creates it if it is missing.
-            Dim key As RegistryKey = RootKey.CreateSubKey(SubKey)
+            Using key As RegistryKey = RootKey.CreateSubKey(SubKey)
 
-            key.SetValue(KeyName, Value, ValueType)
+                key.SetValue(KeyName, Value, ValueType)
+            End Using
 
         Catch ex As Exception
             LogError(ex)
@@ -476,10 +478,11 @@ Partial Module mdlMain
 
     Public Function DeleteRegistryValue(ByVal RootKey As RegistryKey, ByVal SubKey As String, ByVal KeyName As String) As Boolean
         Try
-            Dim key As RegistryKey = RootKey.OpenSubKey(SubKey, True)
+            Using key As RegistryKey = RootKey.OpenSubKey(SubKey, True)
 
-            ' A missing key or value throws, which is logged and returns False.
-            key.DeleteValue(KeyName)
+                ' A missing key or value throws, which is logged and returns False.
+                key.DeleteValue(KeyName)
+            End Using
 
         Catch ex As Exception
             LogError(ex)
@@ -492,10 +495,11 @@ Partial Module mdlMain
 
     Public Function DeleteRegistryKey(ByVal RootKey As RegistryKey, ByVal SubKey As String, ByVal KeyToDelete As String) As Boolean
         Try
-            Dim key As RegistryKey = RootKey.OpenSubKey(SubKey, True)
+            Using key As RegistryKey = RootKey.OpenSubKey(SubKey, True)
 
-            ' DeleteSubKey throws when the key has subkeys, which returns False.
-            key.DeleteSubKey(KeyToDelete)
+                ' DeleteSubKey throws when the key has subkeys, which returns False.
+                key.DeleteSubKey(KeyToDelete)
+            End Using
 
         Catch ex As Exception
             LogError(ex)
@@ -648,7 +652,7 @@ Partial Module mdlMain
         Dim width As Integer = src.Width
         Dim height As Integer = src.Height
         Dim bidest As New Bitmap(width, height, Imaging.PixelFormat.Format1bppIndexed)
-        Dim bmData As Imaging.BitmapData = bidest.LockBits(New Rectangle(0, 0, width, height), bidest.Flags, bidest.PixelFormat)
+        Dim bmData As Imaging.BitmapData = bidest.LockBits(New Rectangle(0, 0, width, height), Imaging.ImageLockMode.WriteOnly, bidest.PixelFormat)
         ' The buffer starts all zero and bits are only ever ORed in. Any pixel not set stays at
         ' palette index 0.
         Dim p((bmData.Stride * height) - 1) As Byte
@@ -687,7 +691,7 @@ Partial Module mdlMain
 
         ' The managed buffer goes into the locked bitmap memory. This has to happen before
         ' UnlockBits.
-        Marshal.Copy(p, 0, bmData.Scan0, (bmData.Stride * height) - 1)
+        Marshal.Copy(p, 0, bmData.Scan0, bmData.Stride * height)
 
         bidest.UnlockBits(bmData)
 
