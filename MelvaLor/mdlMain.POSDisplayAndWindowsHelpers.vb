@@ -148,7 +148,7 @@ Partial Module mdlMain
                         Case 0
                             OS = "Microsoft Windows 95"
                         Case 10
-                            If os_ver.Version.Revision.ToString() = "2222A" Then
+                            If os_ver.Version.Build = 2222 Then
                                 OS = "Microsoft Windows 98 Second Edition"
                             Else
                                 OS = "Microsoft Windows 98"
@@ -360,6 +360,7 @@ Partial Module mdlMain
                     Dim lNotice As New frmNotices
 
                     lNotice.ShowDialog(frmMelvaLor)
+                    lNotice.Dispose()
 
             End Select
 
@@ -560,11 +561,11 @@ Partial Module mdlMain
 
 
                     ' The name, a tab and the price must fit in 39 characters. When longer, the
-                    ' name is cut by (total length - 19). A 40-character name with "$1.00" gives
-                    ' 46, so 27 characters are removed and 13 remain.
+                    ' name is cut by (total length - 39). A 40-character name with "$1.00" gives
+                    ' 46, so 7 characters are removed and 33 remain.
                     If PriceString.Length > 39 Then
 
-                        Pad = PriceString.Length - 19
+                        Pad = PriceString.Length - 39
 
                         ProductName = ProductName.Substring(0, ProductName.Length - Pad)
 
@@ -603,7 +604,7 @@ Partial Module mdlMain
             ' Only devices whose ConfigManagerErrorCode is 0 are searched.
             Dim searcher As New ManagementObjectSearcher("root\CIMV2", "SELECT * FROM Win32_PnPEntity WHERE ConfigManagerErrorCode = 0")
             For Each queryObj As ManagementObject In searcher.Get
-                If queryObj("Caption").ToString.Contains("COM") Then
+                If queryObj("Caption").ToString.Contains("(COM") Then
 
                     ' A caption looks like "USB Serial Port (COM3)". The text after the last
                     ' "(COM" gives "3" to compare with PortNo. The text before the first "(",
@@ -631,8 +632,8 @@ Partial Module mdlMain
             Return ""
 
         Catch
-            ' A caption with "COM" but no "(COM", or a device with no Caption, throws and ends the
-            ' whole search with "", even if a later device would match.
+            ' A device with no Caption throws and ends the whole search with "", even if a later
+            ' device would match.
             Return ""
         End Try
 
