@@ -95,10 +95,10 @@ Partial Module mdlMain
             Dim ReportFiles() As String = System.IO.Directory.GetFiles(ApplicationPath, "*.rpt", IO.SearchOption.AllDirectories)
 
             Dim CurrentLine As String = ""
-            Dim ApplicationInfo(ApplicationFiles.Length) As String
-            Dim DLLInfo(DLLFiles.Length) As String
-            Dim ReportInfo(ReportFiles.Length) As String
-            Dim ReturnInfo(ApplicationInfo.Length + DLLFiles.Length + ReportFiles.Length + 4) As String
+            Dim ApplicationInfo(ApplicationFiles.Length - 1) As String
+            Dim DLLInfo(DLLFiles.Length - 1) As String
+            Dim ReportInfo(ReportFiles.Length - 1) As String
+            Dim ReturnInfo(ApplicationInfo.Length + DLLFiles.Length + ReportFiles.Length + 3) As String
 
             Dim CurrentPath As String
             Dim CreateDate As Date
@@ -151,12 +151,14 @@ Partial Module mdlMain
                 ReturnArrayPointer += 1
                 ReturnInfo(ReturnArrayPointer) = ApplicationInfo(cnt)
             Next
+            ReturnArrayPointer += 1
             ReturnInfo(ReturnArrayPointer) = "[DLL Files]"
 
             For cnt As Integer = 0 To DLLInfo.GetUpperBound(0)
                 ReturnArrayPointer += 1
                 ReturnInfo(ReturnArrayPointer) = DLLInfo(cnt)
             Next
+            ReturnArrayPointer += 1
             ReturnInfo(ReturnArrayPointer) = "[Report Files]"
 
             For cnt As Integer = 0 To ReportInfo.GetUpperBound(0)
