@@ -342,7 +342,7 @@ Public Class frmTestMICR
         '** Pad all of the strings to their maximum valid
         '** sizes.
         '*************************************************
-        strName = strName.PadRight(82)
+        If strName <> "" Then strName = strName.PadRight(82)
 
         strDateOfBirth = ""
 
