@@ -2,10 +2,7 @@ Public Class frmDNCList
 
 #Region " Variable/Constant Declarations "
 
-    ''' <summary>
-    ''' Starts at 0, so the first click on the first column takes the reverse-sort branch.
-    ''' </summary>
-    Private mIntSelectedCol As Integer
+    Private mIntSelectedCol As Integer = -1
 
 
 #End Region

@@ -63,7 +63,7 @@ Partial Public Class frmSetup
     ''' </summary>
     Private bCheckConnection As Boolean
     ' Index of the selected column in the listview
-    Private mIntSelectedCol As Integer
+    Private mIntSelectedCol As Integer = -1
     ' All locations
     Private Locations() As ZaldaLia.Location
     ''' <summary>
