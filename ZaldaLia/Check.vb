@@ -253,7 +253,7 @@ Imports System.Data.SqlClient
         ' build SQL statement
         '
         strSQL = "INSERT INTO [Checks] (CheckID, LocationID, TransID, CheckNo, TransDate, TransAmount, TransFee, TotalAmount, RawMICR, Memo, DummyMode, FeeCharged, FeeExpected)"
-        strSQL = strSQL & " VALUES('" & newUID & "','" & Replace(strLocationID, "'", "''") & "','" & Replace(strTransID, "'", "''") & "'," & lngCheckNo & ",'" & dtTransDate & "'," & dblTransAmount & "," & dblTransFee & "," & dblTotalAmount & ",'" & Replace(strRawMICR, "'", "''") & "','" & rq(strMemo) & "'," & bDummyMode & ",'" & Replace(strFeeCharged, "'", "''") & "','" & Replace(strFeeExpected, "'", "''") & "')"
+        strSQL = strSQL & " VALUES('" & newUID & "','" & Replace(strLocationID, "'", "''") & "','" & Replace(strTransID, "'", "''") & "'," & lngCheckNo & ",'" & dtTransDate & "'," & dblTransAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & dblTransFee.ToString(System.Globalization.CultureInfo.InvariantCulture) & "," & dblTotalAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & ",'" & Replace(strRawMICR, "'", "''") & "','" & rq(strMemo) & "'," & bDummyMode & ",'" & Replace(strFeeCharged, "'", "''") & "','" & Replace(strFeeExpected, "'", "''") & "')"
 
         ' execute
         data.ExecuteNonQuery(data.GetConnectionString, strSQL)
@@ -279,9 +279,9 @@ Imports System.Data.SqlClient
             "', LocationID = '" & Replace(strLocationID, "'", "''") & _
             "', CheckNo = " & lngCheckNo & _
             ", TransDate = '" & dtTransDate & _
-            "', TransAmount = " & dblTransAmount & _
-            ", TransFee = " & dblTransFee & _
-            ", TotalAmount = " & dblTotalAmount & _
+            "', TransAmount = " & dblTransAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+            ", TransFee = " & dblTransFee.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
+            ", TotalAmount = " & dblTotalAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & _
             ", RawMICR = '" & Replace(strRawMICR, "'", "''") & _
             "', Memo = '" & rq(strMemo) & _
             "', FeeCharged = '" & Replace(strFeeCharged, "'", "''") & _

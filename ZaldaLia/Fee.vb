@@ -405,7 +405,7 @@ Imports System.Data.SqlClient
         Try
             strSQL = ""
             If dblEndAmount <> 0 Then
-                strSQL = "StartAmount >= " & dblStartAmount & " AND EndAmount <= " & dblEndAmount & " AND "
+                strSQL = "StartAmount >= " & dblStartAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND EndAmount <= " & dblEndAmount.ToString(System.Globalization.CultureInfo.InvariantCulture) & " AND "
             End If
             strSQL += Main.BuildSQLStatement("FeeTableUID", GetFeeTableID(strFeeTable), Main.DataType.oString)
             ' Drops the last "AND", everything after it and the character before it.

@@ -145,7 +145,7 @@ Public Class OtherCharges
     Public Sub Update(ByVal OtherCharges As OtherCharges)
         Dim strSQL As String
 
-        strSQL = "UPDATE OtherCharges SET TransactionID = '" & rq(strTransID) & "', ItemName = '" & rq(strItemName) & "', ItemDescription = '" & rq(strItemDescription) & "', Quantity = " & intQuantity & ", PriceEa = " & dblPriceEach & " WHERE UID = '" & rq(strUID) & "'"
+        strSQL = "UPDATE OtherCharges SET TransactionID = '" & rq(OtherCharges.TransactionID) & "', ItemName = '" & rq(OtherCharges.ItemName) & "', ItemDescription = '" & rq(OtherCharges.ItemDescription) & "', Quantity = " & OtherCharges.Quantity & ", PriceEa = " & OtherCharges.PriceEach.ToString(System.Globalization.CultureInfo.InvariantCulture) & " WHERE UID = '" & rq(OtherCharges.UID) & "'"
 
         data.ExecuteNonQuery(data.GetConnectionString, strSQL)
 
