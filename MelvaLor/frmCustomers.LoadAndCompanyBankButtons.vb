@@ -646,6 +646,7 @@ Partial Public Class frmCustomers
                     mnuRemoveCustomerPhoto.Enabled = True
                 End If
             End If
+            dPictureForm.Dispose()
         Catch ex As Exception
             LogError(ex)
         End Try

@@ -261,6 +261,7 @@ Partial Public Class frmFastCash
                 Customer.Update()
                 picPicture.Image = Customer.Picture
             End If
+            dPictureForm.Dispose()
         Catch ex As Exception
             LogError(ex)
         End Try

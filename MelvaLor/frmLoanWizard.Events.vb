@@ -661,6 +661,7 @@ Partial Public Class frmLoanWizard
                 picCustomerPicture.Image = dPictureForm.picPicture.Image
                 bTookPicture = Not IsNothing(picCustomerPicture.Image)
             End If
+            dPictureForm.Dispose()
         Catch ex As Exception
             LogError(ex)
         End Try
