@@ -663,7 +663,7 @@ Public Class ctlMiniPOS
 
     Private Sub ctxMenuPrintMicroSaleReceipt_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ctxMenuPrintMicroSaleReceipt.Click
         Try
-            If lvSales.Items.Count > 0 Then
+            If lvSales.SelectedItems.Count > 0 Then
                 PrintSalesReceipt(lvSales.SelectedItems(0).Tag.ToString())
             End If
         Catch ex As Exception

@@ -197,7 +197,8 @@ Partial Public Class frmHistory
                     For I As Integer = 0 To lvHistory.SelectedItems.Count - 1
                         If Not IsNothing(lvHistory.SelectedItems(I).Tag) Then
                             If lvHistory.SelectedItems(I).Tag.ToString.Contains("[CheckRecord]") = False Then
-                                t = t.GetTransaction(lvHistory.SelectedItems(I).Tag.ToString)
+                                t = (New ZaldaLia.Transaction(DataObject)).GetTransaction(lvHistory.SelectedItems(I).Tag.ToString)
+                                If IsNothing(t) Then Continue For
                                 t.Conductor = NewConductor
                                 t.Update()
                                 ' Refreshes the details pane after each update so it shows the
