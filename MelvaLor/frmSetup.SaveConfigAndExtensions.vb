@@ -444,7 +444,7 @@ Partial Public Class frmSetup
             mnuExtentionInfo.Items.Add("ID: " & extension.ID)
             mnuExtentionInfo.Items.Add("Name: " & extension.Name)
             If IsNothing(extension.Version) Then
-                mnuExtentionInfo.Items.Add("Version: " & GetExtensionVersion(CType(lvExtensions.SelectedItems(0).Tag, String)).ToString)
+                mnuExtentionInfo.Items.Add("Version: " & lvExtensions.SelectedItems(0).SubItems(1).Text)
             Else
                 mnuExtentionInfo.Items.Add("Version: " & extension.Version.ToString)
             End If

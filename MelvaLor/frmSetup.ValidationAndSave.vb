@@ -296,7 +296,7 @@ Partial Public Class frmSetup
                 Dim att As ExtensionAttributes = GetExtensionAttributes(file)
                 If IsNothing(att) Then Continue For
                 Dim itm As ListViewItem = lvExtensions.Items.Add(att.Name)
-                If IsNothing(att.Version) Then itm.SubItems.Add(GetExtensionVersion(file).ToString) Else itm.SubItems.Add(att.Version.ToString)
+                If IsNothing(att.Version) Then itm.SubItems.Add("") Else itm.SubItems.Add(att.Version.ToString)
                 itm.SubItems.Add(att.Company)
                 itm.SubItems.Add(att.Description)
                 itm.Checked = CheckExtensionAttributes(att)
