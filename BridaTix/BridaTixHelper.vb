@@ -383,7 +383,9 @@ Public Class BridaTixHelper
             ' The key is opened read-only. OpenSubKey returns Nothing for a missing key, and the
             ' resulting exception yields DefaultValue; a missing value makes GetValue return
             ' Nothing, which CStr passes through instead of DefaultValue.
-            GetRegistryValue = CStr(Microsoft.Win32.Registry.LocalMachine.OpenSubKey(MyKey, False).GetValue(MySetting))
+            Using key As Microsoft.Win32.RegistryKey = Microsoft.Win32.Registry.LocalMachine.OpenSubKey(MyKey, False)
+                GetRegistryValue = CStr(key.GetValue(MySetting))
+            End Using
         Catch ex As Exception
             GetRegistryValue = DefaultValue
         End Try
