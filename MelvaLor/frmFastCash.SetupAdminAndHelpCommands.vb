@@ -337,7 +337,9 @@ Partial Public Class frmFastCash
     End Sub
 
     Private Sub mnuViewNotices_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuViewNotices.Click
-        Call New frmNotices().ShowDialog(Me)
+        Using f As New frmNotices
+            f.ShowDialog(Me)
+        End Using
     End Sub
 
     Private Sub mnuTestMICR_Click(ByVal sender As Object, ByVal e As EventArgs) Handles mnuTestMICR.Click
