@@ -68,7 +68,7 @@ Partial Public Class frmFastCash
                                 ' 10000, checks of 6000 and 4000 give 10000 and qualify.
                                 ds = data.ExecuteDataset(data.GetConnectionString, "SELECT Transactions.CustomerID FROM Transactions INNER JOIN " & _
                                     "Checks ON Transactions.CheckID = Checks.CheckID WHERE (Transactions.CurrentStatus <> 99 AND Transactions.TransDate " & _
-                                    "BETWEEN '" & Today & " 12:00:00 AM' AND '" & Today & " 11:59:59 PM') GROUP BY Transactions.CustomerID HAVING (SUM(" & _
+                                    "BETWEEN '" & Today.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Today.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59') GROUP BY Transactions.CustomerID HAVING (SUM(" & _
                                     "Checks.TotalAmount) >= " & CTRAmount & ")")
                                 If ds.Tables(0).Rows.Count > 0 Then
                                     ' No closes without saving LastCTRPrint, so the next close
