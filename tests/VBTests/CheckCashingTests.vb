@@ -325,9 +325,15 @@ Public Class CheckCashingTests
                    q.txtCheckAmount.Text = "125.50"
                    q.txtCompanyName.Text = "ACME"
                    q.txtCustomerName.Text = "QUENTIN CASHINGTON"
+                   ' A check number that can't be saved leaves what was typed, to be put right.
+                   q.txtCheckNo.Text = no & "A"
+                   q.btnAdd.PerformClick()
+                   q.txtCheckNo.Text = no
                    q.btnAdd.PerformClick()
                End Sub
         Main.tbQuickInsert.RaiseClick()
+        Assert.NotEmpty(Program.Errors)
+        Program.Errors.Clear()
         Dim rows As DataRowCollection = Db.ExecuteDataset(Db.GetConnectionString, "SELECT LocationID, CheckAmount, CurrentStatus FROM CheckRecord WHERE CheckNo = @p0", New Object() {CLng(no)}).Tables(0).Rows
         Assert.Equal(1, rows.Count)
         Assert.Equal("QI-" & StoreLocation.UID, rows(0)("LocationID").ToString)
@@ -351,6 +357,20 @@ Public Class CheckCashingTests
         EnterCheck(NewCustomer("Felix"), "8", "100")
         Main.cboTable.SelectedItem = name
         Assert.Equal(3.0.ToString("C2"), Main.txtCheckFee.Text)
+
+        ' A row edited and saved with OK keeps the table restricted.
+        Fill = Sub(f)
+                   Dim q As MelvaLor.frmFees = CType(f, MelvaLor.frmFees)
+                   q.cboTable.Text = name
+                   q.lvFees.Items(0).Selected = True
+                   q.chkRestricted.Checked = True
+                   q.txtFee.Text = "4%"
+                   q.btnOK.PerformClick()
+               End Sub
+        Main.tbManageFees.RaiseClick()
+        Dim fees() As ZaldaLia.Fee = New ZaldaLia.Fee(Db) With {.TableName = name}.Find()
+        Assert.Equal("4%", fees(0).FeeAmount)
+        Assert.True(fees(0).Restricted)
     End Sub
 
     <Fact>
@@ -369,6 +389,20 @@ Public Class CheckCashingTests
         Assert.Equal(1, found.Length)
         Assert.Equal(ZaldaLia.DNCList.Types.Business, found(0).MatchType)
         Assert.True(found(0).Prevent)
+
+        ' Edited in place, the entry takes its new flags.
+        Fill = Sub(f)
+                   Dim q As MelvaLor.frmDNCList = CType(f, MelvaLor.frmDNCList)
+                   q.lvDNC.Items.Cast(Of ListViewItem).Single(Function(i) CStr(i.Tag) = found(0).UID).Selected = True
+                   q.optCompany.Checked = True
+                   q.txtMatch.Text = name
+                   q.chkPrevent.Checked = False
+                   q.btnOK.PerformClick()
+               End Sub
+        Main.mnuDoNotCashList.RaiseClick()
+        found = New ZaldaLia.DNCList(Db) With {.MatchText = name}.Find()
+        Assert.Equal(1, found.Length)
+        Assert.False(found(0).Prevent)
     End Sub
 
     <Fact>

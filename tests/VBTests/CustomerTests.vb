@@ -204,12 +204,17 @@ Public Class CustomerTests
 
     <Fact>
     Public Sub ACustomerIsDeletedAndUndeleted()
-        Dim f As MelvaLor.frmCustomers = SavedCustomer("Delia", "Gonewell")
+        Dim f As MelvaLor.frmCustomers = NewCustomerScreen("Delia", "Gonewell")
+        f.txtCompanyName.Text = "GONEWELL PAYROLL"
+        f.txtBankRoutingNo.Text = "999888773"
+        f.txtCompanyAccountNo.Text = "555444333"
+        f.btnApply.PerformClick()
         Dim uid As String = f.Customer.UID
         Assert.True(f.mnuDelete.Enabled)
         f.mnuDelete.PerformClick()
         Assert.Contains("Confirm Delete", Messages)
         Assert.False(CBool(Scalar("SELECT Active FROM Customers WHERE CustomerID = @p0", uid)))
+        Assert.False(CBool(Scalar("SELECT Active FROM CustBanks WHERE CustomerID = @p0", uid)))
         Assert.Equal("", f.txtCustFirst.Text)
         f.Close()
 
@@ -220,6 +225,8 @@ Public Class CustomerTests
         Assert.Equal("Undelete Customer", f.mnuDelete.Text)
         f.mnuDelete.PerformClick()
         Assert.True(CBool(Scalar("SELECT Active FROM Customers WHERE CustomerID = @p0", uid)))
+        ' Its bank account, deactivated with it, comes back too.
+        Assert.True(CBool(Scalar("SELECT Active FROM CustBanks WHERE CustomerID = @p0", uid)))
         Assert.Equal("Delia", f.txtCustFirst.Text)
         f.Close()
         Assert.Empty(Program.Errors)

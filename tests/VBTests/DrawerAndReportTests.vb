@@ -158,6 +158,22 @@ Public Class DrawerAndReportTests
     End Sub
 
     <Fact>
+    Public Sub TheDepositSlipSelectorListsTheChecksOfThePickedDays()
+        Assert.True(Program.Started)
+        CashCheck("Slipold", Today.AddDays(-3).AddHours(10), 55)
+        CashCheck("Slipnew", Now, 66)
+        ' The search comes newest first, so the checks after the picked days come before theirs.
+        Using frm As New MelvaLor.frmDepositSlipSelector
+            frm.Show()
+            frm.DT1.Value = Today.AddDays(-3)
+            frm.DT2.Value = Today.AddDays(-2)
+            frm.btnRefresh.PerformClick()
+            Assert.Contains(frm.lvItems.Items.Cast(Of ListViewItem), Function(i) i.SubItems(3).Text.StartsWith("Slipold"))
+        End Using
+        Assert.Empty(Program.Errors)
+    End Sub
+
+    <Fact>
     Public Sub ABackupLandsInTheBackupFolder()
         Assert.True(Program.Started)
         Dim folder As String = Path.Combine(Path.GetTempPath, "backup-" & Guid.NewGuid.ToString)

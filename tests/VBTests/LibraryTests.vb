@@ -10,6 +10,9 @@ Public Class TCReaderTests
         Assert.Equal("12345678", info.AccountNumber)
         Assert.Equal("1001", info.CheckNumber)
         Assert.Equal(123.45, info.CheckAmount)
+        ' The check number is cut out where it stands, so the same digits inside the account stay.
+        info = New TCReader.TCReader().ParseMICRString("T011000015T9910017777U1001$0000012345$")
+        Assert.Equal("9910017777", info.AccountNumber)
     End Sub
 
     <Fact>

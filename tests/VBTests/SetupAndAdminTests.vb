@@ -192,13 +192,20 @@ Public Class SetupAndAdminTests
 
     <Fact>
     Public Sub TheMICRTestScreenFromTheToolsTabParsesAMICRLine()
-        Dim results As String = ""
+        Dim results As String = "", repeated As String = "", trailing As String = ""
         Using a As New Answers(Program, New Dictionary(Of String, DialogResult))
             a.Fill = Sub(f)
                          Dim screen As MelvaLor.frmTestMICR = CType(f, MelvaLor.frmTestMICR)
                          screen.txtProcess.Text = "U004321U T011000015T 12345678U $0000012500$"
                          screen.btnProcess.PerformClick()
                          results = screen.txtResults.Text
+                         ' The check number's digits also stand in the account, before it or after it.
+                         screen.txtProcess.Text = "U004321U T011000015T 99004321U $0000012500$"
+                         screen.btnProcess.PerformClick()
+                         repeated = screen.txtResults.Text
+                         screen.txtProcess.Text = "T011000015T 10012345U 1001 $0000012500$"
+                         screen.btnProcess.PerformClick()
+                         trailing = screen.txtResults.Text
                      End Sub
             Click("mnuTestMICR")
         End Using
@@ -206,6 +213,8 @@ Public Class SetupAndAdminTests
         Assert.Contains("Account Number: 12345678", results)
         Assert.Contains("Check Number: 004321", results)
         Assert.Contains("Amount: 125", results)
+        Assert.Contains("Account Number: 99004321", repeated)
+        Assert.Contains("Account Number: 10012345", trailing)
     End Sub
 
     <Fact>
