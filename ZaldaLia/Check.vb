@@ -325,9 +325,7 @@ Imports System.Data.SqlClient
     '   using a SELECT SQL statement, sorting by a requested field in a
     '   requested direction
     '-----------------------------------------------------------------------------
-#Disable Warning BC42105 ' Function doesn't return a value on all code paths
     Public Function Find(ByVal OrderBy As String, ByVal Direction As Direction) As Check()
-#Enable Warning BC42105 ' Function doesn't return a value on all code paths
         Return Find(OrderBy, Direction, 100)
     End Function
 
