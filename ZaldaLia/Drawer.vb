@@ -143,7 +143,6 @@ Public Class Drawer
 
         Dim strSQL As String = ""
         Dim ds As DataSet
-        Dim uid As Guid
 
         If m_LocationID = "" Or m_UserID = "" Or m_CurrentFunds = 0 Then
             Throw New Exception("You must specify at least a LocationID, a UserID and an amount to create this drawer with")
@@ -151,7 +150,7 @@ Public Class Drawer
 
         ' The new ID is assigned before the duplicate check, so a rejected call still changes
         ' DrawerID on this object.
-        m_UID = uid.NewGuid.ToString
+        m_UID = Guid.NewGuid.ToString
 
         ' A duplicate means the same DrawerNo with exactly the same DateOpened, time included.
         ' The date is turned into text in the current culture's format.
@@ -180,7 +179,6 @@ Public Class Drawer
     Public Function GetUserDrawer(ByVal DateOpened As Date, ByVal UserID As String) As Drawer
 
         Dim ds As DataSet
-        Dim drw As Drawer = Nothing
 
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT * FROM Drawer WHERE CurrentStatus = 1 AND DateOpened BETWEEN '" & DateOpened & " 12:00:00 AM' AND '" & DateOpened & " 11:59:59 PM' AND UserID = '" & Replace(UserID, "'", "''") & "'")
 
@@ -196,7 +194,6 @@ Public Class Drawer
     Public Function GetDrawer(ByVal DateOpened As Date, ByVal DrawerNumber As Integer) As Drawer
 
         Dim ds As DataSet
-        Dim drw As Drawer = Nothing
         ds = data.ExecuteDataset(data.GetConnectionString, "SELECT * FROM Drawer WHERE DateOpened = '" & DateOpened & "' AND DrawerNo = " & DrawerNumber)
 
         If ds.Tables(0).Rows.Count > 0 Then
