@@ -371,9 +371,7 @@ Imports System.Data.SqlClient
     Public Sub DeleteTable(ByVal TableName As String)
         Try
             Dim strSQL As String
-            Dim oFee As New Fee(data)
-            Dim strTableID As String = ""
-            strTableID = oFee.GetFeeTableID(TableName)
+            Dim strTableID As String = GetFeeTableID(TableName)
             strSQL = "DELETE FROM Fees WHERE FeeTableUID = '" & strTableID & "'"
             data.ExecuteNonQuery(data.GetConnectionString(), strSQL)
             strSQL = "UPDATE FeeTable Set Active = 0 WHERE UID = '" & strTableID & "'"
@@ -466,10 +464,6 @@ Imports System.Data.SqlClient
             If ds.Tables(0).Rows.Count = 0 Then
                 Throw New ApplicationException("Fee does not exist!")
             Else
-
-                Dim f As FeeTable
-
-                f = Nothing
 
                 Fee.strUID = ds.Tables(0).Rows(0)("FeeID").ToString()
                 Fee.TableName = GetFeeTableName(ds.Tables(0).Rows(0)("FeeTableUID"))
