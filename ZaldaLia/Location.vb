@@ -292,7 +292,7 @@ Imports PeldaLin
     ''' </summary>
     Public Function LocationExists(ByVal LocationID As String) As Boolean
         Try
-            Dim ds As New DataSet, strSQL As String
+            Dim ds As DataSet, strSQL As String
             strSQL = "SELECT * FROM Location WHERE LocationID = '" & rq(LocationID) & "'"
             ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
             If ds.Tables(0).Rows.Count > 0 Then Return True Else Return False
@@ -334,7 +334,6 @@ Imports PeldaLin
     Public Sub Update()
         Dim strSQL As String, ds As DataSet
         Try
-            ds = New DataSet
             strSQL = "SELECT * FROM Location WHERE LocationID = '" & rq(UID) & "'"
             ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
             ' When no row has this UID, strSQL is still the SELECT, so the statement run below
@@ -379,7 +378,7 @@ Imports PeldaLin
     ''' </summary>
     Public Function GetLocations() As Location()
         Try
-            Dim ds As New DataSet, strSQL As String
+            Dim ds As DataSet, strSQL As String
             strSQL = "SELECT * FROM Location ORDER BY DateCreated"
             Dim i As Integer = 0
             Dim Locs() As Location = Nothing
@@ -453,7 +452,7 @@ Imports PeldaLin
     ''' </summary>
     Public Function GetLocation(ByVal UID As String) As Location
         Try
-            Dim ds As New DataSet, strSQL As String
+            Dim ds As DataSet, strSQL As String
             strSQL = "SELECT * FROM Location WHERE LocationID = '" & rq(UID) & "'"
             ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
             If ds.Tables(0).Rows.Count > 0 Then
@@ -514,7 +513,7 @@ Imports PeldaLin
     ''' </summary>
     Public Function GetCorporateLocation() As Location
         Try
-            Dim ds As New DataSet, strSQL As String
+            Dim ds As DataSet, strSQL As String
             strSQL = "SELECT * FROM Location WHERE Corporate = 1"
             ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
             If ds.Tables(0).Rows.Count > 0 Then
