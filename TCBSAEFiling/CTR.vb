@@ -111,7 +111,6 @@ Public Class CTR
                         Application.DoEvents()
                         Dim oTransaction As New Transaction(data)
                         Dim oCustomer As New Customer(data)
-                        Dim oCompany As New Company(data)
                         Dim TransSet() As Transaction
 
                         ' UID is "CustomerID/CompanyID". The customer part is the text before the

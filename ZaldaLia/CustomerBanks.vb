@@ -253,7 +253,6 @@ Partial Public Class CustomerBanks
 
         Try
 
-            Dim ds As New DataSet
             Dim strSQL As String
             Dim strUID As String = Guid.NewGuid.ToString
 
@@ -289,7 +288,6 @@ Partial Public Class CustomerBanks
     ''' </summary>
     Public Sub Update()
 
-        Dim ds As New DataSet
         Dim strSQL As String
         strSQL = "UPDATE CustBanks SET " & _
                       "AcctNo = '" & Replace(strAcctNo, "'", "''") & "', " & _

@@ -116,7 +116,6 @@ Public Class OtherCharges
         Dim strSQL As String
         Dim ds As DataSet
         Dim i As Integer
-        Dim OtherCharges() As OtherCharges = Nothing
         Dim OtherChargesTotal As Double = 0
 
         strSQL = "SELECT * FROM OtherCharges WHERE TransactionID = '" & rq(TransactionID) & "'"

@@ -127,7 +127,6 @@ Public Class SystemOptions
 
     Public Sub New(ByVal DataObject As PeldaLin.PeldaLinHelper)
         Dim ds As DataSet
-        Dim strSQL As String
 
         Try
             data = DataObject
