@@ -33,8 +33,8 @@ Partial Public Class frmLoanWizard
 	Public Sub CatchRFIDRead(ByVal RFID As String)
 		Try
 			Dim objNewCustomer As New Customer(DataObject)
-			Dim customers As Customer() = New Customer() {}
-			Dim result As MsgBoxResult = MsgBoxResult.No
+			Dim customers As Customer()
+			Dim result As MsgBoxResult
 			' DialogResult and MsgBoxResult use the same numbers for Yes and No, so the cast keeps
 			' the comparisons below valid.
 			result = CType(MessageBox.Show("Do you wish to assign this RFID card to this customer?", "Assign New RFID Card?", MessageBoxButtons.YesNo, MessageBoxIcon.Question), MsgBoxResult)

@@ -583,7 +583,7 @@ Public Class frmMultiCheck
 
             If Validation() Then
                 LookupCheck(sender, e)
-                Dim itm As New ListViewItem
+                Dim itm As ListViewItem
                 ' After validation, Add on a loaded row becomes an update of the selected row.
                 If bInRecord Then
                     btnUpdate_Click(sender, e)

@@ -49,8 +49,7 @@ Partial Public Class frmSearch
             ' never sit under new columns.
             ClearListItems()
 
-            ' This item is only a holder. Every result row replaces it.
-            Dim objItem As New ListViewItem
+            Dim objItem As ListViewItem
 
             Select Case (xObj)
                 Case xObjects.xObjCustomer

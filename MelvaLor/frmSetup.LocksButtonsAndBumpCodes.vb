@@ -204,7 +204,7 @@ Partial Public Class frmSetup
             Try
 
                 Dim objDB As New PeldaLin.PeldaLinHelper
-                Dim objDS As New DataSet
+                Dim objDS As DataSet
                 Dim objLoginInfo As eLoginInfo
 
                 objLoginInfo.Server = txtDBServer.Text
