@@ -116,7 +116,7 @@ Public Class frmQuickInsert
             ' Only blank input is rejected by Validation, so a non-numeric check number or amount
             ' throws here and is reported by the Catch below.
             checkRecord.CheckNo = Convert.ToInt64(txtCheckNo.Text)
-            checkRecord.CheckDate = Convert.ToDateTime(txtCheckDate.Value)
+            checkRecord.CheckDate = txtCheckDate.Value
             checkRecord.CheckAmount = Convert.ToDouble(txtCheckAmount.Text)
 
             ' Items are added as StatusTypes values, so the text is the enum name: BadCheck is

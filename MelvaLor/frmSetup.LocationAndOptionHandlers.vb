@@ -195,8 +195,8 @@ Partial Public Class frmSetup
         ByVal e As System.EventArgs) Handles LocationSwitcher.ValueChanged
         Try
             ' The switcher value is used directly as an index into Locations. An index out of
-            ' range or an item of another type throws and is only logged.
-            SetLocation(CType(Locations(CInt(LocationSwitcher.Value)), TCLocationBase.TCLocationBaseHelper).UID)
+            ' range throws and is only logged.
+            SetLocation(Locations(CInt(LocationSwitcher.Value)).UID)
         Catch ex As Exception
             LogError(ex)
         End Try
