@@ -529,13 +529,13 @@ Partial Public Class frmSetup
             Dim objCheckGuard As New CheckGuard1.CheckGuard
             ' The status request gives up after 5000 ms.
             objCheckGuard.Timeout = 5000
-            Dim currentLocation As Location = mdlMain.GetStoreInfo
+            Dim storeInfo As Location = mdlMain.GetStoreInfo
 
             'Add the user/pass
-            currentLocation.ServiceUserName = txtServiceUserID.Text
-            currentLocation.ServicePassword = txtServicePassword.Text
+            storeInfo.ServiceUserName = txtServiceUserID.Text
+            storeInfo.ServicePassword = txtServicePassword.Text
 
-            Dim sa As sAccountStatus = objCheckGuard.GetCurrentStatus(currentLocation)
+            Dim sa As sAccountStatus = objCheckGuard.GetCurrentStatus(storeInfo)
 
             txtTotalInquiries.Text = sa.TotalInquiries
             txtFailedInquiries.Text = sa.FailedInquiries
