@@ -43,7 +43,7 @@ Public Class frmProgress
                 Dim data As New PeldaLin.PeldaLinHelper
 
                 'Set the destination path
-                Dim DesintationPath As String = ""
+                Dim DestinationPath As String = ""
 
                 'Create temp directroy name
                 Dim TempDir As String = GetToday().ToString("MMddyyyy")
@@ -55,7 +55,7 @@ Public Class frmProgress
                 Backup = New TCBackupHelper(data)
 
                 'Determine where we should be backing up data...
-                DesintationPath = ReplaceGenericVars(My.Settings.BackupPath)
+                DestinationPath = ReplaceGenericVars(My.Settings.BackupPath)
 
                 '---
                 Backup.BackupType = CType(My.Settings.BackupType, TCBackupHelper.BackupTypes)
@@ -132,12 +132,12 @@ Public Class frmProgress
                         'Now that everything has been created and compressed, move the archive to the new location
                         Try
                             'Set the correct destination path
-                            DesintationPath = Path.Combine(DesintationPath, TempDir)
+                            DestinationPath = Path.Combine(DestinationPath, TempDir)
 
                             ' AllDialogs shows the Windows copy dialogs. Cancelling there throws,
                             ' which skips the cleanup and leaves LastBackup unchanged.
                             FileIO.FileSystem.CopyFile(Path.Combine(zip.DestinationPath, zip.ArchiveName),
-                                                            Path.Combine(DesintationPath, zip.ArchiveName),
+                                                            Path.Combine(DestinationPath, zip.ArchiveName),
                                                             FileIO.UIOption.AllDialogs,
                                                             FileIO.UICancelOption.ThrowException)
 
@@ -161,7 +161,7 @@ Public Class frmProgress
                          Or data.LoginInfo.DatabaseType = eDataBaseType.SQL2000 _
                          Or data.LoginInfo.DatabaseType = eDataBaseType.SQLExpress) Then
 
-                    Backup.DestinationPath = DesintationPath
+                    Backup.DestinationPath = DestinationPath
                     ' Old BAK backups are removed before the copy, which frees space first.
                     Backup.RemoveOldBackupsAfter = 3
                     Backup.RemoveOldBackups()
@@ -244,7 +244,7 @@ Public Class frmProgress
                         End Try
 
                         'Begin actual file backup
-                        Dim BakPath As String = Path.Combine(DesintationPath, TempDir)
+                        Dim BakPath As String = Path.Combine(DestinationPath, TempDir)
 
                         Try
                             ' Creates the dated folder under the destination if it is missing.
