@@ -766,7 +766,7 @@ Partial Public Class frmLoanWizard
         End Try
     End Sub
 
-    ''' <summary>"0" keeps the print (SaveChanges stores it); "-3" stops; any other result asks for a retry.</summary>
+    ''' <summary>"0" keeps the print (SaveChanges stores it); "-3" stops; "-1" asks for a retry; "-2" and any other result tell of a print already on record.</summary>
     Private Sub OnEnrollmentComplete(ByVal CompleteStatus As Global.TCFingerprint.TCFingerprint.eCompleteStatus, ByVal result As String)
         Try
             Select Case result
