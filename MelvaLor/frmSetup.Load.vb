@@ -348,8 +348,8 @@ Partial Public Class frmSetup
             ' throws and ends the load here.
             cboBioProvider.SelectedIndex = CInt(My.Settings.BioProvider)
             '====================================================
-            'set the DigitalPersona information if defined
-            If cboBioProvider.SelectedIndex = 1 Then
+            'set the M2SYS information if defined
+            If cboBioProvider.SelectedIndex = BioProvider.M2SYS Then
                 txtBioServer.Text = ini.ReadINI(BioPluginINIClientPath, "Server", "IP", "127.0.0.1")
                 txtBioPort.Text = ini.ReadINI(BioPluginINIClientPath, "Server", "Port", "1200")
             Else

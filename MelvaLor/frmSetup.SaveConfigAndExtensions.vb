@@ -75,9 +75,9 @@ Partial Public Class frmSetup
 
             Dim objReader As New TCINIAccess.TCINIAccess
 
-            ' Only provider index 1 gets the plugin INI files. Its server connection string reuses
+            ' Only M2SYS gets the plugin INI files. Its server connection string reuses
             ' this screen's database server and credentials, with the catalog fixed to MelvaLor.
-            If cboBioProvider.SelectedIndex = 1 Then
+            If cboBioProvider.SelectedIndex = BioProvider.M2SYS Then
                 objReader.WriteINI(BioPluginINIClientPath, "Server", "Port", txtBioPort.Text)
                 objReader.WriteINI(BioPluginINIClientPath, "Server", "IP", txtBioServer.Text)
 
