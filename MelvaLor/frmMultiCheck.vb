@@ -50,7 +50,7 @@ Public Class frmMultiCheck
             picCheckImageS1 = Nothing
             picCheckImageS2 = Nothing
             CheckImageS1 = Nothing
-            CheckImageS1 = Nothing
+            CheckImageS2 = Nothing
             picCheckS1.Image = Nothing
             lbl1.Visible = True
             picCheckS1.Cursor = Cursors.Default
@@ -554,9 +554,9 @@ Public Class frmMultiCheck
                 strActualFee = lvChecks.SelectedItems(0).SubItems(ActualFee.Index).Text
                 picCheckImageS1 = lvChecks.SelectedItems(0).SubItems(Pic1.Index).Tag
                 picCheckImageS2 = lvChecks.SelectedItems(0).SubItems(Pic2.Index).Tag
-                strBankUID = lvChecks.SelectedItems(0).SubItems(10).Text
-                strCompanyUID = lvChecks.SelectedItems(0).SubItems(11).Text
-                strMakerUID = lvChecks.SelectedItems(0).SubItems(14).Text
+                strBankUID = lvChecks.SelectedItems(0).SubItems(BankUID.Index).Text
+                strCompanyUID = lvChecks.SelectedItems(0).SubItems(CompanyUID.Index).Text
+                strMakerUID = lvChecks.SelectedItems(0).SubItems(MakerUID.Index).Text
                 If Not IsNothing(lvChecks.SelectedItems(0).SubItems(Pic1.Index).Tag) Then
                     picCheckS1.Image = lvChecks.SelectedItems(0).SubItems(Pic1.Index).Tag
                     picCheckS1.Cursor = Cursors.Help
@@ -595,7 +595,7 @@ Public Class frmMultiCheck
                 ' Sub-items must be added in the designer's column order: ChkNo, ChkDate, ChkAmt,
                 ' ChkFee, MICRLine, Exists, ExpectedFee, ActualFee, Pic1, Pic2, BankUID,
                 ' CompanyUID, CustBanksUID, ChkType, MakerUID, FeeTable. Other code reads cells by
-                ' column Index or by the literal positions 10, 11 and 14.
+                ' column Index, and the main window reads its copies by position.
                 itm = lvChecks.Items.Add(txtCheckNo.Text)
                 itm.Tag = txtCheckNo.Text & "@" & txtRoutingNo.Text & "@" & txtAcctNo.Text
                 itm.SubItems.Add(txtDate.Text)
