@@ -174,7 +174,7 @@ Partial Public Class frmCustomerWizard
                 Do
                     ' The loop runs again only after a No. Yes, any other answer, or a failed scan
                     ' leaves through Exit Do.
-                    img = mdlMain.ScanExternalImage(Me, My.Settings.CheckImageScanner, My.Settings.ShowCheckScannerUI, 75, 1)
+                    img = mdlMain.ScanExternalImage(Me, My.Settings.CheckImageScanner, My.Settings.ShowCheckScannerUI, 75, TelvoMex.TelvoMexHelper.PixelTypes.Gray)
                     If Not IsNothing(img) Then
                         ' Only the front image is set in this path, and the back is passed as
                         ' Nothing.
