@@ -63,7 +63,6 @@ Public Class frmCustomerDocsManager
   End Sub
   Private Sub lvDocuments_ColumnClick(ByVal sender As Object, ByVal e As System.Windows.Forms.ColumnClickEventArgs) Handles lvDocuments.ColumnClick
     Try
-      Dim numeric As Boolean = False
       Dim fillclass As New SortClass
       fillclass.column = e.Column
       If sender.Items.Count = 0 Then

@@ -52,9 +52,7 @@ Partial Public Class frmFastCash
                 If Not DisableShutdownPrompts Then
                     If SystemOptions.CTRReminder Then
                         Dim data As New PeldaLin.PeldaLinHelper
-                        Dim ds As New DataSet
-                        Dim count As Integer = 0
-                        Dim LastPrintDate As String = ""
+                        Dim ds As DataSet
                         Dim CTRAmount As Double = SystemOptions.CTRMinimumAmount
                         Dim sResult As String
                         '*See if we have already reminded them since last day of business

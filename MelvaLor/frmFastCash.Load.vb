@@ -48,11 +48,6 @@ Partial Public Class frmFastCash
             ' This is set before the timer ticks below are first called by hand.
             frmMelvaLor = Me
 
-            Dim nCheck As TCReader.CheckInfo = Nothing
-
-            'Creates Magnetic info
-            Dim Mag As New TCReader.MagInfo
-
             If SystemOptions.PreloadData = True Then
                 tmrDataPreLoader.Interval = CInt(GetMillisecondsFromMinutes(20))
                 tmrDataPreLoader.Enabled = True
