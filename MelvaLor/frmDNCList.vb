@@ -35,7 +35,7 @@ Public Class frmDNCList
                 Dim strSelUID As String = ""
                 If ForUpdate AndAlso Me.lvDNC.SelectedItems.Count > 0 Then strSelUID = CStr(Me.lvDNC.SelectedItems(0).Tag)
                 For Each found As ZaldaLia.DNCList In lstDNC
-                    If CStr(found.UID) <> strSelUID Then
+                    If found.UID <> strSelUID Then
                         Return False
                     End If
                 Next
