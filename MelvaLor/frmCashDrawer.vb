@@ -87,14 +87,14 @@ Public Class frmCashDrawer
         blnAvailable = True
         Dim objDrawers As New ZaldaLia.Drawer(DataObject)
         Dim drawers As ZaldaLia.Drawer() = objDrawers.GetDrawersInUse
-        Dim obj As Integer = 0
+        Dim i As Integer = 0
         If Not IsNothing(drawers) Then
-          For obj = 0 To drawers.GetUpperBound(0)
-            If drawers(obj).LocationID = StoreLocation.UID And drawers(obj).DateOpened >= CDate(GetToday & " 12:00:00 AM") And drawers(obj).DrawerNumber = n Then
+          For i = 0 To drawers.GetUpperBound(0)
+            If drawers(i).LocationID = StoreLocation.UID And drawers(i).DateOpened >= CDate(GetToday & " 12:00:00 AM") And drawers(i).DrawerNumber = n Then
               blnAvailable = False
-              Select Case drawers(obj).DrawerStatus
+              Select Case drawers(i).DrawerStatus
                 Case ZaldaLia.Drawer.eDrawerStatus.Open
-                  cboDrawer.Items.Add("Drawer " & n & " (" & UserSecurity.GetUser(drawers(obj).UserID).UserName & ")")
+                  cboDrawer.Items.Add("Drawer " & n & " (" & UserSecurity.GetUser(drawers(i).UserID).UserName & ")")
                 Case ZaldaLia.Drawer.eDrawerStatus.Closed
                   cboDrawer.Items.Add("Drawer " & n & " (" & "CLOSED" & ")")
               End Select
