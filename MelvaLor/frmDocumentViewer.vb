@@ -168,7 +168,7 @@ Public Class frmDocumentViewer
             frmPic = New frmPicture
 
             If IsNothing(picImage.Image) = False Then
-                'place the image within picTemp
+                'place the image within picPicture
                 frmPic.picPicture.Image = picImage.Image
 
                 ' The form is sized from the image. For example, a 640x480 image gives a 645x580
@@ -224,7 +224,7 @@ Public Class frmDocumentViewer
             frmPic = New frmPicture
 
             If IsNothing(picImage.Image) = False Then
-                'place the image within picTemp
+                'place the image within picPicture
                 frmPic.picPicture.Image = picImage.Image
 
                 frmPic.Size = picImage.Image.Size
