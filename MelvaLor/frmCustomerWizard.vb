@@ -403,7 +403,6 @@ Partial Public Class frmCustomerWizard
 
     Private Sub btnFingerprint_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnFingerprint.Click
         Try
-            Dim res As String = ""
             ' Enrolment needs a customer UID, so a new record is created first when there is none.
             If IsNothing(Customer) Then
                 Customer = New Customer(DataObject)

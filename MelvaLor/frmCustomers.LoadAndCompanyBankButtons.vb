@@ -13,15 +13,12 @@ Partial Public Class frmCustomers
         ' The same object array goes to the pre and post extension calls, so both see the same
         ' settings, data and current Customer, Company and Bank objects.
         Dim params() As Object = {My.Settings, DataObject, MyTheme, StoreLocation, RS232, UserSecurity, Customer, Company, Bank}
-        Dim pos As Drawing.Point
         Try
             ' The pre-extension can veto the whole load. Returning False skips the reader suspend,
             ' the screen setup, both keyboards and the popup timer.
             If Not ExecuteCustomExtension(sender, e, EventHandler.Load, Me, params, ConnectorPositions.Pre, "") Then
                 Return
             End If
-
-            Dim pos1 As Drawing.Size
 
 
             'Make sure fingerprint scanner is not disturbed during load

@@ -19,7 +19,6 @@ Partial Public Class frmCustomers
         Try
 
 
-            Dim sFingerprint As String = ""
 
             Dim iResults As Integer
 

@@ -176,7 +176,6 @@ Partial Module mdlMain
         Try
             Dim RetVal(-1) As Extension
             Dim settings As XmlReaderSettings = New XmlReaderSettings()
-            Dim cDrive As String = ""
             Dim Path As String
             settings.CloseInput = True
             settings.IgnoreComments = True
@@ -291,8 +290,6 @@ Partial Module mdlMain
             Dim eType As Type = Assembly.GetType(GetExtensionClasses(Assembly)(0))
             Dim sMethods() As String
             sMethods = GetExtensionMethods(eType)
-            Dim cInfo(-1) As Object
-            Dim arg() As Object = {cInfo}
             Dim ExtObject As Object
             ExtObject = Activator.CreateInstance(eType)
             Dim info As System.Reflection.MethodInfo = eType.GetMethod("GetAttributes")

@@ -123,7 +123,6 @@ Module mdlMain
 
         Try
             Dim objXMLdoc As New Xml.XmlDocument
-            Dim objXMLnode As Xml.XmlNode
             Dim Results As New CheckGuardAPI.CheckGuard1.IDResults
             Dim SSN() As CheckGuardAPI.CheckGuard1.SSNDetail = {}
             Dim SSNIssueDate As New CheckGuardAPI.CheckGuard1.SSNIssue
