@@ -13,7 +13,7 @@ Partial Public Class frmCustomerWizard
             ' The setting is compared in upper case, so any spelling of "barcode" in it selects
             ' the barcode parser.
             If My.Settings.MSRReader.ToUpper.Contains("BARCODE") Then
-                Dim bcinfo As New TCReader.BarCodeInfo
+                Dim bcinfo As TCReader.BarCodeInfo
                 If txtCustMI.Text.Contains(vbCrLf & vbCrLf) Then
                     Dim sTemp As String
                     ' The search restarts one character past the first blank line, which breaks
@@ -43,7 +43,7 @@ Partial Public Class frmCustomerWizard
                     End If
                 End If
             Else
-                Dim mInfo As New TCReader.MagInfo
+                Dim mInfo As TCReader.MagInfo
 
                 ' A magnetic stripe read is treated as complete at the first line break.
                 If txtCustMI.Text.Contains(vbCrLf) Then
@@ -444,7 +444,7 @@ Partial Public Class frmCustomerWizard
         Dim cust As ZaldaLia.Customer
         Dim custs() As ZaldaLia.Customer
 
-        Dim bye As New MsgBoxResult
+        Dim bye As MsgBoxResult
 
         Try
             If bInternal Then Exit Sub

@@ -366,7 +366,7 @@ Partial Public Class frmCustomers
             Me.Cursor = Cursors.WaitCursor
 
             If My.Settings.MSRReader.ToUpper.Contains("BARCODE") Then
-                Dim BarCodeInfo As New BarCodeInfo
+                Dim BarCodeInfo As BarCodeInfo
                 ' Parsing waits until the text holds two blank-line pairs. The second search
                 ' starts one character after the first pair, so three line breaks in a row also
                 ' pass.
@@ -391,7 +391,7 @@ Partial Public Class frmCustomers
                     End If
                 End If
             Else
-                Dim MagInfo As New MagInfo
+                Dim MagInfo As MagInfo
                 ' A magnetic-stripe read is parsed once the text contains a line break. Earlier
                 ' changes are ignored.
                 If txtCustMI.Text.Contains(vbCrLf) Then
