@@ -68,7 +68,7 @@ Partial Public Class frmCustomerWizard
 
     Private Sub btnScanCheck_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnScanCheck.Click
         Try
-            Dim bye As MsgBoxResult = DialogResult.None
+            Dim answer As MsgBoxResult = DialogResult.None
             Dim bcontinue As Boolean = False
 
             'If using an M8100, H5000 or MelvaLor type reader (with a scanner)
@@ -108,12 +108,12 @@ Partial Public Class frmCustomerWizard
                         chkinfo.CheckImageS2 = picCheckImageS2
 
                         'Display check image for user with Yes/No answer options
-                        bye = mdlMain.DisplayCheckImage(Me, picCheckImageS1, picCheckImageS2)
+                        answer = mdlMain.DisplayCheckImage(Me, picCheckImageS1, picCheckImageS2)
                         ' No only tells the user to reinsert the check. The scan is not repeated
                         ' until the button is pressed again.
-                        If bye = MsgBoxResult.Yes Then
+                        If answer = MsgBoxResult.Yes Then
                             CatchCheckRead(chkinfo)
-                        ElseIf bye = MsgBoxResult.No Then
+                        ElseIf answer = MsgBoxResult.No Then
                             MessageBox.Show("Place the check in the check reader and press OK", "MelvaLor", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
                             Exit Sub
@@ -130,20 +130,20 @@ Partial Public Class frmCustomerWizard
                         chkinfo.CheckImageS2 = picCheckImageS2
 
                         'Display check image for user with Yes/No answer options
-                        bye = mdlMain.DisplayCheckImage(Me, picCheckImageS1, picCheckImageS2)
-                        If bye = MsgBoxResult.Yes Then
+                        answer = mdlMain.DisplayCheckImage(Me, picCheckImageS1, picCheckImageS2)
+                        If answer = MsgBoxResult.Yes Then
                             CatchCheckRead(chkinfo)
-                        ElseIf bye = MsgBoxResult.No Then
+                        ElseIf answer = MsgBoxResult.No Then
                             MessageBox.Show("Place the check in the check reader and press OK", "MelvaLor", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     End If
                 Else
-                    bye = MessageBox.Show("NO MICR DATA WAS PRESENT ON THIS CHECK" & vbCrLf & _
+                    answer = MessageBox.Show("NO MICR DATA WAS PRESENT ON THIS CHECK" & vbCrLf & _
                                   "Would you like to save the check images anyway?", _
                                   "Input Read Failure", MessageBoxButtons.YesNo, MessageBoxIcon.Question)
 
                     'Let's give them the option to ignore the problem
-                    If bye = MsgBoxResult.Yes Then
+                    If answer = MsgBoxResult.Yes Then
                         Dim chkinfo As New TCReader.CheckInfo
 
                         picCheckImageS1 = cr_results.MICRData.ImageS1
@@ -154,10 +154,10 @@ Partial Public Class frmCustomerWizard
                         ' check that has no MICR fields.
                         chkinfo.ReadStatus = TCReader.ReadStatus.Valid
 
-                        bye = mdlMain.DisplayCheckImage(Me, picCheckImageS1, picCheckImageS2)
-                        If bye = MsgBoxResult.Yes Then
+                        answer = mdlMain.DisplayCheckImage(Me, picCheckImageS1, picCheckImageS2)
+                        If answer = MsgBoxResult.Yes Then
                             CatchCheckRead(chkinfo)
-                        ElseIf bye = MsgBoxResult.No Then
+                        ElseIf answer = MsgBoxResult.No Then
                             MessageBox.Show("Place the check in the check reader and press OK", "MelvaLor", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         End If
                     Else
@@ -179,10 +179,10 @@ Partial Public Class frmCustomerWizard
                         ' Only the front image is set in this path, and the back is passed as
                         ' Nothing.
                         picCheckImageS1 = mdlMain.CompressImage(img)
-                        bye = mdlMain.DisplayCheckImage(Me, picCheckImageS1, Nothing)
-                        If bye = MsgBoxResult.Yes Then
+                        answer = mdlMain.DisplayCheckImage(Me, picCheckImageS1, Nothing)
+                        If answer = MsgBoxResult.Yes Then
                             Exit Do
-                        ElseIf bye = MsgBoxResult.No Then
+                        ElseIf answer = MsgBoxResult.No Then
                             MessageBox.Show("Place the check in the check reader and hit OK", "MelvaLor", MessageBoxButtons.OK, MessageBoxIcon.Information)
                         Else
                             Exit Do
@@ -192,7 +192,7 @@ Partial Public Class frmCustomerWizard
                                         "Please try again", "Scan Error", MessageBoxButtons.OK, MessageBoxIcon.Error)
                         Exit Do
                     End If
-                Loop Until bye = True Or bcontinue = True
+                Loop Until answer = True Or bcontinue = True
             End If
         Catch ex As Exception
             mdlMain.LogError(ex)
@@ -444,7 +444,7 @@ Partial Public Class frmCustomerWizard
         Dim cust As ZaldaLia.Customer
         Dim custs() As ZaldaLia.Customer
 
-        Dim bye As MsgBoxResult
+        Dim answer As MsgBoxResult
 
         Try
             If bInternal Then Exit Sub
@@ -470,8 +470,8 @@ Partial Public Class frmCustomerWizard
                 Else
                     ' The default button is No, so pressing Enter clears the form instead of
                     ' adding a duplicate.
-                    bye = MessageBox.Show("A customer already exists with that ID Number" & vbCrLf & "Are you sure you want to add this as a new customer?", "Duplicate ID Number", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
-                    If bye = MsgBoxResult.No Then
+                    answer = MessageBox.Show("A customer already exists with that ID Number" & vbCrLf & "Are you sure you want to add this as a new customer?", "Duplicate ID Number", MessageBoxButtons.YesNo, MessageBoxIcon.Question, MessageBoxDefaultButton.Button2)
+                    If answer = MsgBoxResult.No Then
                         ClearCustomerInfo()
                     End If
                 End If
