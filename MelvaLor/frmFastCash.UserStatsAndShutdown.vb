@@ -22,6 +22,7 @@ Partial Public Class frmFastCash
         Try
 
             Dim sSQL As String
+            Dim sToday As String = Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture)
             Dim PeldaLinHelper As New PeldaLin.PeldaLinHelper()
             PeldaLinHelper.LoginInfo = GetDataLogin()
 
@@ -41,11 +42,11 @@ Partial Public Class frmFastCash
                     ' fixed 24-hour times, and SQL Server parses it. For example, March 5, 2024 gives
                     ' '20240305 00:00:00' to '20240305 23:59:59', which covers the whole day
                     ' to the second.
-                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 Else
                     ' With ResetTransactionsAfterDeposit on, only rows with Printed = 1 are
                     ' counted. This holds for every check figure in both branches.
-                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 End If
                 ' COUNT always returns a number, but SUM returns NULL when no row matches.
                 ' ExecuteScalar then gives DBNull, whose ToString is empty. The defaults after the
@@ -54,30 +55,30 @@ Partial Public Class frmFastCash
 
                 'To show total amount for cashier today
                 If (Not SystemOptions.ResetTransactionsAfterDeposit) Then
-                    sSQL = "SELECT SUM(Checks.TransAmount) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT SUM(Checks.TransAmount) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 Else
-                    sSQL = "SELECT SUM(Checks.TransAmount) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT SUM(Checks.TransAmount) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 End If
                 txtTotaling.Text = ConvertCurrencyHelper(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
 
                 'To show total fee for cashier today
                 If (Not SystemOptions.ResetTransactionsAfterDeposit) Then
-                    sSQL = "SELECT SUM(Checks.TransFee) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT SUM(Checks.TransFee) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 Else
-                    sSQL = "SELECT SUM(Checks.TransFee) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT SUM(Checks.TransFee) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 End If
                 txtFees.Text = ConvertCurrencyHelper(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
 
                 'To show whats its date ( day)
-                sSQL = "SELECT TOP 1 Transactions.TransDate FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59' ORDER BY Transactions.TransDate"
+                sSQL = "SELECT TOP 1 Transactions.TransDate FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59' ORDER BY Transactions.TransDate"
                 ' If nothing matches, the result is empty and the field falls back to today's date
                 ' further down.
                 txtSince.Text = PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString
 
 
-                sSQL = "SELECT COUNT(*) FROM Invoices WHERE LocationID = '" & StoreLocation.UID & "' AND Status <> 99 AND SaleDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                sSQL = "SELECT COUNT(*) FROM Invoices WHERE LocationID = '" & StoreLocation.UID & "' AND Status <> 99 AND SaleDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 txtSalesTotalTrans.Text = ConvertToNumeric(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
-                sSQL = "SELECT SUM(Total) FROM Invoices WHERE LocationID = '" & StoreLocation.UID & "' AND Status <> 99 AND SaleDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                sSQL = "SELECT SUM(Total) FROM Invoices WHERE LocationID = '" & StoreLocation.UID & "' AND Status <> 99 AND SaleDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 txtSalesTotaling.Text = ConvertCurrencyHelper(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
 
 
@@ -89,37 +90,37 @@ Partial Public Class frmFastCash
 
                 'To show total transactions for cashier today
                 If (Not SystemOptions.ResetTransactionsAfterDeposit) Then
-                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 Else
-                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT COUNT(*) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 End If
                 txtTotalTrans.Text = ConvertToNumeric(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
 
                 'To show total amount for cashier today
                 If (Not SystemOptions.ResetTransactionsAfterDeposit) Then
-                    sSQL = "SELECT SUM(Checks.TransAmount) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT SUM(Checks.TransAmount) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 Else
-                    sSQL = "SELECT SUM(Checks.TransAmount) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT SUM(Checks.TransAmount) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 End If
                 txtTotaling.Text = ConvertCurrencyHelper(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
 
                 'To show total fee for cashier today
                 If (Not SystemOptions.ResetTransactionsAfterDeposit) Then
-                    sSQL = "SELECT SUM(Checks.TransFee) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT SUM(Checks.TransFee) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 Else
-                    sSQL = "SELECT SUM(Checks.TransFee) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                    sSQL = "SELECT SUM(Checks.TransFee) FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Printed = 1 AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 End If
                 txtFees.Text = ConvertCurrencyHelper(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
 
                 'To show whats its date ( day)
-                sSQL = "SELECT TOP 1 Transactions.TransDate FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59' ORDER BY Transactions.TransDate"
+                sSQL = "SELECT TOP 1 Transactions.TransDate FROM Transactions INNER JOIN Checks ON Checks.CheckID = Transactions.CheckID WHERE Transactions.LocationID = '" & StoreLocation.UID & "' AND Transactions.CurrentStatus <> 99 AND Transactions.UserName = '" & SafeUserName & "' AND Transactions.TransDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59' ORDER BY Transactions.TransDate"
                 txtSince.Text = PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString
 
                 ' Sales figures are for the whole store in both branches, because the invoice
                 ' queries have no UserName filter.
-                sSQL = "SELECT COUNT(*) FROM Invoices WHERE LocationID = '" & StoreLocation.UID & "' AND Status <> 99 AND SaleDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                sSQL = "SELECT COUNT(*) FROM Invoices WHERE LocationID = '" & StoreLocation.UID & "' AND Status <> 99 AND SaleDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 txtSalesTotalTrans.Text = ConvertToNumeric(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
-                sSQL = "SELECT SUM(Total) FROM Invoices WHERE LocationID = '" & StoreLocation.UID & "' AND Status <> 99 AND SaleDate BETWEEN '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 00:00:00' AND '" & Now().Date.ToString("yyyyMMdd", System.Globalization.CultureInfo.InvariantCulture) & " 23:59:59'"
+                sSQL = "SELECT SUM(Total) FROM Invoices WHERE LocationID = '" & StoreLocation.UID & "' AND Status <> 99 AND SaleDate BETWEEN '" & sToday & " 00:00:00' AND '" & sToday & " 23:59:59'"
                 txtSalesTotaling.Text = ConvertCurrencyHelper(PeldaLinHelper.ExecuteScalar(PeldaLinHelper.GetConnectionString(), sSQL).ToString)
             End If
             ' Each check this block handles applies to both the admin and the cashier results.
