@@ -128,31 +128,32 @@ Public Class frmDrawerList
             If Not IsNothing(objDrawer) Then
                 Using frmF As New frmFunds
 
-                If sender.name = "ctxmnuAddFundsToDrawer" Then
+                    If sender.name = "ctxmnuAddFundsToDrawer" Then
 
-                    frmF.Text = TranslateText("Add To Drawer")
-                    frmF.lblHelp.Text = TranslateText("Enter the amount you wish to deposit")
+                        frmF.Text = TranslateText("Add To Drawer")
+                        frmF.lblHelp.Text = TranslateText("Enter the amount you wish to deposit")
 
-                    frmF.ShowDialog(Me)
+                        frmF.ShowDialog(Me)
 
-                    ' Cancel closes the dialog without touching the drawer.
-                    If frmF.DialogResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
+                        ' Cancel closes the dialog without touching the drawer.
+                        If frmF.DialogResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
-                    strAmount = frmF.txtAmount.Text
-                    strForName = frmF.cboFor.Text
-                Else
+                        strAmount = frmF.txtAmount.Text
+                        strForName = frmF.cboFor.Text
+                    Else
 
-                    frmF.Text = TranslateText("Withdrawl From Drawer")
-                    frmF.lblHelp.Text = TranslateText("Enter the amount you wish to withdrawl") & vbNewLine & "(" & TranslateText("max") & ": " & objDrawer.GetDrawerBalance.ToString("C2") & ")"
+                        frmF.Text = TranslateText("Withdrawl From Drawer")
+                        frmF.lblHelp.Text = TranslateText("Enter the amount you wish to withdrawl") & vbNewLine & "(" & TranslateText("max") & ": " & objDrawer.GetDrawerBalance.ToString("C2") & ")"
 
-                    frmF.ShowDialog(Me)
+                        frmF.ShowDialog(Me)
 
-                    If frmF.DialogResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
+                        If frmF.DialogResult = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
-                    strAmount = frmF.txtAmount.Text
-                    strForName = frmF.cboFor.Text
+                        strAmount = frmF.txtAmount.Text
+                        strForName = frmF.cboFor.Text
 
-                End If
+                    End If
+                End Using
 
                 ' Text that is not numeric is rejected here with a message; zero or negative
                 ' amounts reach the Throw below, which the Catch sends to LogError rather than a
@@ -208,8 +209,6 @@ Public Class frmDrawerList
                 Else
                     Throw New Exception(TranslateText("You have entered an invalid amount") & vbNewLine & TranslateText("Enter a valid amount greater than zero"))
                 End If
-
-                End Using
             End If
 
         Catch ex As Exception
