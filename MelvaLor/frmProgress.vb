@@ -109,20 +109,20 @@ Public Class frmProgress
                         Dim zip As New TCCompressionHelper
 
                         Try
-                        'Create the archive
-                        zip.ArchiveName = TempDir & ".tcb"
-                        ' The archive is built inside the same temp folder as the XML files it
-                        ' packs.
-                        zip.DestinationPath = Path.Combine(TempPath, TempDir)
+                            'Create the archive
+                            zip.ArchiveName = TempDir & ".tcb"
+                            ' The archive is built inside the same temp folder as the XML files it
+                            ' packs.
+                            zip.DestinationPath = Path.Combine(TempPath, TempDir)
 
-                        'Create out backup file
-                        zip.AddMultipleFilesToArchive(Path.Combine(TempPath, TempDir), "*.xml")
+                            'Create out backup file
+                            zip.AddMultipleFilesToArchive(Path.Combine(TempPath, TempDir), "*.xml")
 
-                        'Now, cleanup the XML files
-                        zip.DeleteOriginalFiles = True
+                            'Now, cleanup the XML files
+                            zip.DeleteOriginalFiles = True
 
-                        'Start compressing
-                        zip.Compress()
+                            'Start compressing
+                            zip.Compress()
 
                         Finally
                             frm.Cursor = Cursors.Default
