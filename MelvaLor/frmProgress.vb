@@ -234,8 +234,7 @@ Public Class frmProgress
                         Catch ex As Exception
                             ' A failed detach leaves the database attached but offline, so it is
                             ' set online again here. Each failure path after the detach reattaches
-                            ' the database before leaving, so it is not left detached. Only the
-                            ' first listed file is passed to the attach.
+                            ' it before leaving, passing only the first listed file.
                             masterData.ExecuteNonQuery(masterData.GetConnectionString, "ALTER DATABASE " & SqlName(data.LoginInfo.Database) & " SET ONLINE")
                             Me.Cursor = Cursors.Default
                             LogError(ex)
