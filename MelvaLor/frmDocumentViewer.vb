@@ -33,10 +33,10 @@ Public Class frmDocumentViewer
         ' Walks backwards so removing an item does not shift the items still to be visited.
         For x As Integer = p1.Controls.Count - 1 To 0 Step -1
             If TypeOf p1.Controls.Item(x) Is PictureBox Then
-                Dim img As PictureBox = DirectCast(p1.Controls.Item(x), PictureBox)
-                p1.Controls.Remove(img)
-                If Not IsNothing(img.Image) Then img.Image.Dispose()
-                img.Dispose()
+                Dim pic As PictureBox = DirectCast(p1.Controls.Item(x), PictureBox)
+                p1.Controls.Remove(pic)
+                If Not IsNothing(pic.Image) Then pic.Image.Dispose()
+                pic.Dispose()
             End If
         Next
     End Sub
