@@ -402,9 +402,9 @@ Partial Public Class frmSetup
                     strFile = txtFileNamingStructureCF.Text
             End Select
 
-            ' A single ToolTip is reused on each click and shown as a balloon next to the clicked
-            ' link.
-            If mPreviewToolTip Is Nothing Then mPreviewToolTip = New ToolTip
+            ' A single ToolTip, released with the form's components, is reused on each click and
+            ' shown as a balloon next to the clicked link.
+            If mPreviewToolTip Is Nothing Then mPreviewToolTip = New ToolTip(components)
             Dim tooltip As ToolTip = mPreviewToolTip
             tooltip.RemoveAll()
             tooltip.ToolTipTitle = "Parsed Sample"
@@ -419,11 +419,6 @@ Partial Public Class frmSetup
         Catch ex As Exception
             LogError(ex)
         End Try
-    End Sub
-
-    Private Sub DisposePreviewToolTip(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Disposed
-        If mPreviewToolTip IsNot Nothing Then mPreviewToolTip.Dispose()
-        mPreviewToolTip = Nothing
     End Sub
 
     Private Sub chkFSIncludeCheckRecords_CheckedChanged(ByVal sender As System.Object, _
