@@ -1295,6 +1295,8 @@ namespace TCProcessor
 				_result.ErrorMessage = "Unknown Error: Possibly a connection failure with the server";
 			}
 
+			// The request holds the service login in clear text, so its file goes once it is sent.
+			File.Delete(strFilePath);
 			return _result;
 		}
 	}

@@ -41,6 +41,7 @@ Public Class WebServiceTests
         Dim request As New TCProcessor.TCProcessorHelper With {.URL = BaseUrl & "checkguard.asmx", .UserName = "STORE1", .FilePath = IO.Path.GetTempFileName, .CompanyName = "Joe's Diner",
             .CheckDetails = New TCProcessor.TCProcessorHelper.Check With {.RoutingNumber = "011000015", .AccountNumber = "12345678"}}
         Assert.Equal(TCProcessor.TCProcessorHelper.StatusCodes.Success, request.ProcessSaveCompany(True).Status)
+        Assert.False(IO.File.Exists(request.FilePath))
     End Sub
 
     <Fact>
