@@ -88,11 +88,11 @@ namespace CustomProgressBar
 				Rectangle recRectangle;
 				System.Drawing.Drawing2D.LinearGradientBrush brushPBar;
 
-				// Bar width scales Value by the span MaxValue minus MinValue, e.g. width 280,
-				// Value 50, range 0 to 100 gives 140. The subtraction is checked and throws on
-				// overflow; an equal min and max makes the ratio infinite, and Convert.ToInt32
-				// then throws.
-				intWidth = Convert.ToInt32(this.Size.Width * ((double) Value / (double) checked(MaxValue - MinValue)));
+				// Bar width scales Value less MinValue by the span MaxValue minus MinValue, e.g.
+				// width 280, Value 100, range 50 to 150 gives 140. The subtraction is checked and
+				// throws on overflow; an equal min and max makes the ratio infinite, and
+				// Convert.ToInt32 then throws.
+				intWidth = Convert.ToInt32(this.Size.Width * ((double) (Value - MinValue) / (double) checked(MaxValue - MinValue)));
 				intHeight = this.Size.Height;
 				recRectangle = new Rectangle(0, 0, intWidth, intHeight);
 				if (intWidth > 0) {
