@@ -120,9 +120,9 @@ Public Class CTR
                         Dim sCID As String = sUID.Substring(0, sUID.IndexOf("/"))
                         Dim sCpnyID As String = sUID.Substring(sUID.LastIndexOf("/") + 1)
 
-                        ' The lookup uses only the customer and the day set here, not the company
-                        ' from the UID.
+                        ' The lookup takes the customer, the company from the UID and the day set here.
                         oTransaction.Customer = oCustomer.GetCustomer(sCID)
+                        oTransaction.Company = New Company(data).GetCompanyNoImages(sCpnyID)
                         oTransaction.TransDate = dtRunDate
                         TransSet = oTransaction.FindNoImages
 

@@ -106,13 +106,13 @@ Imports PeldaLin
     End Function
 
     ''' <summary>
-    ''' The transactions of Customer on the day of TransDate, voided ones left out, with their
-    ''' company and check.
+    ''' The transactions of Customer with Company on the day of TransDate, voided ones left out,
+    ''' with their company and check.
     ''' </summary>
     Public Function FindNoImages() As Transaction()
         Dim found As DataRowCollection = Rows(data, _
-            "SELECT * FROM Transactions WHERE CustomerID = @p0 AND TransDate >= @p1 AND TransDate < @p2 AND CurrentStatus <> 99 ORDER BY TransDate", _
-            New Object() {Customer.UID, TransDate.Date, TransDate.Date.AddDays(1)})
+            "SELECT * FROM Transactions WHERE CustomerID = @p0 AND CompanyID = @p1 AND TransDate >= @p2 AND TransDate < @p3 AND CurrentStatus <> 99 ORDER BY TransDate", _
+            New Object() {Customer.UID, Company.UID, TransDate.Date, TransDate.Date.AddDays(1)})
         Dim result(found.Count - 1) As Transaction
         For x As Integer = 0 To found.Count - 1
             result(x) = Load(found(x), False)

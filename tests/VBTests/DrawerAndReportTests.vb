@@ -149,6 +149,25 @@ Public Class DrawerAndReportTests
     End Sub
 
     <Fact>
+    Public Sub TheElectronicCTRFilesACustomersChecksFromEachCompanyApart()
+        Assert.True(Program.Started)
+        Dim day As Date = Today.AddDays(-5)
+        Dim customer As String = CashCheck("CtrTwo", day.AddHours(10), 20000, 15000)
+        Dim db As PeldaLin.PeldaLinHelper = MelvaLor.mdlMain.DataObject
+        For Each amount As Double In {20000, 15000}
+            Dim company As String = Guid.NewGuid.ToString
+            db.ExecuteNonQuery(db.GetConnectionString, "INSERT INTO Company (CompanyID, CompanyName) VALUES (@p0, 'Maker')", New Object() {company})
+            db.ExecuteNonQuery(db.GetConnectionString, "UPDATE Transactions SET CompanyID = @p0 WHERE CustomerID = @p1 AND CheckID IN (SELECT CheckID FROM Checks WHERE TransAmount = @p2)", New Object() {company, customer, amount})
+        Next
+        Assert.True(MelvaLor.mdlMain.CreateElectronicCTRReport(day, day))
+        Dim folder As New DirectoryInfo(Path.Combine(New TCBSAEFiling.CTR(MelvaLor.mdlMain.DataObject, MelvaLor.mdlMain.StoreLocation).CommonDataPath, "BSAFilings"))
+        Dim text As String = File.ReadAllText(folder.GetFiles.OrderBy(Function(f) f.LastWriteTime).Last.FullName)
+        Assert.Contains("000000000020000", text)
+        Assert.Contains("000000000015000", text)
+        Assert.DoesNotContain("000000000035000", text)
+    End Sub
+
+    <Fact>
     Public Sub AllDepositSlipsPrintTheUnprintedChecksAndMarkThemPrinted()
         Assert.True(Program.Started)
         CashCheck("Deposit", Now, 120)
