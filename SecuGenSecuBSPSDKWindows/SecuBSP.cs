@@ -405,9 +405,9 @@ namespace SecuGen.SecuBSPSDK.Windows
 internal class Module
 {
 	[DllImport("kernel32.dll")]
-	public static extern int LoadLibrary(String lpLibFileName);
+	public static extern IntPtr LoadLibrary(String lpLibFileName);
 	[DllImport("kernel32.dll")]
-	public static extern int GetProcAddress(int hModule, String procName);
+	public static extern IntPtr GetProcAddress(IntPtr hModule, String procName);
 	[DllImport("kernel32.dll")]
-	public static extern int FreeLibrary(int hModule);
+	public static extern int FreeLibrary(IntPtr hModule);
 }
