@@ -225,6 +225,7 @@ Imports System.Data.SqlClient
             If Not IsNothing(PictureData) Then
                 Dim streamImage As System.IO.MemoryStream = New System.IO.MemoryStream()
                 streamImage.Write(PictureData, 0, PictureData.Length)
+                streamImage.Position = 0
                 Return System.Drawing.Image.FromStream(streamImage)
             Else
                 Return Nothing

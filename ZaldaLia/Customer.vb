@@ -658,6 +658,7 @@ Public Class Customer
         Dim currentConverter As New MemoryStream
         Try
             currentConverter.Write(PictureData, 0, PictureData.Length)
+            currentConverter.Position = 0
             Return Image.FromStream(currentConverter)
         Catch
             Return Nothing
