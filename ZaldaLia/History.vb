@@ -62,7 +62,9 @@ Imports System.Data.SqlClient
         ' UID is cleared at the start of every Find call.
         strUID = ""
 
-        ds = data.ExecuteDataset(data.GetConnectionString, strSQL)
+        ' The transactions of the customer, company and bank set; one left Nothing is not filtered on.
+        strSQL = "SELECT * FROM Transactions WHERE (@p0 = '' OR CustomerID = @p0) AND (@p1 = '' OR CompanyID = @p1) AND (@p2 = '' OR BankID = @p2) ORDER BY TransDate"
+        ds = data.ExecuteDataset(data.GetConnectionString, strSQL, New Object() {If(oCustomer Is Nothing, "", oCustomer.UID), If(oCompany Is Nothing, "", oCompany.UID), If(oBank Is Nothing, "", oBank.UID)})
 
         ReDim bk(ds.Tables(0).Rows.Count - 1), trans(ds.Tables(0).Rows.Count - 1), cust(ds.Tables(0).Rows.Count - 1), comp(ds.Tables(0).Rows.Count - 1), check(ds.Tables(0).Rows.Count - 1)
         For x = 0 To ds.Tables(0).Rows.Count - 1
@@ -72,11 +74,15 @@ Imports System.Data.SqlClient
             bk(x) = New Bank(data)
             check(x) = New Check(data)
             bk(x) = bk(x).GetBank(CStr(ds.Tables(0).Rows(x)("BankID")))
-            cust(x) = cust(x).GetCustomer(CStr(ds.Tables(0).Rows(x)("BankID")))
-            comp(x) = comp(x).GetCompany(CStr(ds.Tables(0).Rows(x)("BankID")))
+            cust(x) = cust(x).GetCustomer(CStr(ds.Tables(0).Rows(x)("CustomerID")))
+            comp(x) = comp(x).GetCompany(CStr(ds.Tables(0).Rows(x)("CompanyID")))
             bk(x) = bk(x).GetBank(CStr(ds.Tables(0).Rows(x)("BankID")))
-            check(x) = check(x).GetCheck(CStr(ds.Tables(0).Rows(x)("BankID")))
+            check(x) = check(x).GetCheck(CStr(ds.Tables(0).Rows(x)("CheckID")))
             trans(x).UserName = ds.Tables(0).Rows(x)("UserName")
+            trans(x).Customer = cust(x)
+            trans(x).Company = comp(x)
+            trans(x).Bank = bk(x)
+            trans(x).Check = check(x)
         Next
 
         Return trans

@@ -168,6 +168,18 @@ Public Class DrawerAndReportTests
     End Sub
 
     <Fact>
+    Public Sub ACustomersHistoryHoldsTheirChecks()
+        Assert.True(Program.Started)
+        Dim db As PeldaLin.PeldaLinHelper = MelvaLor.mdlMain.DataObject
+        Dim customer As String = CashCheck("History", Today.AddDays(-6), 40, 60), bank As String = Guid.NewGuid.ToString
+        db.ExecuteNonQuery(db.GetConnectionString, "INSERT INTO Banks (BankID, RoutingNo) VALUES (@p0, '011000015')", New Object() {bank})
+        db.ExecuteNonQuery(db.GetConnectionString, "UPDATE Transactions SET BankID = @p0 WHERE CustomerID = @p1", New Object() {bank, customer})
+        Dim history As New ZaldaLia.History(db)
+        history.Customer = New ZaldaLia.Customer(db).GetCustomer(customer)
+        Assert.Equal({40.0, 60.0}, history.Find.Select(Function(t) t.Check.TransAmount).OrderBy(Function(a) a))
+    End Sub
+
+    <Fact>
     Public Sub AllDepositSlipsPrintTheUnprintedChecksAndMarkThemPrinted()
         Assert.True(Program.Started)
         CashCheck("Deposit", Now, 120)
