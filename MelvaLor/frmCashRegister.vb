@@ -9,6 +9,10 @@ Public Class frmCashRegister
     Private CurrentType As String = ""
     Private ValArray As New ArrayList
     ''' <summary>
+    ''' The key pressed after each value in ValArray, at the same index.
+    ''' </summary>
+    Private OpArray As New ArrayList
+    ''' <summary>
     ''' Set by the caller; prefilled as the credit to use and shown as total due in the credit
     ''' dialog.
     ''' </summary>
@@ -45,40 +49,54 @@ Public Class frmCashRegister
                     End If
                 Case "+" 'Do addition
                     ValArray.Add(Unformat(CurrentType))
+                    OpArray.Add("+")
                     lblCalculator.Text = ""
                     CurrentType = ""
                 Case "-"
                     ValArray.Add(Unformat(CurrentType))
+                    OpArray.Add("-")
                     lblCalculator.Text = ""
                     CurrentType = ""
                 Case "%"
                     ValArray.Add(Unformat(CurrentType))
+                    OpArray.Add("%")
                     lblCalculator.Text = ""
                     CurrentType = ""
                 Case "÷"
                     ValArray.Add(Unformat(CurrentType))
+                    OpArray.Add("÷")
                     lblCalculator.Text = ""
                     CurrentType = ""
                 Case "x"
                     ValArray.Add(Unformat(CurrentType))
+                    OpArray.Add("x")
                     lblCalculator.Text = ""
                     CurrentType = ""
-                ' Every stored value is summed, e.g. stored 20.00 and 5.00 show "$25.00"; clearing
-                ' the entry makes the next digit start a new one.
+                ' The stored values are worked left to right, each by the key pressed before it,
+                ' e.g. 20.00 - 5.00 shows "$15.00"; a value after "=" is added. Clearing the entry
+                ' makes the next digit start a new one.
                 Case "=" 'Do equals
                     ValArray.Add(Unformat(CurrentType))
+                    OpArray.Add("=")
                     lblCalculator.Text = ""
                     CurrentType = ""
                     Dim Count As Integer = 0
                     Dim Total As Double = 0
                     For Count = 0 To ValArray.Count - 1
-                        Total += CDbl(ValArray(Count))
+                        Select Case If(Count = 0, "+", OpArray(Count - 1))
+                            Case "-" : Total -= CDbl(ValArray(Count))
+                            Case "%" : Total = Total * CDbl(ValArray(Count)) / 100
+                            Case "÷" : Total /= CDbl(ValArray(Count))
+                            Case "x" : Total *= CDbl(ValArray(Count))
+                            Case Else : Total += CDbl(ValArray(Count))
+                        End Select
                     Next
 
                     lblCalculator.Text = Total.ToString("C2")
                     CurrentType = ""
                 Case "c"
                     ValArray.Clear()
+                    OpArray.Clear()
                     lblCalculator.Text = ""
                     CurrentType = ""
                     ' Clearing also drops any chosen store-credit customer and amount.

@@ -141,6 +141,10 @@ Public Class GoldAndSalesTests
         pos.btnSaveNew.PerformClick()
         Assert.Contains("Change Due", Messages)
         Assert.Equal(before.ToString, Scalar("SELECT COUNT(*) FROM Invoices").ToString)
+        ' 20 less 10 is short of the total as well.
+        Tender = {"$20", "-", "$10", "=", "Finish"}
+        pos.btnSaveNew.PerformClick()
+        Assert.Equal(before.ToString, Scalar("SELECT COUNT(*) FROM Invoices").ToString)
         Assert.Equal(2, pos.lvInvoiceDetails.Items.Count)
 
         pos.txtSKU.Text = "NO SUCH SKU"
