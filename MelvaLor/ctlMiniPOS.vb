@@ -101,7 +101,7 @@ Public Class ctlMiniPOS
                 itm.SubItems.Add(sales(i).Description)
                 itm.SubItems.Add(sales(i).Total.ToString("C2"))
                 If UserSecurity.UserType = UserSecurity.UserTypes.Administrator Then
-                    itm.SubItems.Add(los.CashierName)
+                    itm.SubItems.Add(sales(i).CashierName)
                 End If
             Next
         Catch ex As Exception
@@ -685,6 +685,8 @@ Public Class ctlMiniPOS
                 ' name box for a manual lookup.
                 objProduct = objProduct.GetProductBySKU(txtSKU.Text)
                 If Not IsNothing(objProduct) Then
+                    ' A scan that is added at once starts a new line, not the one selected for editing.
+                    If SystemOptions.AutoAddOnBarCodeScan And CurrentProductIndex <> -1 Then ClearSale()
                     SetProduct(objProduct)
                     If SystemOptions.AutoAddOnBarCodeScan Then
                         ' With auto-add on, a scan adds the line at once with the default

@@ -129,6 +129,7 @@ Public Class GoldAndSalesTests
         Dim uid As String = CStr(pos.lvSales.Items(0).Tag)
         Assert.Equal(13.8, CDbl(Scalar("SELECT Total FROM Invoices WHERE UID = @p0 AND Status = 2", uid)), 2)
         Assert.Equal(2, CInt(Scalar("SELECT COUNT(*) FROM InvoiceDetails WHERE InvoiceUID = @p0", uid)))
+        Assert.Equal(MelvaLor.mdlMain.UserSecurity.UserName, pos.lvSales.Items(0).SubItems(4).Text)
         Assert.Equal(0, pos.lvInvoiceDetails.Items.Count)
         Assert.Empty(Program.Errors)
     End Sub
@@ -150,6 +151,17 @@ Public Class GoldAndSalesTests
         pos.txtSKU.Text = "NO SUCH SKU"
         pos.txtSKU_KeyDown(pos.txtSKU, New KeyEventArgs(Keys.Enter))
         Assert.Equal("", pos.cboProduct.Text)
+
+        ' A scan added at once while a line is selected adds a line of its own.
+        MelvaLor.mdlMain.SystemOptions.AutoAddOnBarCodeScan = True
+        Try
+            pos.lvInvoiceDetails.Items(0).Selected = True
+            pos.txtSKU.Text = NewProduct("A" & Guid.NewGuid.ToString("N").Substring(0, 8), 2, 0, False).SKU
+            pos.txtSKU_KeyDown(pos.txtSKU, New KeyEventArgs(Keys.Enter))
+        Finally
+            MelvaLor.mdlMain.SystemOptions.AutoAddOnBarCodeScan = False
+        End Try
+        Assert.Equal(3, pos.lvInvoiceDetails.Items.Cast(Of ListViewItem).Select(Function(i) i.SubItems(1).Text).Distinct.Count)
         pos.btnClear.PerformClick()
     End Sub
 
