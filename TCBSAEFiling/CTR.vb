@@ -323,12 +323,12 @@ Public Class CTR
                                     Dim strState As String = TransSet(0).Company.IssuedBy
                                     ' An IssuedBy value with a space keeps the first two letters
                                     ' of its last word, upper-cased: "State of Texas" becomes
-                                    ' "TE". A last word of one letter makes Substring throw, and
-                                    ' that ends the whole run. A value without a space is used as
+                                    ' "TE". A shorter last word is kept whole, and a trailing
+                                    ' space leaves it blank. A value without a space is used as
                                     ' it stands, cut to 3 characters.
                                     If strState.Contains(" ") Then
                                         strState = strState.Substring(strState.LastIndexOf(" ") + 1)
-                                        strState = strState.Substring(0, 2).ToUpper
+                                        strState = Left(strState, 2).ToUpper
                                     End If
                                     FileContents += PrepareText(strState, 3)
                                     FileContents += PrepareText("US", 2)
@@ -429,11 +429,10 @@ Public Class CTR
                                     'IDIssuer (state abbreviation)
                                     Dim strState As String = TransSet(0).Customer.IssuedBy
                                     ' Same rule as the business branch: the last word's first two
-                                    ' letters, upper-cased. A one-letter last word throws and ends
-                                    ' the run.
+                                    ' letters, upper-cased.
                                     If strState.Contains(" ") Then
                                         strState = strState.Substring(strState.LastIndexOf(" ") + 1)
-                                        strState = strState.Substring(0, 2).ToUpper
+                                        strState = Left(strState, 2).ToUpper
                                     End If
                                     FileContents += PrepareText(strState, 3)
                                     FileContents += PrepareText("US", 2)
@@ -655,10 +654,10 @@ Public Class CTR
 
 
     ''' <summary>
-    ''' Any character IsNumeric accepts is kept. A string with no digits makes CLng throw, which
-    ''' returns 0.
+    ''' Any character IsNumeric accepts is kept, leading zeros included. A string with no digits
+    ''' makes CLng throw, which returns 0.
     ''' </summary>
-    Private Function ConvertAlphaToNumeric(ByVal Input As String) As Long
+    Private Function ConvertAlphaToNumeric(ByVal Input As String) As String
         Try
             Dim j As String = ""
             Dim i As Integer = 0
@@ -667,7 +666,7 @@ Public Class CTR
                     j += Input.Substring(i, 1)
                 End If
             Next
-            Return CLng(j)
+            Return CLng(j).ToString(New String("0"c, j.Length))
         Catch ex As Exception
             Return 0
         End Try

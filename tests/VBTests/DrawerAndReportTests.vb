@@ -154,6 +154,9 @@ Public Class DrawerAndReportTests
         Dim day As Date = Today.AddDays(-5)
         Dim customer As String = CashCheck("CtrTwo", day.AddHours(10), 20000, 15000)
         Dim db As PeldaLin.PeldaLinHelper = MelvaLor.mdlMain.DataObject
+        ' An ID issuer whose last word is one letter, and a FEIN that starts with a zero.
+        db.ExecuteNonQuery(db.GetConnectionString, "UPDATE Customers SET IssuedBy = 'State of X' WHERE CustomerID = @p0", New Object() {customer})
+        MelvaLor.mdlMain.StoreLocation.FEIN = "012345678"
         For Each amount As Double In {20000, 15000}
             Dim company As String = Guid.NewGuid.ToString
             db.ExecuteNonQuery(db.GetConnectionString, "INSERT INTO Company (CompanyID, CompanyName) VALUES (@p0, 'Maker')", New Object() {company})
@@ -165,6 +168,7 @@ Public Class DrawerAndReportTests
         Assert.Contains("000000000020000", text)
         Assert.Contains("000000000015000", text)
         Assert.DoesNotContain("000000000035000", text)
+        Assert.Contains("012345678", text)
     End Sub
 
     <Fact>
