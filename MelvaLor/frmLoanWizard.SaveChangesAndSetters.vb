@@ -5,6 +5,8 @@ Partial Public Class frmLoanWizard
     Inherits System.Windows.Forms.Form
 
     Private Function SaveChanges() As Boolean
+        ' The records this save adds; a failed save removes only these.
+        Dim Added As New List(Of Object)
 
         Try
 
@@ -48,6 +50,7 @@ Partial Public Class frmLoanWizard
 
             If Customer.UID = "" Then
                 Customer.AddNew()
+                Added.Add(Customer)
             Else
                 Customer.Update()
             End If
@@ -79,6 +82,7 @@ Partial Public Class frmLoanWizard
 
                 If CustomerEmployer.UID = "" Then
                     CustomerEmployer.AddNew()
+                    Added.Add(CustomerEmployer)
                 Else
                     CustomerEmployer.Update()
                 End If
@@ -119,13 +123,14 @@ Partial Public Class frmLoanWizard
                 CoApplicant.HomeLength = txtCoLengthAtResidence.Text
                 If CoApplicant.UID = "" Then
                     CoApplicant.AddNew()
+                    Added.Add(CoApplicant)
                 Else
                     CoApplicant.Update()
                 End If
             End If
 
-            ' Co Applicant Employment
-            If txtCoEmpName.Text <> "" Then
+            ' Co Applicant Employment (an employer needs the co-applicant it belongs to)
+            If txtCoEmpName.Text <> "" And Not IsNothing(CoApplicant) Then
                 If IsNothing(CoApplicantEmployer) Then CoApplicantEmployer = New Employer(DataObject)
 
                 CoApplicantEmployer.ReferenceUID = CoApplicant.UID
@@ -151,6 +156,7 @@ Partial Public Class frmLoanWizard
 
                 If CoApplicantEmployer.UID = "" Then
                     CoApplicantEmployer.AddNew()
+                    Added.Add(CoApplicantEmployer)
                 Else
                     CoApplicantEmployer.Update()
                 End If
@@ -163,12 +169,12 @@ Partial Public Class frmLoanWizard
                 Reference.DataConnection = DataObject
                 Reference.ReferenceUID = Customer.UID
 
-                If Reference.UID = "" Then Reference.AddNew() Else Reference.Update()
+                If Reference.UID = "" Then Reference.AddNew() : Added.Add(Reference) Else Reference.Update()
             Next i
 
 
             ' Bank Info
-            If txtBankRoutingNo.Text <> "" And txtLoanType.SelectedItem.ToString = "Payday Loan" Then
+            If txtBankRoutingNo.Text <> "" And txtLoanType.Text = "Payday Loan" Then
                 If IsNothing(Bank) Then Bank = New Bank(DataObject)
 
                 Bank.RoutingNo = txtBankRoutingNo.Text
@@ -187,13 +193,14 @@ Partial Public Class frmLoanWizard
 
                 If Bank.UID = "" Then
                     Bank.AddNew()
+                    Added.Add(Bank)
                 Else
                     Bank.Update()
                 End If
             End If
 
             ' Vehicle Info
-            If txtVehicleVIN.Text <> "" And txtLoanType.SelectedItem.ToString = "Title Loan" Then
+            If txtVehicleVIN.Text <> "" And txtLoanType.Text = "Title Loan" Then
                 If IsNothing(Vehicle) Then Vehicle = New Vehicle(DataObject)
 
                 Vehicle.VIN = txtVehicleVIN.Text
@@ -225,6 +232,7 @@ Partial Public Class frmLoanWizard
 
                 If Vehicle.UID = "" Then
                     Vehicle.AddNew()
+                    Added.Add(Vehicle)
                 Else
                     Vehicle.Update()
                 End If
@@ -312,6 +320,7 @@ Partial Public Class frmLoanWizard
 
             If Loan.UID = "" Then
                 Loan.AddNew()
+                Added.Add(Loan)
             Else
                 Loan.Update()
             End If
@@ -323,38 +332,45 @@ Partial Public Class frmLoanWizard
             Try
                 Dim CustomerUID As String = Customer.UID
 
-                If Customer.UID <> "" Then
+                ' Each record removed is dropped too, so that a retry adds it again.
+                If Added.Contains(Customer) Then
                     Customer.Delete(Customer, True)
+                    Customer = Nothing
+                    Dim oDocuments As New CustomerDocuments(mdlMain.DataObject)
+                    oDocuments.DeleteAll(CustomerUID)
                 End If
-                If CustomerEmployer.UID <> "" Then
+                If Added.Contains(CustomerEmployer) Then
                     CustomerEmployer.Delete(True)
+                    CustomerEmployer = Nothing
                 End If
-                If CoApplicant.UID <> "" Then
+                If Added.Contains(CoApplicant) Then
                     CoApplicant.Delete(True)
+                    CoApplicant = Nothing
                 End If
-                If CoApplicantEmployer.UID <> "" Then
+                If Added.Contains(CoApplicantEmployer) Then
                     CoApplicantEmployer.Delete(True)
+                    CoApplicantEmployer = Nothing
                 End If
-
-                Dim oDocuments As New CustomerDocuments(mdlMain.DataObject)
-                oDocuments.DeleteAll(CustomerUID)
 
                 ' Need to delete loanrefernces that were added 
                 For i As Integer = 0 To lvReferences.Items.Count - 1
                     Reference = DirectCast(lvReferences.Items(i).Tag, LoanReference)
-                    Reference.Delete(True)
+                    If Added.Contains(Reference) Then Reference.Delete(True)
                 Next
 
-                If Bank.UID <> "" Then
+                If Added.Contains(Bank) Then
                     Bank.Delete(Bank, True)
+                    Bank = Nothing
                 End If
 
-                If Vehicle.UID <> "" Then
+                If Added.Contains(Vehicle) Then
                     Vehicle.Delete(True)
+                    Vehicle = Nothing
                 End If
 
-                If Loan.UID <> "" Then
+                If Added.Contains(Loan) Then
                     Loan.Delete(True)
+                    Loan = Nothing
                 End If
             Catch
             End Try

@@ -115,6 +115,15 @@ Public Class LoanTests
         Assert.Equal("Friend", CStr(Scalar("SELECT Relationship FROM LoanReference WHERE ReferenceUID = @p0 AND LastName = 'Reference'", customer)))
         Assert.Equal("011000015", CStr(Scalar("SELECT RoutingNo FROM Banks WHERE BankName = 'First Sample Bank'")))
         Assert.Empty(Program.Errors)
+
+        ' A second loan of the same customer, with an employer typed for a co-applicant who isn't.
+        w = FilledWizard("Lena", "Borrower", "L-1002")
+        w.SetCustomer(customer)
+        w.txtCoEmpName.Text = "Acme"
+        FinishButton(w.Wizard1).PerformClick()
+        Application.DoEvents()
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Customers WHERE CustomerID = @p0", customer)))
+        Assert.Equal(1, CInt(Scalar("SELECT COUNT(*) FROM Loan WHERE LoanNumber = 'L-1002' AND CustomerUID = @p0", customer)))
     End Sub
 
     <Fact>
