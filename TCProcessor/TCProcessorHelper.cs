@@ -1079,8 +1079,9 @@ namespace TCProcessor
 				filePath = Path.Combine(filePath, "Results.xml");
 				System.IO.StreamWriter sw = null;
 
-				// CreateText is retried every millisecond until it succeeds, so this loop does not
-				// end while Results.xml stays locked or the directory cannot be written.
+				// CreateText is retried every millisecond for up to a second while Results.xml is
+				// locked; after that its error is returned like any other file error.
+				DateTime giveUp = DateTime.Now.AddSeconds(1);
 				while (true)
 				{
 					try
@@ -1090,6 +1091,8 @@ namespace TCProcessor
 					}
 					catch (Exception e)
 					{
+						if (DateTime.Now > giveUp)
+							throw;
 						System.Threading.Thread.Sleep(1);
 					}
 				}

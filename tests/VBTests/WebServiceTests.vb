@@ -42,6 +42,11 @@ Public Class WebServiceTests
             .CheckDetails = New TCProcessor.TCProcessorHelper.Check With {.RoutingNumber = "011000015", .AccountNumber = "12345678"}}
         Assert.Equal(TCProcessor.TCProcessorHelper.StatusCodes.Success, request.ProcessSaveCompany(True).Status)
         Assert.False(IO.File.Exists(request.FilePath))
+        ' A reply that can't be written is returned as an error.
+        Dim folder As String = IO.Path.Combine(IO.Path.GetTempPath, Guid.NewGuid.ToString)
+        IO.Directory.CreateDirectory(IO.Path.Combine(folder, "Results.xml"))
+        request.FilePath = IO.Path.Combine(folder, "aba.xml")
+        Assert.Equal(TCProcessor.TCProcessorHelper.StatusCodes.Error, request.ProcessSaveCompany(True).Status)
     End Sub
 
     <Fact>
