@@ -3,6 +3,8 @@ Public Class frmBadCheck
     Public FromHistory As Boolean
     Private picImage1 As Image
     Private picImage2 As Image
+    ' The check whose record a failed save has added already, so a retry adds it only once.
+    Private strRecordedCheckUID As String = ""
 
     Public Sub CatchCheckRead(ByVal CheckInfo As TCReader.CheckInfo)
         Try
@@ -33,6 +35,7 @@ Public Class frmBadCheck
         ' Dropping the images stops the next check from picking up this check's images.
         picImage1 = Nothing
         picImage2 = Nothing
+        strRecordedCheckUID = ""
         chkAccept.Checked = False
         txtBankRoutingNo.Focus()
     End Sub
@@ -158,8 +161,11 @@ Public Class frmBadCheck
                 myCR.UserID = UserSecurity.UserName
                 myCR.DummyMode = StoreLocation.DummyMode
                 ' The check record is added before images, status and note are saved; if a later
-                ' step throws, this record already exists and the catch leaves the form open.
-                myCR.AddNew()
+                ' step throws, the catch leaves the form open and a retry does not add it again.
+                If strRecordedCheckUID <> myCR.CheckUID Then
+                    myCR.AddNew()
+                    strRecordedCheckUID = myCR.CheckUID
+                End If
 
                 'We must account for whether we are storing images in file system, and if so, the UNC path gets stored on the DB
                 If My.Settings.ImageStoringType = 0 Then 'Store in DB
