@@ -208,6 +208,9 @@ Module mdlMain
                 SSNIssueDate.ResultCode = ds.Tables("SSNIssueDate").Rows(0)("SSNIssueResultCode")
             End If
 
+            Results.SSNValidation = SSNVal
+            Results.SSNIssue = SSNIssueDate
+
             ' This table must exist; only an empty table is tolerated.
             If ds.Tables("DriverLicenseDetail").Rows.Count > 0 Then
                 DLInfo.FirstName = ds.Tables("DriverLicenseDetail").Rows(0)("DLFirstName")
