@@ -85,8 +85,9 @@ namespace NorveRia
 				}
 				catch(SocketException se)
 				{
+					// A throw here would end the server; the failed client is logged and the next one awaited.
 					te.WriteTextLogEntry("C:\\NorveRia.log", "BioSocket.cs", "N.A", se.ToString());
-					throw se;
+					m_mainSocket.BeginAccept( new AsyncCallback(OnClientConnect), null );
 				}
 
 			}
@@ -166,8 +167,9 @@ namespace NorveRia
 					}
 					else
 					{
+						// A throw here would end the server; this client's socket is closed instead.
 						te.WriteTextLogEntry("C:\\NorveRia.log", "BioSocket.cs", "N.A", se.ToString());
-						throw se;
+						CloseSockets(theSockId.m_clientNumber);
 					}
 				}
 			}
