@@ -420,10 +420,15 @@ Public Class SecuSearchAPI
     Public Function RegisterFP(ByRef bytBuffer As Byte(), ByRef IDInfo As IDUserInfo) As Integer
 
         Dim intBuffer As Integer
+        ' The buffer itself stays pinned until the call returns.
+        Dim gch As GCHandle = GCHandle.Alloc(bytBuffer, GCHandleType.Pinned)
 
-        intBuffer = Me.VarPtr(bytBuffer(0))
-
-        Return dll_SecuSrchAPI_RegisterFP(intBuffer, IDInfo)
+        Try
+            intBuffer = gch.AddrOfPinnedObject.ToInt32()
+            Return dll_SecuSrchAPI_RegisterFP(intBuffer, IDInfo)
+        Finally
+            gch.Free()
+        End Try
 
     End Function
     Public Function RegisterFPEx(ByVal szFIR As String, ByRef IDInfo As IDUserInfo) As Integer
@@ -449,10 +454,14 @@ Public Class SecuSearchAPI
     Public Function IdentifyFP(ByRef bytBuffer As Byte(), ByVal lngSecuLevel As Integer, ByRef IDInfo As IDUserInfo) As Integer
 
         Dim intBuffer As Integer
+        Dim gch As GCHandle = GCHandle.Alloc(bytBuffer, GCHandleType.Pinned)
 
-        intBuffer = Me.VarPtr(bytBuffer(0))
-
-        Return dll_SecuSrchAPI_IdentifyFP(intBuffer, CByte(lngSecuLevel), IDInfo)
+        Try
+            intBuffer = gch.AddrOfPinnedObject.ToInt32()
+            Return dll_SecuSrchAPI_IdentifyFP(intBuffer, CByte(lngSecuLevel), IDInfo)
+        Finally
+            gch.Free()
+        End Try
 
     End Function
     Public Function IdentifyFPEx(ByVal szFIR As String, ByVal lngSecuLevel As Integer, ByRef IDInfo As IDUserInfo) As Integer
